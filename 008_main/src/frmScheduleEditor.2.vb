@@ -1,0 +1,756 @@
+Imports db
+Imports gen.general
+Imports gen.setting
+
+Partial Public Class frmScheduleEditor
+    Inherits Form
+
+    'ACTIVITY CHANGED
+    Private Sub cboAction_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAction.SelectedIndexChanged
+        ' The delay and bump panels are only toggled while pnlActivity is shown.
+        ' chkOneTimeOnly_CheckedChanged shows that panel only in advance mode. In simple mode the
+        ' choice still reaches AdjutEndDateMin below, which reads cboAction.SelectedIndex
+        ' directly.
+        If pnlActivity.Visible = True Then
+            Select Case cboAction.SelectedIndex
+                Case 0 'post & bump
+                    pnlBumpDelay.Visible = True
+                    pnlBumpStyle.Visible = True
+                    pnlPostDelay.Visible = True
+
+                    ' Renewing a post only applies when both posting and bumping run, so
+                    ' pnlRenewPost is hidden for the post-only and bump-only choices.
+                    pnlRenewPost.Visible = True
+                Case 1 'only post
+                    pnlBumpDelay.Visible = False
+                    pnlBumpStyle.Visible = False
+                    pnlPostDelay.Visible = True
+
+                    pnlRenewPost.Visible = False
+                Case 2 'only bump
+                    pnlBumpDelay.Visible = True
+                    pnlBumpStyle.Visible = True
+                    pnlPostDelay.Visible = False
+
+                    pnlRenewPost.Visible = False
+            End Select
+        End If
+
+        'adjut end date min
+        AdjutEndDateMin()
+
+        'set changed
+        change = True
+    End Sub
+
+    'ADS : header
+    Private Sub btnAddAds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddAds.Click
+        'opening form
+        Dim rtn As DialogResult
+        ' The overlay object is created before the modal import dialog opens and is disposed as
+        ' soon as ShowDialog returns, whatever the dialog result.
+        Dim frmo = OverlayForm(general.MAINFORM)
+
+        Dim f As New frmImport()
+        ' importfrom selects the ads source for the shared frmImport dialog; the target handler
+        ' uses the same dialog with importfromtype.target. mysender hands the dialog a reference
+        ' back to this editor.
+        f.importfrom = frmImport.importfromtype.ads
+        f.mysender = Me
+        rtn = f.ShowDialog(Me)
+        frmo.Dispose()
+        ' OK copies only the rows checked in the dialog's list, and Yes copies every row. Any
+        ' other result leaves lvAds untouched and the change flag unset.
+        If (rtn = DialogResult.OK OrElse rtn = DialogResult.Yes) Then
+            'sender waiting
+            lblAds.Image = My.Resources.loading_small
+
+            Me.lvAds.BeginUpdate()
+            If (rtn = DialogResult.OK) Then
+                For Each i As ListViewItem In f.lv.CheckedItems
+                    ' Each row is added by its Name key, text and image index, then its second
+                    ' column and fore colour are copied. Rows already in lvAds are not filtered,
+                    ' so importing the same ad twice lists it twice and counts it twice in the ads
+                    ' × targets product used by AdjutEndDateMin.
+                    Me.lvAds.Items.Add(i.Name, i.Text, i.ImageIndex)
+                    Me.lvAds.Items(Me.lvAds.Items.Count - 1).SubItems.Add(i.SubItems(1).Text)
+                    Me.lvAds.Items(Me.lvAds.Items.Count - 1).ForeColor = i.ForeColor
+                Next
+            Else
+                For Each i As ListViewItem In f.lv.Items
+                    Me.lvAds.Items.Add(i.Name, i.Text, i.ImageIndex)
+                    Me.lvAds.Items(Me.lvAds.Items.Count - 1).SubItems.Add(i.SubItems(1).Text)
+                    Me.lvAds.Items(Me.lvAds.Items.Count - 1).ForeColor = i.ForeColor
+                Next
+            End If
+
+            Me.lvAds.EndUpdate()
+            lblAds.Image = Nothing
+
+            'adjut end date min
+            AdjutEndDateMin()
+
+            lblAds.Text = "Ads [" & Me.lvAds.Items.Count & " Item]"
+            Me.btnClearAds.Enabled = True
+
+            'set changed
+            change = True
+        End If
+    End Sub
+
+    'TARGET : header
+    Private Sub btnAddTarget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddTarget.Click
+        'opening form
+        Dim rtn As DialogResult
+        Dim frmo = OverlayForm(general.MAINFORM)
+
+        Dim f As New frmImport()
+        f.importfrom = frmImport.importfromtype.target
+        f.mysender = Me
+        rtn = f.ShowDialog(Me)
+        frmo.Dispose()
+
+        ' Same result handling as the ads import: OK takes the checked rows, Yes takes all rows,
+        ' and anything else changes nothing.
+        If (rtn = DialogResult.OK OrElse rtn = DialogResult.Yes) Then
+            'sender waiting
+            lblTarget.Image = My.Resources.loading_small
+
+            Me.lvTarget.BeginUpdate()
+            If (rtn = DialogResult.OK) Then
+                For Each i As ListViewItem In f.lv.CheckedItems
+                    ' Rows are copied the same way as ads and duplicates are kept; every target
+                    ' multiplies with every ad in AdjutEndDateMin's total.
+                    Me.lvTarget.Items.Add(i.Name, i.Text, i.ImageIndex)
+                    Me.lvTarget.Items(Me.lvTarget.Items.Count - 1).SubItems.Add(i.SubItems(1).Text)
+                    Me.lvTarget.Items(Me.lvTarget.Items.Count - 1).ForeColor = i.ForeColor
+                Next
+            Else
+                For Each i As ListViewItem In f.lv.Items
+                    Me.lvTarget.Items.Add(i.Name, i.Text, i.ImageIndex)
+                    Me.lvTarget.Items(Me.lvTarget.Items.Count - 1).SubItems.Add(i.SubItems(1).Text)
+                    Me.lvTarget.Items(Me.lvTarget.Items.Count - 1).ForeColor = i.ForeColor
+                Next
+            End If
+
+            Me.lvTarget.EndUpdate()
+            lblTarget.Image = Nothing
+
+            'adjut end date min
+            AdjutEndDateMin()
+
+            lblTarget.Text = "Target [" & Me.lvTarget.Items.Count & " Item]"
+            Me.btnClearTarget.Enabled = True
+
+            'set changed
+            change = True
+        End If
+    End Sub
+
+    'SLEEP : header
+    Private Sub chkSleep_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSleep.CheckedChanged
+        If Me.chkSleep.Checked = True Then
+            Me.pnlSleep.Visible = True
+            ' Column 1 of lvSleep is resized each time the panel is shown. Unchecking only hides
+            ' the panel and keeps the sleep entries in the list.
+            ListViewColumnSize(Me.lvSleep, 1, 120)
+        Else
+            Me.pnlSleep.Visible = False
+        End If
+    End Sub
+
+    'EVERY : number value
+    'ENDDATE : enddate
+    Private Sub AdjutEndDateMin()
+        ' DateMinAdjustment blocks re-entry. This method writes numRestartEvery,
+        ' cboRestartEveryType and dtDateEnd.MinDate, whose change handlers call back here. Those
+        ' nested calls return at once while the flag is set.
+        If DateMinAdjustment = False Then
+            DateMinAdjustment = True
+
+            ' One activity is counted per ad–target pair; for example 4 ads and 3 targets give a
+            ' total of 12.
+            Dim total = Me.lvAds.Items.Count * Me.lvTarget.Items.Count
+            If (total > 0) Then
+                lblMinRestartEvery.Visible = True
+
+                'min restart every
+                Dim minAct As Integer = 0 'iter
+                ' minAct is the delay in minutes for one pair; in post-and-bump mode the larger
+                ' delay wins, so post 5 and bump 3 give 5. The NumericUpDown Decimal values are
+                ' narrowed to Integer here.
+                Select Case Me.cboAction.SelectedIndex
+                    Case 0 'post & bump
+                        minAct = If(Me.numPostDelay.Value > Me.numBumpDelay.Value, Me.numPostDelay.Value, Me.numBumpDelay.Value) 'compare get higher
+                    Case 1 'post only
+                        minAct = Me.numPostDelay.Value
+                    Case 2 'bump only
+                        minAct = Me.numBumpDelay.Value
+                End Select
+
+                ' The minimum restart interval is one full pass over every pair, in minutes. With
+                ' delay 5 and 12 pairs it is 60, which lands in the 1 To 180 case and shows "(Min
+                ' : 60 minutes)". Tag holds the minute count while Text shows a rounded unit.
+                Dim minRestartEvery As Integer = minAct * total
+                Select Case minRestartEvery
+                    Case Is = 0 '0.3 per minutes
+                        ' With zero delays the minimum falls back to 0.3 minute per pair, narrowed
+                        ' to Integer: 10 pairs give 3 minutes, while a single pair gives 0.
+                        minRestartEvery = 0.3 * total : lblMinRestartEvery.Text = "(Min : " & minRestartEvery & " minutes)" : lblMinRestartEvery.Tag = minRestartEvery
+                    Case 1 To 180
+                        lblMinRestartEvery.Text = "(Min : " & minRestartEvery & " minutes)" : lblMinRestartEvery.Tag = minRestartEvery
+                    ' The band limits 180 and 2160 match the minute range (10–180) and hour range
+                    ' (1–36) set in cboRestartEveryType_SelectedIndexChanged, since 36 × 60 =
+                    ' 2160.
+                    Case 181 To 2160 '3,1 per hour
+                        ' Hours are CInt of minutes/60, plus one when a remainder exists, so 200
+                        ' minutes gives 3 + 1 = 4 hours. Near the top of the band, 2159 minutes
+                        ' gives 36 + 1 = 37, which passes the 36-hour limit, so the label switches
+                        ' to 2 days.
+                        If CInt(minRestartEvery / 60) + If(minRestartEvery Mod 60 > 0, 1, 0) > 36 Then 'max
+                            lblMinRestartEvery.Text = "(Min : 2 days)" : lblMinRestartEvery.Tag = minRestartEvery
+                        Else
+                            lblMinRestartEvery.Text = "(Min : " & (CInt(minRestartEvery / 60) + If((minRestartEvery Mod 60) > 0, 1, 0)) & " hours)" : lblMinRestartEvery.Tag = minRestartEvery
+                        End If
+                    ' Days are computed the same way with 1440 minutes per day, so 3000 minutes
+                    ' gives 2 + 1 = 3 days. A rounded count above 365, and any value above 525600
+                    ' (365 × 1440) in Case Else, is capped at 365 days with Tag 525600.
+                    Case 2161 To 525600 '365,1 per days
+                        If CInt(minRestartEvery / 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0) > 365 Then 'max
+                            lblMinRestartEvery.Text = "(Min : 365 days)" : lblMinRestartEvery.Tag = 525600
+                        Else
+                            lblMinRestartEvery.Text = "(Min : " & (CInt(minRestartEvery / 1440) + If((minRestartEvery Mod 1440) > 0, 1, 0)) & " days)" : lblMinRestartEvery.Tag = minRestartEvery
+                        End If
+                    Case Else
+                        lblMinRestartEvery.Text = "(Min : 365 days)" : lblMinRestartEvery.Tag = 525600
+                End Select
+                'RESTART EVERY
+                'CHECK VOLUME
+                If (Me.numRestartEvery.Value > 0) Then 'contain min restart every
+                    Dim samplerestartevery As Integer
+                    ' The entered interval is converted to minutes by unit index: 0 keeps minutes,
+                    ' 1 multiplies hours by 60, and 2 multiplies days by 1440, so 2 days becomes
+                    ' 2880.
+                    samplerestartevery = Me.numRestartEvery.Value
+                    Select Case Me.cboRestartEveryType.SelectedIndex
+                        Case 0 'minute
+                        Case 1 'hour
+                            samplerestartevery = samplerestartevery * 60
+                        Case 2 'days
+                            samplerestartevery = samplerestartevery * 1440
+                    End Select
+
+                    'convert on min & min restartevery between 10 - 180 do nothing
+                    If (samplerestartevery < minRestartEvery) Then
+                        samplerestartevery = minRestartEvery
+                        Select Case minRestartEvery
+                            Case 0 To 180
+                                Me.cboRestartEveryType.SelectedIndex = 0
+                                Me.numRestartEvery.Value = minRestartEvery
+                            Case 181 To 2160 '3.1/h
+                                ' Uses the same hour rounding as the label: 200 minutes is written
+                                ' as 4 hours, and a count above 36 is written as 2 days, matching
+                                ' the "(Min : 2 days)" text.
+                                If CInt(minRestartEvery / 60) + If(minRestartEvery Mod 60 > 0, 1, 0) > 36 Then
+                                    Me.cboRestartEveryType.SelectedIndex = 2
+                                    Me.numRestartEvery.Value = 2 '2d
+                                Else
+                                    Me.cboRestartEveryType.SelectedIndex = 1
+                                    Me.numRestartEvery.Value = CInt(minRestartEvery / 60) + If(minRestartEvery Mod 60 > 0, 1, 0)
+                                End If
+                            ' Day counts below 365 are written as computed, so 3000 minutes
+                            ' becomes 3 days. A count of 365 or more is written as the 365-day
+                            ' maximum.
+                            Case 2161 To 525600 '365.1/d
+                                Me.cboRestartEveryType.SelectedIndex = 2
+                                If (CInt(minRestartEvery / 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0) < 365) Then
+                                    Me.numRestartEvery.Value = CInt(minRestartEvery / 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0)
+                                Else
+                                    Me.numRestartEvery.Value = 365
+                                End If
+                            Case Else
+                                Me.cboRestartEveryType.SelectedIndex = 2
+                                Me.numRestartEvery.Value = 365
+                        End Select
+                    End If
+
+                    'ACTIVITY DELAY VS MINRESTARTEVERY
+                    If minAct < samplerestartevery Then minAct = samplerestartevery
+                End If
+                ' The end-date floor is start plus total × minAct minutes. For example, 12 pairs
+                ' with delay 5 and a 60-minute restart give 12 × 60 = 720 minutes, which is 12
+                ' hours after dtDateStart's value. If dtDateEnd holds an earlier value, the
+                ' DateTimePicker moves it up to the new MinDate and raises its ValueChanged.
+                Me.dtDateEnd.MinDate = Me.dtDateStart.Value.AddMinutes(total * minAct)
+            Else
+                Me.lblMinRestartEvery.Visible = False
+                ' Without both ads and targets the floor falls back to dtDateStart's own MinDate,
+                ' so any end date the start picker allows is accepted.
+                Me.dtDateEnd.MinDate = Me.dtDateStart.MinDate
+            End If
+
+            DateMinAdjustment = False
+        End If
+    End Sub
+
+    Private Sub btnDeleteSleep_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteSleep.Click
+        ' Selected entries are removed at once. The remaining ones are revalidated by
+        ' UpdateSleepSchedule, which removes any that fall outside the current base window.
+        If Not Me.lvSleep.SelectedItems Is Nothing AndAlso Me.lvSleep.SelectedItems.Count > 0 Then
+            Me.lvSleep.BeginUpdate()
+            For Each i As ListViewItem In lvSleep.SelectedItems
+                i.Remove()
+            Next
+            Me.lvSleep.EndUpdate()
+
+            If Not Me.lvSleep.Items Is Nothing AndAlso Me.lvSleep.Items.Count > 0 Then
+                Me.btnClearSleep.Enabled = True
+                UpdateSleepSchedule()
+            Else : Me.btnClearSleep.Enabled = False
+            End If
+
+            'set changed
+            change = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Clearing does not touch chkSleep; the panel stays as it is and the list simply becomes
+    ''' empty.
+    ''' </summary>
+    Private Sub btnClearSleep_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearSleep.Click
+        lvSleep.Items.Clear()
+        Me.btnClearSleep.Enabled = False
+        Me.btnDeleteSleep.Enabled = False
+
+        'set changed
+        change = True
+    End Sub
+
+    Private Sub lvSleep_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvSleep.SelectedIndexChanged
+        If Not Me.lvSleep.SelectedItems Is Nothing AndAlso Me.lvSleep.SelectedItems.Count > 0 Then
+            Me.btnDeleteSleep.Enabled = True
+        Else : Me.btnDeleteSleep.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sleep entries store minute offsets rather than dates: the item Tag is the start offset and
+    ''' SubItems(1).Tag the end offset, both counted from the base start. This method re-renders
+    ''' their dates from the current base and drops entries that no longer fit inside it.
+    ''' </summary>
+    Private Sub UpdateSleepSchedule()
+        If Not Me.lvSleep.Items Is Nothing AndAlso Me.lvSleep.Items.Count > 0 Then
+            Dim start, [end] As Date
+            ' With chkBaseOnStart checked, the base window takes the day from the date pickers and
+            ' the hour and minute from the time pickers, with seconds forced to 0. Otherwise the
+            ' sleepbase_start and sleepbase_end fields are used unchanged.
+            If chkBaseOnStart.Checked = True Then
+                start = New Date(dtDateStart.Value.Year, dtDateStart.Value.Month, dtDateStart.Value.Day, dtTimeStart.Value.Hour, dtTimeStart.Value.Minute, 0)
+                [end] = New Date(dtDateEnd.Value.Year, dtDateEnd.Value.Month, dtDateEnd.Value.Day, dtTimeEnd.Value.Hour, dtTimeEnd.Value.Minute, 0)
+            Else
+                start = Me.sleepbase_start
+                [end] = Me.sleepbase_end
+            End If
+            For Each i As ListViewItem In Me.lvSleep.Items
+                Dim dts, dte As DateTime
+                dts = start.AddMinutes(i.Tag)
+                dte = start.AddMinutes(i.SubItems(1).Tag)
+                ' An entry survives only if it starts at or after the base start and ends at or
+                ' before the base end. With a base of 08:00–09:00, offsets 30 and 90 give
+                ' 08:30–09:30, which ends after 09:00, so that entry is removed. A negative start
+                ' offset also removes an entry.
+                If dts < start OrElse dte > [end] Then 'remove
+                    i.Remove()
+                Else
+                    'keep update
+                    i.Text = DateFormat(start.AddMinutes(i.Tag), DateFormatType.ddNmmNyyyyNhhNmmNss, "Never")
+                    i.SubItems(1).Text = DateFormat(start.AddMinutes(i.SubItems(1).Tag), DateFormatType.ddNmmNyyyyNhhNmmNss, "Never")
+                End If
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' All four date and time pickers share this handler. AdjutEndDateMin runs first, so dtDateEnd
+    ''' is already raised to its new floor before UpdateSleepSchedule trims entries against the end.
+    ''' When dtDateEnd is raised this handler runs again; DateMinAdjustment skips the recalculation
+    ''' there, but the sleep update and change flag still run.
+    ''' </summary>
+    Private Sub dtDateStart_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        dtDateEnd.ValueChanged, _
+        dtDateStart.ValueChanged, _
+        dtTimeStart.ValueChanged, _
+        dtTimeEnd.ValueChanged
+
+        'adjut end date min
+        AdjutEndDateMin()
+
+        'remove sleep schedule outrage
+        UpdateSleepSchedule()
+
+        'set changed
+        change = True
+    End Sub
+
+    'ADS : header
+    Private Sub lvAds_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvAds.SelectedIndexChanged
+        ' SelectedItems is ordered by index, so its first element is the topmost selection and its
+        ' last is the bottommost. Move up is disabled when the topmost is row 0, and move down
+        ' when the bottommost is the last row. This keeps the move handlers from inserting outside
+        ' the list.
+        If Not Me.lvAds.SelectedItems Is Nothing AndAlso Me.lvAds.SelectedItems.Count > 0 Then
+            Me.btnDeleteAds.Enabled = True
+
+            If Me.lvAds.SelectedItems(0).Index = 0 Then : Me.btnMoveUpAds.Enabled = False
+            Else : Me.btnMoveUpAds.Enabled = True : End If
+
+            If Me.lvAds.SelectedItems(Me.lvAds.SelectedItems.Count - 1).Index = (Me.lvAds.Items.Count - 1) Then : Me.btnMoveDownAds.Enabled = False
+            Else : Me.btnMoveDownAds.Enabled = True : End If
+        Else
+            Me.btnDeleteAds.Enabled = False
+            Me.btnMoveUpAds.Enabled = False
+            Me.btnMoveDownAds.Enabled = False
+        End If
+    End Sub
+
+    'TARGET : header
+    Private Sub lvTarget_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvTarget.SelectedIndexChanged
+        If Not Me.lvTarget.SelectedItems Is Nothing AndAlso Me.lvTarget.SelectedItems.Count > 0 Then
+            Me.btnDeleteTarget.Enabled = True
+
+            If Me.lvTarget.SelectedItems(0).Index = 0 Then : Me.btnMoveUpTarget.Enabled = False
+            Else : Me.btnMoveUpTarget.Enabled = True : End If
+
+            If Me.lvTarget.SelectedItems(Me.lvTarget.SelectedItems.Count - 1).Index = (Me.lvTarget.Items.Count - 1) Then : Me.btnMoveDownTarget.Enabled = False
+            Else : Me.btnMoveDownTarget.Enabled = True : End If
+        Else
+            Me.btnDeleteTarget.Enabled = False
+            Me.btnMoveUpTarget.Enabled = False
+            Me.btnMoveDownTarget.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Removing ads changes the ads × targets total, so the restart minimum and end-date floor are
+    ''' recomputed. When the list empties, every ads button is disabled and the label loses its
+    ''' count.
+    ''' </summary>
+    Private Sub btnDeleteAds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteAds.Click
+        Me.lvAds.BeginUpdate()
+        For Each i As ListViewItem In Me.lvAds.SelectedItems
+            i.Remove()
+        Next
+        Me.lvAds.EndUpdate()
+
+        If Me.lvAds.Items Is Nothing OrElse Me.lvAds.Items.Count = 0 Then
+            Me.btnClearAds.Enabled = False
+            Me.btnDeleteAds.Enabled = False
+            Me.btnMoveUpAds.Enabled = False
+            Me.btnMoveDownAds.Enabled = False
+            Me.lblAds.Text = "Ads"
+        Else : Me.lblAds.Text = "Ads [" & Me.lvAds.Items.Count & " Item]"
+        End If
+
+        'adjut end date min
+        AdjutEndDateMin()
+
+        'set changed
+        change = True
+    End Sub
+
+    ''' <summary>
+    ''' Clearing drops the total to 0, so AdjutEndDateMin hides the minimum label and resets the
+    ''' end-date floor.
+    ''' </summary>
+    Private Sub btnClearAds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearAds.Click
+        Me.lvAds.Items.Clear()
+        Me.btnClearAds.Enabled = False
+        Me.btnDeleteAds.Enabled = False
+        Me.btnMoveUpAds.Enabled = False
+        Me.btnMoveDownAds.Enabled = False
+        Me.lblAds.Text = "Ads"
+
+        'adjut end date min
+        AdjutEndDateMin()
+
+        'set changed
+        change = True
+    End Sub
+
+    Private Sub btnDeleteTarget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteTarget.Click
+        Me.lvTarget.BeginUpdate()
+        For Each i As ListViewItem In Me.lvTarget.SelectedItems
+            i.Remove()
+        Next
+        Me.lvTarget.EndUpdate()
+
+        If Me.lvTarget.Items Is Nothing OrElse Me.lvTarget.Items.Count = 0 Then
+            Me.btnClearTarget.Enabled = False
+            Me.btnDeleteTarget.Enabled = False
+            Me.btnMoveUpTarget.Enabled = False
+            Me.btnMoveDownTarget.Enabled = False
+            Me.lblTarget.Text = "Target"
+        Else : Me.lblTarget.Text = "Target [" & Me.lvTarget.Items.Count & " Item]"
+        End If
+
+        'adjut end date min
+        AdjutEndDateMin()
+
+        'set changed
+        change = True
+    End Sub
+
+    Private Sub btnClearTarget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearTarget.Click
+        Me.lvTarget.Items.Clear()
+        Me.btnClearTarget.Enabled = False
+        Me.btnDeleteTarget.Enabled = False
+        Me.btnMoveUpTarget.Enabled = False
+        Me.btnMoveDownTarget.Enabled = False
+        Me.lblTarget.Text = "Target"
+
+        'adjut end date min
+        AdjutEndDateMin()
+
+        'set changed
+        change = True
+    End Sub
+
+    'ads move up
+    Private Sub btnMoveUpAds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveUpAds.Click
+        ' Each selected row moves one place up: a clone is inserted just above it and then the
+        ' original is removed. Rows are visited top to bottom. The Name key is saved first and set
+        ' on the clone so the row keeps its key. The clone is selected so the selection follows
+        ' the moved rows.
+        Me.lvAds.BeginUpdate()
+        For Each i As ListViewItem In Me.lvAds.SelectedItems
+            Dim index As Integer = i.Index
+            Dim key As String = i.Name
+            Me.lvAds.Items.Insert(index - 1, CType(i.Clone(), ListViewItem))
+            i.Remove()
+            Me.lvAds.Items(index - 1).Name = key
+            Me.lvAds.Items(index - 1).Selected = True 'set focus
+        Next
+        Me.lvAds.EndUpdate()
+        'set changed
+        change = True
+    End Sub
+
+    'ads move down
+    Private Sub btnMoveDownAds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveDownAds.Click
+        Me.lvAds.BeginUpdate()
+        ' Rows are moved starting from the bottom selection. The clone goes in at index + 2, past
+        ' the row below, because the original still occupies index; removing the original then
+        ' leaves the clone at index + 1. For example, a row at 2 is cloned into 4 and ends at 3.
+        ' Each clone lies after its original, so SelectedItems(y) still refers to the original
+        ' when it is removed.
+        For y As Integer = (Me.lvAds.SelectedItems.Count - 1) To 0 Step -1
+            Dim index As Integer = Me.lvAds.SelectedItems(y).Index
+            Dim key As String = Me.lvAds.SelectedItems(y).Name
+            Me.lvAds.Items.Insert(index + 2, CType(Me.lvAds.SelectedItems(y).Clone(), ListViewItem))
+            Me.lvAds.Items(index + 2).Name = key
+            Me.lvAds.Items(index + 2).Selected = True 'set focus
+            Me.lvAds.SelectedItems(y).Remove()
+        Next
+        Me.lvAds.EndUpdate()
+        'set changed
+        change = True
+    End Sub
+
+    'target move up
+    Private Sub btnMoveUpTarget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveUpTarget.Click
+        ' Same move-up steps as btnMoveUpAds_Click, applied to lvTarget.
+        Me.lvTarget.BeginUpdate()
+        For Each i As ListViewItem In Me.lvTarget.SelectedItems
+            Dim index As Integer = i.Index
+            Dim key As String = i.Name
+            Me.lvTarget.Items.Insert(index - 1, CType(i.Clone(), ListViewItem))
+            i.Remove()
+            Me.lvTarget.Items(index - 1).Name = key
+            Me.lvTarget.Items(index - 1).Selected = True 'set focus
+        Next
+        Me.lvTarget.EndUpdate()
+        'set changed
+        change = True
+    End Sub
+
+    'target move down
+    Private Sub btnMoveDownTarget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveDownTarget.Click
+        ' Same as the ads move-down: bottom selection first, clone at index + 2, then the original
+        ' is removed so the clone settles at index + 1.
+        Me.lvTarget.BeginUpdate()
+        For y As Integer = (Me.lvTarget.SelectedItems.Count - 1) To 0 Step -1
+            Dim index As Integer = Me.lvTarget.SelectedItems(y).Index
+            Dim key As String = Me.lvTarget.SelectedItems(y).Name
+            Me.lvTarget.Items.Insert(index + 2, CType(Me.lvTarget.SelectedItems(y).Clone(), ListViewItem))
+            Me.lvTarget.Items(index + 2).Name = key
+            Me.lvTarget.Items(index + 2).Selected = True 'set focus
+            Me.lvTarget.SelectedItems(y).Remove()
+        Next
+        Me.lvTarget.EndUpdate()
+        'set changed
+        change = True
+    End Sub
+
+    Private Sub txtTitle_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTitle.TextChanged
+        'set changed
+        change = True
+    End Sub
+
+    ''' <summary>
+    ''' A longer restart interval can raise minAct in AdjutEndDateMin and so move the end-date
+    ''' floor. Values written by AdjutEndDateMin itself also pass through here; the nested call
+    ''' returns at once, and only the change flag is set.
+    ''' </summary>
+    Private Sub numRestartEvery_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numRestartEvery.ValueChanged
+        'set changed
+        change = True
+        'adjut end date min
+        AdjutEndDateMin()
+    End Sub
+
+    Private Sub cboRestartEveryType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRestartEveryType.SelectedIndexChanged
+        'set changed
+        change = True
+        '----------------------
+        Select Case cboRestartEveryType.SelectedIndex
+            ' These ranges match the bands used in AdjutEndDateMin. Changing Minimum or Maximum
+            ' makes the NumericUpDown pull an out-of-range Value into the new range, which raises
+            ' numRestartEvery_ValueChanged.
+            Case 0
+                Me.numRestartEvery.Minimum = 10
+                Me.numRestartEvery.Maximum = 180 '10 - 180
+            Case 1
+                Me.numRestartEvery.Minimum = 1
+                Me.numRestartEvery.Maximum = 36 '1 - 36
+            Case 2
+                Me.numRestartEvery.Minimum = 1
+                Me.numRestartEvery.Maximum = 365 '1 - 365
+        End Select
+        'adjut end date min
+        AdjutEndDateMin()
+    End Sub
+
+    Private Sub numRenewPost_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numRenewPost.ValueChanged
+        'set changed
+        change = True
+    End Sub
+
+    Private Sub cboRenewPostType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRenewPostType.SelectedIndexChanged
+        'set changed
+        change = True
+        '----------------------
+        Select Case cboRenewPostType.SelectedIndex
+            ' Renew-post uses the same unit ranges but does not feed the end-date floor, so no
+            ' recalculation follows.
+            Case 0
+                Me.numRenewPost.Minimum = 10
+                Me.numRenewPost.Maximum = 180 '10 - 180
+            Case 1
+                Me.numRenewPost.Minimum = 1
+                Me.numRenewPost.Maximum = 36 '1 - 36
+            Case 2
+                Me.numRenewPost.Minimum = 1
+                Me.numRenewPost.Maximum = 365 '1 - 365
+        End Select
+    End Sub
+
+    Private Sub numPostDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numPostDelay.ValueChanged
+        'set changed
+        change = True
+        'adjust enddate
+        AdjutEndDateMin()
+
+        ' The assignment below raises numBumpDelay_ValueChanged, which recomputes the floor with
+        ' the copied value; the call above ran with the old bump delay.
+        If AdvanceSchedule = False Then
+            'if on simple mode : post delay change follow bump delay (if not post only)
+            If Me.cboAction.SelectedIndex <> 1 Then
+                Me.numBumpDelay.Value = Me.numPostDelay.Value
+            End If
+        End If
+    End Sub
+
+    Private Sub numBumpDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numBumpDelay.ValueChanged
+        'set changed
+        change = True
+        'adjust enddate
+        AdjutEndDateMin()
+    End Sub
+
+    Private Sub cboBumpStyle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBumpStyle.SelectedIndexChanged
+        'set changed
+        change = True
+    End Sub
+
+    Private Sub chkOneTimeOnly_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOneTimeOnly.CheckedChanged
+        ' Advance mode shows the activity panels. One-time-only hides the end date, restart
+        ' interval and sleep panels.
+        If AdvanceSchedule = True Then  'advance mode
+            If chkOneTimeOnly.Checked = True Then
+                Me.pnlEndDate.Visible = False
+                Me.pnlCanSleep.Visible = False
+                Me.pnlSleep.Visible = False
+
+                Me.pnlRestartEvery.Visible = False
+            Else
+                Me.pnlEndDate.Visible = True
+                Me.pnlCanSleep.Visible = True
+                ' When one-time-only is switched off, the sleep list reappears only if chkSleep is
+                ' still checked.
+                If Me.chkSleep.Checked = True Then
+                    Me.pnlSleep.Visible = True
+                Else : Me.pnlSleep.Visible = False
+                End If
+
+                Me.pnlRestartEvery.Visible = True
+            End If
+
+            Me.pnlRenewPost.Visible = True
+            Me.pnlActivity.Visible = True
+            ' Repeats cboAction_SelectedIndexChanged's panel rules, because that handler changed
+            ' nothing while pnlActivity was hidden.
+            Select Case Me.cboAction.SelectedIndex
+                Case 0 'post & bump
+                    Me.pnlPostDelay.Visible = True
+                    Me.pnlBumpDelay.Visible = True
+                    Me.pnlBumpStyle.Visible = True
+                Case 1 'only post
+                    Me.pnlPostDelay.Visible = True
+                    Me.pnlBumpDelay.Visible = False
+                    Me.pnlBumpStyle.Visible = False
+                Case 2 'only bump
+                    Me.pnlPostDelay.Visible = False
+                    Me.pnlBumpDelay.Visible = True
+                    Me.pnlBumpStyle.Visible = True
+            End Select
+        Else
+            ' Simple mode shows only the end date and restart interval, and hides both when
+            ' one-time-only is checked. Sleep, renew-post, activity and bump panels stay hidden.
+            ' numPostDelay_ValueChanged then keeps the bump delay equal to the post delay.
+            If chkOneTimeOnly.Checked = True Then
+                Me.pnlEndDate.Visible = False
+
+                Me.pnlRestartEvery.Visible = False
+            Else
+                Me.pnlEndDate.Visible = True
+
+                Me.pnlRestartEvery.Visible = True
+            End If
+
+            Me.pnlCanSleep.Visible = False
+            Me.pnlSleep.Visible = False
+            Me.pnlRenewPost.Visible = False
+            Me.pnlActivity.Visible = False
+            Me.pnlBumpDelay.Visible = False
+            Me.pnlBumpStyle.Visible = False
+        End If
+
+        'set changed
+        change = True
+
+        'adjut end date min
+        AdjutEndDateMin()
+    End Sub
+
+End Class
