@@ -67,7 +67,7 @@ Public Module generalFunc
     ''' flag is kept for the callers and changes nothing.
     ''' </summary>
     Public Sub BGFunc(Of TArg, TResult)(func As Func(Of TArg, TResult), Optional callback As Action(Of TResult) = Nothing, Optional arg As TArg = Nothing, Optional flag As Object = Nothing)
-        Dim ui As SynchronizationContext = SynchronizationContext.Current
+        Dim ui As SynchronizationContext = TryCast(SynchronizationContext.Current, WindowsFormsSynchronizationContext)
         Dim t As New Thread(Sub()
                                 Dim result As TResult = Nothing
                                 Try
@@ -90,8 +90,8 @@ Public Module generalFunc
     End Sub
 
     ''' <summary>
-    ''' Runs action through the UI context caught when the work began; without one, through the first
-    ''' open form; without a form, at once.
+    ''' Runs action through the WinForms context caught when the work began; without one, through the
+    ''' first open form; without a form, at once.
     ''' </summary>
     Private Sub OnUIThread(ui As SynchronizationContext, action As Action)
         If ui IsNot Nothing Then
@@ -247,10 +247,13 @@ Public Module generalFunc
 
 #Region "Application"
     ''' <summary>
-    ''' The program's product name, and with flag its version after it.
+    ''' The program's product name (its assembly's name where it has none), and with flag its
+    ''' version after it.
     ''' </summary>
     Public Function ApplicationName(Optional flag As Boolean = False) As String
-        Dim name As String = Application.ProductName
+        Dim asm = If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetExecutingAssembly())
+        Dim product = CType(Attribute.GetCustomAttribute(asm, GetType(Reflection.AssemblyProductAttribute)), Reflection.AssemblyProductAttribute)
+        Dim name As String = If(product IsNot Nothing AndAlso product.Product <> "", product.Product, asm.GetName().Name)
         If flag Then name &= " " & ApplicationVersion()
         Return name
     End Function
