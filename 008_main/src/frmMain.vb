@@ -537,7 +537,7 @@ Public Class frmMain
         Me.BringToFront()
     End Sub
 
-    Friend Sub ResetForm()
+    Friend Sub CloseAllForms()
         Launch(frmLoading, Nothing, True, False)
         CloseForm(frmReport)
         CloseForm(frmHistory)

@@ -232,6 +232,17 @@ Public Class frmSchedule
         Return item
     End Function
 
+    ''' <summary>
+    ''' Fills the rows through ListViewAddItems with CreateScheduleItem, LoadScheduleItemsProgress and
+    ''' LoadScheduleItemsDone. No schedule at all comes as Nothing and is taken as an empty list.
+    ''' </summary>
+    Private Sub LoadScheduleItems(ByVal items As List(Of db.db_schedule.item), ByVal beginUpdate As Boolean)
+        If items Is Nothing Then items = New List(Of db.db_schedule.item)
+        generalFunc.ListViewAddItems(lv, items, AddressOf CreateScheduleItem,
+            Sub(index As Integer) LoadScheduleItemsProgress(items, index),
+            Sub() LoadScheduleItemsDone(items, beginUpdate))
+    End Sub
+
     Private Sub LoadScheduleItemsDone(ByVal items As List(Of db.db_schedule.item), ByVal beginUpdate As Boolean)
         ' Rows are matched to items by position, so when the new list is shorter the surplus rows
         ' are removed from the end. Example: 10 rows and 7 items removes rows 9, 8 and 7.
@@ -940,6 +951,90 @@ Public Class frmSchedule
             End Sub,
             resultA,
             False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Moves each selected schedule to start on the day chosen, at its own time of day. The expiry,
+    ''' and a sleep base of its own, move by the same days, so the run keeps its length; the next
+    ''' trigger becomes the new start and the job follows the same rule as the active toggle.
+    ''' </summary>
+    Private Sub btnChangeDate_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim first As db.db_schedule.item = (New db.db_schedule.collection(CURRENT_USER.email)).GetFile(lv.SelectedItems(0).Name, False)
+        Dim newDate As Date = If(first IsNot Nothing, first.start, Now)
+        Dim dateResult As Windows.Forms.DialogResult
+        dlg.dialog.InputBox(
+            Of Date)(
+                If(lv.SelectedItems.Count = 1,
+                    String.Format("Set <b>start date</b> for <b>{0}</b>.", lv.SelectedItems(0).SubItems(1).Text),
+                    String.Format("Set <b>start date</b> for <b>{0} selected schedule</b>.", lv.SelectedItems.Count)),
+                newDate,
+                "Change Start Date",
+                False,
+                1,
+                Nothing,
+                Nothing,
+                Nothing,
+                Nothing,
+                dlg.dialog.InputBoxType.Calendar,
+                Nothing,
+                Nothing,
+                dateResult,
+                Nothing,
+                Nothing,
+                ctrl.btn.ButtonStyle.Primary,
+                ctrl.btn.ButtonStyle.Default)
+
+        If dateResult = Windows.Forms.DialogResult.OK Then
+            DisableWatch()
+            Dim resultA As List(Of String) =
+                lv.SelectedItems.Cast(Of ListViewItem) _
+                .Select(Function(i) i.Name).ToList
+            generalFunc.BGFunc(
+                Function(ByVal arg As Object) As Boolean
+                    Dim maincollection As New db.db_schedule.collection(CURRENT_USER.email)
+                    For Each a As String In resultA
+                        Dim file As db.db_schedule.item = maincollection.GetFile(a, False)
+                        If file IsNot Nothing Then
+                            Dim days As Integer = (newDate.Date - file.start.Date).Days
+                            file.start = file.start.AddDays(days)
+                            file.expired = file.expired.AddDays(days)
+                            If Not file.basesleep_startdate Then
+                                file.basesleep_start = file.basesleep_start.AddDays(days)
+                                file.basesleep_end = file.basesleep_end.AddDays(days)
+                            End If
+                            file.nexttrigger = file.start
+                            file = maincollection.SaveFile(file, False, False)
+                            If file IsNot Nothing Then
+                                If file.active Then
+                                    ScheduleManager.ScheduleManagerFunc.Create(
+                                        file.nexttrigger.Value,
+                                        CURRENT_USER.email,
+                                        file.key,
+                                        file.session)
+                                Else
+                                    ScheduleManager.ScheduleManagerFunc.Delete(
+                                        CURRENT_USER.email,
+                                        file.key,
+                                        Nothing)
+                                End If
+                            End If
+                        End If
+                    Next
+                    Return True
+                End Function,
+                Sub(ByVal result As Boolean)
+                    generalFunc.WriteLog("frmSchedule.btnChangeDate_Click",
+                        New generalFunc.WriteLogArg() {
+                            New generalFunc.WriteLogArg("Action", "Change start date"),
+                            New generalFunc.WriteLogArg("Start Date", generalFunc.DateFormat(newDate, generalFunc.DateFormatType.ShortDate, "Never")),
+                            New generalFunc.WriteLogArg("Schedule Count", resultA.Count),
+                            New generalFunc.WriteLogArg("Schedule", generalFunc.GetListViewItemName(lv, 1, generalFunc.GetListViewItemNameType.SelectedItems))},
+                        EventLogEntryType.SuccessAudit)
+                    LoadSchedule()
+                End Sub,
+                Nothing,
+                False)
         End If
     End Sub
 

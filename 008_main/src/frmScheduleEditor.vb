@@ -88,4 +88,21 @@ Partial Public Class frmScheduleEditor
     ''' declarations, can read or change it; the False initializer matches the Boolean default.
     ''' </summary>
     Private DateMinAdjustment As Boolean = False
+
+    Private Function thisScheduleTitle() As String
+        Return If(Not txtTitle.Text = "", "<b>" & txtTitle.Text & "</b>", "this schedule")
+    End Function
+
+    ''' <summary>
+    ''' Returns an index into ilTarget for a target type number (db_target.item_type): 0 user, 1 page
+    ''' flag, 2 group, 3 error. A group with problem True gets 3.
+    ''' </summary>
+    Private Function TargetImageKey(ByVal type As Integer, ByVal problem As Boolean) As Integer
+        Select Case type
+            Case db.db_target.item_type.me : Return 0
+            Case db.db_target.item_type.page : Return 1
+            Case db.db_target.item_type.group : Return If(problem, 3, 2)
+            Case Else : Return -1
+        End Select
+    End Function
 End Class
