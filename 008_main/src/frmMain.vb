@@ -82,13 +82,17 @@ Public Class frmMain
                 MDIClient = getMDIClient()
                 If MDIClient IsNot Nothing Then
                     MDIClient.BackColor = Color.WhiteSmoke
+                    ' user32 is not there under Mono (README): the login below must still run.
+                    Try
                     style = GetWindowLong(MDIClient.Handle, GWL_STYLE)
                     exstyle = GetWindowLong(MDIClient.Handle, GWL_EXSTYLE)
                     SetWindowLong(MDIClient.Handle, GWL_STYLE, New IntPtr(style And Not WS_BORDER))
                     SetWindowLong(MDIClient.Handle, GWL_EXSTYLE, New IntPtr(exstyle And Not WS_EX_CLIENTEDGE))
+                    Catch ex As EntryPointNotFoundException
+                    End Try
                 End If
                 general.GetUserInfo(lastuser, Sub(userinfo As loginFunc.user)
-                                                  If userinfo.expired > Now Then
+                                                  If userinfo IsNot Nothing AndAlso userinfo.expired > Now Then
                                                       general.CURRENT_USER = userinfo
                                                       btnTitleButtonUser.Text = general.CURRENT_USER.name
                                                       btnTitleButtonUser.Image = My.Resources.user_16

@@ -50,7 +50,7 @@ Module general
                     Return New With {.email = arg.email, .newexpdate = New service_guest.guestSoapClient().GetExpiredDateV3(arg.email, arg.version, arg.productkey), .oldexpdate = arg.expdate}
                 End Function,
                 Sub(result)
-                    callback.Invoke(result.newexpdate)
+                    callback.Invoke(result?.newexpdate)
                 End Sub, New With {.email = user, .version = gen.general.generalFunc.ApplicationVersion(), .expdate = ClientExpDate, .productkey = gen.setting.settingFunc.ProductKey},
                 Nothing)
     End Sub

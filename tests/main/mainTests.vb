@@ -1,0 +1,132 @@
+Imports System.IO
+Imports System.Reflection
+Imports main
+Imports Xunit
+
+''' <summary>
+''' The program as it starts and as its main window opens its pages, with the guest service stand-in
+''' on the address main.exe.config gives.
+''' </summary>
+Public Class mainTests
+    Implements IDisposable
+
+    Private ReadOnly datadir As String = Path.Combine(Path.GetTempPath(), "guest-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
+    Private ReadOnly errors As New List(Of Exception)
+
+    Public Sub New()
+        server.Start()
+        AddHandler Application.ThreadException, AddressOf OnError
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, AddressOf OnError
+        server.Stop()
+        general.CURRENT_USER = Nothing
+    End Sub
+
+    Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        errors.Add(e.Exception)
+    End Sub
+
+    ''' <summary>
+    ''' Pumps the window messages until done holds, at most 30 seconds.
+    ''' </summary>
+    Private Sub WaitFor(done As Func(Of Boolean))
+        Dim deadline = Now.AddSeconds(30)
+        While Not done() AndAlso Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(done())
+    End Sub
+
+    Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+
+    ''' <summary>
+    ''' Waits for a dialog the program's own thread shows, types text into it and clicks button, on
+    ''' that thread. Returns the message the dialog showed.
+    ''' </summary>
+    Private Shared Function Answer(name As String, button As String, Optional text As String = Nothing) As String
+        Dim msg As String = Nothing
+        Dim done As Boolean = False
+        Dim deadline = Now.AddSeconds(30)
+        While Not done AndAlso Now < deadline
+            Threading.Thread.Sleep(100)
+            Dim f As Form = Nothing
+            Try
+                f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Name = name AndAlso o.Visible)
+            Catch ex As InvalidOperationException
+            End Try
+            If f IsNot Nothing Then f.Invoke(New MethodInvoker(
+                Sub()
+                    Dim b = Controls(f).OfType(Of ctrl.btn).FirstOrDefault(Function(x) x.Visible AndAlso x.Text = button)
+                    If b Is Nothing Then Return
+                    If text IsNot Nothing Then Controls(f).OfType(Of TextBox).First().Text = text
+                    msg = CStr(f.GetType().GetField("msg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                    done = True
+                    b.PerformClick()
+                End Sub))
+        End While
+        Assert.True(done)
+        Return msg
+    End Function
+
+    Private Function OpenMain(email As String) As frmMain
+        general.CURRENT_USER = New fb.login.loginFunc.user("1001", "Ann", email, Now.AddDays(30), Nothing, "secret")
+        general.SaveUserInfo(general.CURRENT_USER)
+        For Each d In {"report", "schedule", "posthistory"}
+            gen.IO.ioFunc.CreateDirectory(gen.general.generalFunc.UserAppDataDir() & "\data\" & email & "\" & d)
+        Next
+        Dim f As New frmMain()
+        f.Show()
+        WaitFor(Function() f.frmReport IsNot Nothing AndAlso f.frmReport.Tag Is Nothing)
+        Return f
+    End Function
+
+    <Fact>
+    Sub StartRefusesAnInvalidProductKey()
+        gen.setting.settingFunc.ProductKey = Nothing
+        general.MAINFORM = Nothing
+        dlg.dialog.MAINFORM = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          Try
+                                              Call New main.My.MyApplication().Run(New String() {})
+                                          Catch ex As Exception
+                                          End Try
+                                      End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+
+        Assert.Equal("Product Key", Answer("frmInputBox", "OK", "AAAA-BBBB-CCCC"))
+        Assert.Equal("Invalid product key.", Answer("frmMsgBox", "OK"))
+        ' It asks again. With the service gone, the start ends on the failed call before any main window.
+        server.Stop()
+        Answer("frmInputBox", "OK", "AAAA-BBBB-CCCC")
+        Assert.True(t.Join(30000))
+        Assert.Null(gen.setting.settingFunc.ProductKey)
+        Assert.Null(general.MAINFORM)
+    End Sub
+
+    <Fact>
+    Sub MainWindowOpensEachLeftMenuPage()
+        Using f = OpenMain("ann@example.com")
+            For Each page In {New With {.button = f.btnHistory, .form = New Func(Of Form)(Function() f.frmHistory)},
+                              New With {.button = f.btnSchedule, .form = New Func(Of Form)(Function() f.frmSchedule)},
+                              New With {.button = f.btnAds, .form = New Func(Of Form)(Function() f.frmAds)},
+                              New With {.button = f.btnTarget, .form = New Func(Of Form)(Function() f.frmTarget)},
+                              New With {.button = f.btnSetting, .form = New Func(Of Form)(Function() f.frmSetting)},
+                              New With {.button = f.btnReport, .form = New Func(Of Form)(Function() f.frmReport)}}
+                page.button.PerformClick()
+                WaitFor(Function() page.form.Invoke() IsNot Nothing AndAlso page.form.Invoke().Tag Is Nothing AndAlso Not f.frmLoading.Visible)
+                Assert.Same(page.form.Invoke(), f.ActiveMdiChild)
+            Next
+            ' Errors in the program's own code; under Mono the user32 calls of LoadBaseUI fail (README),
+            ' and Mono's layout throws at times on its own.
+            Assert.Empty(errors.Where(Function(e) Not TypeOf e Is EntryPointNotFoundException AndAlso
+                                          {"main.", "gen.", "db.", "ctrl.", "dlg.", "fb."}.Any(Function(n) e.StackTrace.Contains("at " & n))))
+        End Using
+    End Sub
+End Class
