@@ -35,6 +35,14 @@ Public Class db_posthistory
         Public totalbump As Integer
         Public lastcommenturl As String
         ''' <summary>
+        ''' The account the post belongs to: the user id its collection saved it under.
+        ''' </summary>
+        Public ReadOnly Property email As String
+            Get
+                Return userid
+            End Get
+        End Property
+        ''' <summary>
         ''' Leaves every field at its default. Only the full constructor stamps the date.
         ''' </summary>
         Public Sub New()
@@ -60,5 +68,15 @@ Public Class db_posthistory
         Public Sub New(userid As String)
             MyBase.New(userid, "posthistory", "xml")
         End Sub
+    End Class
+    Public Class action
+        ''' <summary>
+        ''' Stops monitoring a post: its history record in the account's collection is soft
+        ''' deleted. Returns False when there is no such record.
+        ''' </summary>
+        Public Shared Function unmonitorAction(id As String, email As String, Optional sendnoti As Boolean = True) As Boolean
+            Dim col As New collection(email)
+            Return col.DeleteFile(id)
+        End Function
     End Class
 End Class

@@ -3,6 +3,9 @@ Public Class db_target
         ownwall = 0
         page = 1
         group = 2
+        'other names of ownwall
+        [me] = 0
+        Own = 0
     End Enum
     Public Class item
         Inherits baseitem

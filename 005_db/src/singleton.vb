@@ -1,0 +1,6 @@
+''' <summary>
+''' Imported by the user form; it holds no member yet.
+''' </summary>
+Public NotInheritable Class singleton
+
+End Class
