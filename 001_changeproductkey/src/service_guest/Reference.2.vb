@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 
-Namespace service_guest
+Namespace Global.main.service_guest
     
     ''' <summary>
     ''' Price entry for one payment option, exchanged as the PaymentMethodPrice data contract. The
@@ -357,7 +357,7 @@ Namespace service_guest
     Public Class NoticeRequest
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="Notice", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.NoticeRequestBody
+        Public Body As main.service_guest.NoticeRequestBody
         
         ''' <summary>
         ''' Body stays Nothing after this constructor and must be assigned before the message is
@@ -367,7 +367,7 @@ Namespace service_guest
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.NoticeRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.NoticeRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -384,13 +384,13 @@ Namespace service_guest
         ''' as the request.
         ''' </summary>
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="NoticeResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.NoticeResponseBody
+        Public Body As main.service_guest.NoticeResponseBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.NoticeResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.NoticeResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -407,13 +407,13 @@ Namespace service_guest
     Public Class GetExpiredDateRequest
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetExpiredDate", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetExpiredDateRequestBody
+        Public Body As main.service_guest.GetExpiredDateRequestBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetExpiredDateRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.GetExpiredDateRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -426,13 +426,13 @@ Namespace service_guest
     Public Class GetExpiredDateResponse
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetExpiredDateResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetExpiredDateResponseBody
+        Public Body As main.service_guest.GetExpiredDateResponseBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetExpiredDateResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.GetExpiredDateResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -475,13 +475,13 @@ Namespace service_guest
     Public Class IsFixProductKeyRequest
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="IsFixProductKey", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.IsFixProductKeyRequestBody
+        Public Body As main.service_guest.IsFixProductKeyRequestBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.IsFixProductKeyRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.IsFixProductKeyRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -494,13 +494,13 @@ Namespace service_guest
     Public Class IsFixProductKeyResponse
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="IsFixProductKeyResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.IsFixProductKeyResponseBody
+        Public Body As main.service_guest.IsFixProductKeyResponseBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.IsFixProductKeyResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.IsFixProductKeyResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -545,13 +545,13 @@ Namespace service_guest
     Public Class GetExpiredDateV2Request
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetExpiredDateV2", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetExpiredDateV2RequestBody
+        Public Body As main.service_guest.GetExpiredDateV2RequestBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetExpiredDateV2RequestBody)
+        Public Sub New(ByVal Body As main.service_guest.GetExpiredDateV2RequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -564,13 +564,13 @@ Namespace service_guest
     Public Class GetExpiredDateV2Response
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetExpiredDateV2Response", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetExpiredDateV2ResponseBody
+        Public Body As main.service_guest.GetExpiredDateV2ResponseBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetExpiredDateV2ResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.GetExpiredDateV2ResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -608,13 +608,13 @@ Namespace service_guest
     Public Class GetExpiredDateV3Request
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetExpiredDateV3", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetExpiredDateV3RequestBody
+        Public Body As main.service_guest.GetExpiredDateV3RequestBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetExpiredDateV3RequestBody)
+        Public Sub New(ByVal Body As main.service_guest.GetExpiredDateV3RequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -627,13 +627,13 @@ Namespace service_guest
     Public Class GetExpiredDateV3Response
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetExpiredDateV3Response", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetExpiredDateV3ResponseBody
+        Public Body As main.service_guest.GetExpiredDateV3ResponseBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetExpiredDateV3ResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.GetExpiredDateV3ResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -672,13 +672,13 @@ Namespace service_guest
     Public Class RegisterUserRequest
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="RegisterUser", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.RegisterUserRequestBody
+        Public Body As main.service_guest.RegisterUserRequestBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.RegisterUserRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.RegisterUserRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -691,13 +691,13 @@ Namespace service_guest
     Public Class RegisterUserResponse
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="RegisterUserResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.RegisterUserResponseBody
+        Public Body As main.service_guest.RegisterUserResponseBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.RegisterUserResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.RegisterUserResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -714,13 +714,13 @@ Namespace service_guest
     Public Class RegisterUserV2Request
         
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="RegisterUserV2", [Namespace]:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.RegisterUserV2RequestBody
+        Public Body As main.service_guest.RegisterUserV2RequestBody
         
         Public Sub New()
             MyBase.New
         End Sub
         
-        Public Sub New(ByVal Body As changeproductkey.service_guest.RegisterUserV2RequestBody)
+        Public Sub New(ByVal Body As main.service_guest.RegisterUserV2RequestBody)
             MyBase.New
             Me.Body = Body
         End Sub

@@ -1,4 +1,4 @@
-Namespace service_guest
+Namespace Global.main.service_guest
 
     ''' <summary>
     ''' Reply envelope for RegisterUserV2. IsWrapped is False, so WCF adds no wrapper element of its
@@ -17,13 +17,13 @@ Namespace service_guest
         ''' reply is not bound to this member.
         ''' </summary>
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="RegisterUserV2Response", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.RegisterUserV2ResponseBody
+        Public Body As main.service_guest.RegisterUserV2ResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.RegisterUserV2ResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.RegisterUserV2ResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -40,13 +40,13 @@ Namespace service_guest
     Public Class ValidateProductKeyRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="ValidateProductKey", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.ValidateProductKeyRequestBody
+        Public Body As main.service_guest.ValidateProductKeyRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.ValidateProductKeyRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.ValidateProductKeyRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -89,13 +89,13 @@ Namespace service_guest
     Public Class ValidateProductKeyResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="ValidateProductKeyResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.ValidateProductKeyResponseBody
+        Public Body As main.service_guest.ValidateProductKeyResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.ValidateProductKeyResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.ValidateProductKeyResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -111,13 +111,13 @@ Namespace service_guest
     Public Class ProductKeyInfoRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="ProductKeyInfo", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.ProductKeyInfoRequestBody
+        Public Body As main.service_guest.ProductKeyInfoRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.ProductKeyInfoRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.ProductKeyInfoRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -159,13 +159,13 @@ Namespace service_guest
         ''' carry it.
         ''' </summary>
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
-        Public ProductKeyInfoResult As changeproductkey.service_guest.ProductKeyInfoData
+        Public ProductKeyInfoResult As main.service_guest.ProductKeyInfoData
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal ProductKeyInfoResult As changeproductkey.service_guest.ProductKeyInfoData)
+        Public Sub New(ByVal ProductKeyInfoResult As main.service_guest.ProductKeyInfoData)
             MyBase.New
             Me.ProductKeyInfoResult = ProductKeyInfoResult
         End Sub
@@ -181,13 +181,13 @@ Namespace service_guest
     Public Class SendBugRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SendBug", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SendBugRequestBody
+        Public Body As main.service_guest.SendBugRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SendBugRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.SendBugRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -285,13 +285,13 @@ Namespace service_guest
     Public Class SendBugResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SendBugResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SendBugResponseBody
+        Public Body As main.service_guest.SendBugResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SendBugResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.SendBugResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -307,13 +307,13 @@ Namespace service_guest
     Public Class SendSuggestRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SendSuggest", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SendSuggestRequestBody
+        Public Body As main.service_guest.SendSuggestRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SendSuggestRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.SendSuggestRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -383,13 +383,13 @@ Namespace service_guest
     Public Class SendSuggestResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SendSuggestResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SendSuggestResponseBody
+        Public Body As main.service_guest.SendSuggestResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SendSuggestResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.SendSuggestResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -441,13 +441,13 @@ Namespace service_guest
         ''' Nothing when the reply carries no result element.
         ''' </summary>
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
-        Public GetProblemTargetResult As changeproductkey.service_guest.ArrayOfString
+        Public GetProblemTargetResult As main.service_guest.ArrayOfString
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal GetProblemTargetResult As changeproductkey.service_guest.ArrayOfString)
+        Public Sub New(ByVal GetProblemTargetResult As main.service_guest.ArrayOfString)
             MyBase.New
             Me.GetProblemTargetResult = GetProblemTargetResult
         End Sub
@@ -463,13 +463,13 @@ Namespace service_guest
     Public Class SetProblemTargetRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SetProblemTarget", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SetProblemTargetRequestBody
+        Public Body As main.service_guest.SetProblemTargetRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SetProblemTargetRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.SetProblemTargetRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -482,13 +482,13 @@ Namespace service_guest
     Public Class SetProblemTargetResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SetProblemTargetResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SetProblemTargetResponseBody
+        Public Body As main.service_guest.SetProblemTargetResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SetProblemTargetResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.SetProblemTargetResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -530,13 +530,13 @@ Namespace service_guest
     Public Class RemoveProblemTargetRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="RemoveProblemTarget", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.RemoveProblemTargetRequestBody
+        Public Body As main.service_guest.RemoveProblemTargetRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.RemoveProblemTargetRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.RemoveProblemTargetRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -571,13 +571,13 @@ Namespace service_guest
     Public Class RemoveProblemTargetResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="RemoveProblemTargetResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.RemoveProblemTargetResponseBody
+        Public Body As main.service_guest.RemoveProblemTargetResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.RemoveProblemTargetResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.RemoveProblemTargetResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -593,13 +593,13 @@ Namespace service_guest
     Public Class GetMemberCountRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetMemberCount", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetMemberCountRequestBody
+        Public Body As main.service_guest.GetMemberCountRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetMemberCountRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.GetMemberCountRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -616,13 +616,13 @@ Namespace service_guest
         ''' from the message.
         ''' </summary>
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
-        Public targetkey As changeproductkey.service_guest.ArrayOfString
+        Public targetkey As main.service_guest.ArrayOfString
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal targetkey As changeproductkey.service_guest.ArrayOfString)
+        Public Sub New(ByVal targetkey As main.service_guest.ArrayOfString)
             MyBase.New
             Me.targetkey = targetkey
         End Sub
@@ -635,13 +635,13 @@ Namespace service_guest
     Public Class GetMemberCountResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetMemberCountResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.GetMemberCountResponseBody
+        Public Body As main.service_guest.GetMemberCountResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.GetMemberCountResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.GetMemberCountResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -654,13 +654,13 @@ Namespace service_guest
     Public Class SetMemberCountRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SetMemberCount", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SetMemberCountRequestBody
+        Public Body As main.service_guest.SetMemberCountRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SetMemberCountRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.SetMemberCountRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -709,13 +709,13 @@ Namespace service_guest
     Public Class SetMemberCountResponse
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="SetMemberCountResponse", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.SetMemberCountResponseBody
+        Public Body As main.service_guest.SetMemberCountResponseBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.SetMemberCountResponseBody)
+        Public Sub New(ByVal Body As main.service_guest.SetMemberCountResponseBody)
             MyBase.New
             Me.Body = Body
         End Sub
@@ -757,13 +757,13 @@ Namespace service_guest
     Public Class CurrencyExchangeRequest
 
         <System.ServiceModel.MessageBodyMemberAttribute(Name:="CurrencyExchange", Namespace:="http://tempuri.org/", Order:=0)>  _
-        Public Body As changeproductkey.service_guest.CurrencyExchangeRequestBody
+        Public Body As main.service_guest.CurrencyExchangeRequestBody
 
         Public Sub New()
             MyBase.New
         End Sub
 
-        Public Sub New(ByVal Body As changeproductkey.service_guest.CurrencyExchangeRequestBody)
+        Public Sub New(ByVal Body As main.service_guest.CurrencyExchangeRequestBody)
             MyBase.New
             Me.Body = Body
         End Sub

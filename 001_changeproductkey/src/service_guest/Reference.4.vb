@@ -1,6 +1,6 @@
 Imports System.Runtime.Serialization
 
-Namespace service_guest
+Namespace Global.main.service_guest
     
     ''' <summary>
     ''' ConfigurationName must match the contract attribute of the guest endpoint in the

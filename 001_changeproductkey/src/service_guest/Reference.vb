@@ -1,4 +1,4 @@
-Namespace service_guest
+Namespace Global.main.service_guest
     
     ''' <summary>
     ''' Data contract for one notice. Its Name and Namespace must match the service's schema for the
@@ -666,7 +666,7 @@ Namespace service_guest
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private paypalemailField As String
         
-        Private paypalserverField As Global.changeproductkey.service_guest.paypalserver
+        Private paypalserverField As Global.main.service_guest.paypalserver
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private paypaltokenField As String
@@ -770,7 +770,7 @@ Namespace service_guest
         ''' equal value raises no event.
         ''' </summary>
         <System.Runtime.Serialization.DataMemberAttribute(IsRequired:=true, Order:=6)>  _
-        Public Property paypalserver() As Global.changeproductkey.service_guest.paypalserver
+        Public Property paypalserver() As Global.main.service_guest.paypalserver
             Get
                 Return Me.paypalserverField
             End Get

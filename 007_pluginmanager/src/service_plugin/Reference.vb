@@ -285,6 +285,41 @@ Namespace service_plugin
         End Sub
     End Class
     
+    ''' <summary>
+    ''' Carries the plugin list query as three strings, version, search and page, serialized in that
+    ''' order by their Order values.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class GetListOfPluginRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public version As String
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=1)>  _
+        Public search As String
+        
+        ''' <summary>
+        ''' page is a String like the others. EmitDefaultValue False omits any of the three fields
+        ''' left Nothing, so an unset search sends no search element at all.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=2)>  _
+        Public page As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal version As String, ByVal search As String, ByVal page As String)
+            MyBase.New
+            Me.version = version
+            Me.search = search
+            Me.page = page
+        End Sub
+    End Class
+    
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
@@ -389,6 +424,29 @@ Namespace service_plugin
         Public Sub New(ByVal Body As pluginmanager.service_plugin.IsAgentResponseBody)
             MyBase.New
             Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class IsAgentResponseBody
+        
+        ''' <summary>
+        ''' Not required, so a missing element deserializes to False, the same value as a real
+        ''' negative answer.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute(Order:=0)>  _
+        Public IsAgentResult As Boolean
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal IsAgentResult As Boolean)
+            MyBase.New
+            Me.IsAgentResult = IsAgentResult
         End Sub
     End Class
     
