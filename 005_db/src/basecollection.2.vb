@@ -10,7 +10,6 @@ Partial Public MustInherit Class basecollection(Of _type As baseitem)
         If newkey OrElse class1.key Is Nothing OrElse class1.key = "" Then class1.key = class1.generate_id()
         class1.userid = userid
         Dim filename = dbpath & class1.key & "." & extention
-        If Not DirectoryExists(dbpath) Then CreateDirectory(dbpath)
         If Not Save(filename, class1.key, class1) Then Return Nothing
         Dim sessionname = FILE_MODIFY_DATE & classname & userid & class1.key
         Dim vardata = FILEDATA & classname & userid & class1.key
