@@ -1,5 +1,6 @@
+Namespace Global.ctrl
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class ColorButton
+Partial Class btn
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -79,3 +80,4 @@ Partial Class ColorButton
     Friend WithEvents TextLabel As System.Windows.Forms.Label
 
 End Class
+End Namespace

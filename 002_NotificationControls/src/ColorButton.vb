@@ -1,10 +1,11 @@
+Namespace Global.ctrl
 ''' <summary>
 ''' Double-clicking the control in the designer wires up the shadowed Click event declared below.
 ''' </summary>
 <System.ComponentModel.DefaultEvent("Click")> _
-Public Class ColorButton
+Public Class btn
     Dim _ColorStyle As ButtonStyle
-    Dim _Enabled As Boolean
+    Dim _Enabled As Boolean = True
     Dim _Text As String
     Dim _Image As Bitmap
     Dim _GrayscaleImage As Bitmap
@@ -50,7 +51,9 @@ Public Class ColorButton
     System.ComponentModel.Bindable(True)> _
  Public Overrides Property Text As String
         Get
-            Return _Text
+            ' Mono's window creation fails on a Nothing caption, and the designers set Text to
+            ' Nothing on image-only buttons.
+            Return If(_Text, "")
         End Get
         Set(ByVal value As String)
             ' _Text keeps the text without padding, so reassigning Me.Text to itself rebuilds the
@@ -218,6 +221,21 @@ Public Class ColorButton
         Gray
         WhiteSmoke
         Yellow
+        ' The forms name a style by the part the button plays; each such name is one of the
+        ' colours above.
+        Primary = Blue : ActionPrimary = Blue : Blue_Glass = Blue : ButtonStylePrimary = Blue : Confirm = Blue
+        Dark = Blue : Dark_Blue = Blue : OpacityInit = Blue : Option1 = Blue : Small_Gradient_Theme_Blue = Blue : Standard = Blue
+        Danger = Red : ActionDanger = Red : ButtonStyleDanger = Red : Close = Red : DangerButton = Red
+        Red_Glass = Red : Small_Gradient_Theme_Red = Red
+        [Default] = White : ActionDefault = White : btnBorderFilled = White : ButtonStyleSelected = White : CallCenter = White
+        Cancel = White : CloseButton = White : Gray_Glass = White : Metro = White : Normal = White : Option4 = White
+        Orange = White : Small_Gradient_Theme_Gray = White : Solid = White
+        Small_Gradient_Theme_Dark = Gray
+        Light = WhiteSmoke : ActionSecondary = WhiteSmoke : Blue_GlassBarTop = WhiteSmoke : btnBorder = WhiteSmoke
+        ButtonStyleDefault = WhiteSmoke : Custom = WhiteSmoke : Default_ = WhiteSmoke : FlatButton = WhiteSmoke
+        LightGray = WhiteSmoke : No = WhiteSmoke : None = WhiteSmoke : OpacityOut = WhiteSmoke : Option6 = WhiteSmoke
+        Transparent = WhiteSmoke : TransparentBlank = WhiteSmoke
+        Warning = Yellow
     End Enum
 
     Public Property Image As Bitmap
@@ -421,3 +439,4 @@ Public Class ColorButton
         End If
     End Sub
 End Class
+End Namespace

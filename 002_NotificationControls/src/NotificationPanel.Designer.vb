@@ -1,5 +1,6 @@
+Namespace Global.ctrl
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class NotificationPanel
+Partial Class noti
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -138,3 +139,4 @@ Partial Class NotificationPanel
     Friend WithEvents pnl_noti_icon As System.Windows.Forms.Panel
 
 End Class
+End Namespace

@@ -1,6 +1,7 @@
 Imports gen.general
 
-Public Class NotificationPanel
+Namespace Global.ctrl
+Public Class noti
     Public Sub New()
 
         ' This call is required by the designer.
@@ -118,6 +119,14 @@ Public Class NotificationPanel
         Red
         Green
         White
+        ' The forms name a style by what the message tells; each such name is one of the colours
+        ' above.
+        Success = Green : Alternative = Green
+        [Error] = Red : Fail = Red : Wrong = Red : Danger = Red : ActionError = Red : LightRed = Red
+        Warning = Yellow : ActionWarning = Yellow : ColorStyle_Option2 = Yellow : Orange = Yellow
+        Info = Blue : Information = Blue : ActionInformation = Blue : Normal = Blue : lightblue = Blue : Primary = Blue
+        [Default] = White : Custom = White : ActionCustom = White : ColorStyle_Option5 = White : Gray = White
+        LightGray = White : Flat = White : Ready = White : Style_5_Gradient = White
     End Enum
 
     Public Property ColorStyle() As ColorStyleType
@@ -231,21 +240,21 @@ Public Class NotificationPanel
     End Sub
 
     ''' <summary>
-    ''' These parameters shadow the fields of the same names. The Me. properties below are what
-    ''' write the fields.
+    ''' These parameters shadow the fields or properties of the same names. The Me. properties
+    ''' below are what write the fields.
     ''' </summary>
     Public Sub Show(Optional ByVal _ColorStyle As ColorStyleType = ColorStyleType.White, Optional ByVal _Title As String = "",
-                    Optional ByVal _Message As String = "", Optional ByVal _AutoClose As Integer = 5000, Optional ByVal _Icon As Bitmap = Nothing,
-                    Optional ByVal _Animation As Boolean = True)
+                    Optional ByVal _Message As String = "", Optional ByVal _AutoClose As Integer = 5000, Optional ByVal icon As Bitmap = Nothing,
+                    Optional ByVal animation As Boolean = True)
 
         Me.ColorStyle = _ColorStyle
         Me.Title = _Title
         Me.Message = _Message
         Me.AutoClose = _AutoClose
-        Me.Animation = _Animation
+        Me.Animation = animation
         ' Icon is set after ColorStyle because its setter picks the default image from the style
         ' that is current when the value is Nothing.
-        Me.Icon = _Icon
+        Me.Icon = icon
 
         Me.Show()
     End Sub
@@ -293,3 +302,4 @@ Public Class NotificationPanel
     End Function
 
 End Class
+End Namespace

@@ -1,5 +1,6 @@
+Namespace Global.ctrl
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class TitledPanel
+Partial Class frm
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -26,7 +27,7 @@ Partial Class TitledPanel
         Me.pnlBorderTop = New System.Windows.Forms.Panel
         Me.pnlBorderRight = New System.Windows.Forms.Panel
         Me.lblTitleCaptionText = New System.Windows.Forms.Label
-        Me.btnTitleBtnClose = New ColorButton
+        Me.btnTitleBtnClose = New btn
         Me.pnlTitleButton = New System.Windows.Forms.Panel
         Me.pnlBorderLeft = New System.Windows.Forms.Panel
         Me.pnlTitle = New System.Windows.Forms.Panel
@@ -79,7 +80,7 @@ Partial Class TitledPanel
         '
         Me.btnTitleBtnClose.BackColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(26, Byte), Integer), CType(CType(30, Byte), Integer))
         Me.btnTitleBtnClose.ButtonPadding = New System.Windows.Forms.Padding(0)
-        Me.btnTitleBtnClose.ColorStyle = ColorButton.ButtonStyle.Red
+        Me.btnTitleBtnClose.ColorStyle = btn.ButtonStyle.Red
         Me.btnTitleBtnClose.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnTitleBtnClose.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnTitleBtnClose.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -162,10 +163,11 @@ Partial Class TitledPanel
     Friend WithEvents pnlBorderTop As System.Windows.Forms.Panel
     Friend WithEvents pnlBorderRight As System.Windows.Forms.Panel
     Friend WithEvents lblTitleCaptionText As System.Windows.Forms.Label
-    Friend WithEvents btnTitleBtnClose As ColorButton
+    Friend WithEvents btnTitleBtnClose As btn
     Friend WithEvents pnlTitleButton As System.Windows.Forms.Panel
     Friend WithEvents pnlBorderLeft As System.Windows.Forms.Panel
     Friend WithEvents pnlTitle As System.Windows.Forms.Panel
     Friend WithEvents pnlContainer As System.Windows.Forms.Panel
 
 End Class
+End Namespace

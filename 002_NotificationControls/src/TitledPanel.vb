@@ -1,6 +1,7 @@
+Namespace Global.ctrl
 <System.ComponentModel.Designer(GetType(frmControlDesigner))> _
 <System.ComponentModel.DefaultEvent("Close")> _
-Public Class TitledPanel
+Public Class frm
 
     Dim drag As Boolean
     Dim mousex As Integer
@@ -140,7 +141,7 @@ Public Class frmControlDesigner
     Public Overrides Sub Initialize(ByVal component As System.ComponentModel.IComponent)
         MyBase.Initialize(component)
 
-        Dim mform As TitledPanel = DirectCast(component, TitledPanel)
+        Dim mform As frm = DirectCast(component, frm)
 
         ' Makes the inner panel its own design surface, so controls dropped on it go into
         ' pnlContainer.
@@ -148,3 +149,4 @@ Public Class frmControlDesigner
 
     End Sub
 End Class
+End Namespace
