@@ -290,8 +290,11 @@ Public Class frmInputBox
         ' match the form. Later shows only replace the body.
         If wbCaption.Document Is Nothing Then
             wbCaption.Navigate("about:blank")
-            wbCaption.Document.OpenNew(False)
-            wbCaption.Document.Write("<body style='font-family:""Segoe UI"";font-size:8.25pt;padding:0;margin:0;text-align:justify;background-color:WhiteSmoke'>" & msg & "</body>")
+            ' With no browser engine (Mono) no document comes: the browser is hidden and the
+            ' measuring label stays in view with the message.
+            wbCaption.Visible = wbCaption.Document IsNot Nothing
+            If wbCaption.Visible Then wbCaption.Document.OpenNew(False)
+            If wbCaption.Visible Then wbCaption.Document.Write("<body style='font-family:""Segoe UI"";font-size:8.25pt;padding:0;margin:0;text-align:justify;background-color:WhiteSmoke'>" & msg & "</body>")
         Else
             wbCaption.Document.Body.InnerHtml = msg
         End If
@@ -340,7 +343,7 @@ Public Class frmInputBox
 
         If txt.Visible Then txt.Text = CType(value, String)
 
-        lblCaption.Visible = False
+        lblCaption.Visible = Not wbCaption.Visible
 
         ' Centering is repeated because the caption and input resizing changed the form height.
         gen.general.generalFunc.CenterScreen(Me)

@@ -384,8 +384,11 @@ Public Class frmMsgBox
         ' shows only replace the body.
         If wbCaption.Document Is Nothing Then
             wbCaption.Navigate("about:blank")
-            wbCaption.Document.OpenNew(False)
-            wbCaption.Document.Write("<body style='font-family:""Segoe UI"";font-size:8.25pt;padding:0;margin:0;text-align:justify;background-color:WhiteSmoke'>" & msg & "</body>")
+            ' With no browser engine (Mono) no document comes: the browser is hidden and the
+            ' measuring label stays in view with the message.
+            wbCaption.Visible = wbCaption.Document IsNot Nothing
+            If wbCaption.Visible Then wbCaption.Document.OpenNew(False)
+            If wbCaption.Visible Then wbCaption.Document.Write("<body style='font-family:""Segoe UI"";font-size:8.25pt;padding:0;margin:0;text-align:justify;background-color:WhiteSmoke'>" & msg & "</body>")
         Else
             wbCaption.Document.Body.InnerHtml = msg
         End If
@@ -406,8 +409,8 @@ Public Class frmMsgBox
             chk.Top = wbCaption.Top + wbCaption.Height + 3
             chk.Left = wbCaption.Left
         End If
-        ' The label served only as a measure, and the browser now shows the message.
-        lblCaption.Visible = False
+        ' The label served only as a measure where the browser shows the message.
+        lblCaption.Visible = Not wbCaption.Visible
 
         ' Centred after the body is resized, because the auto-sized form changes height with it.
         generalFunc.CenterScreen(Me)
