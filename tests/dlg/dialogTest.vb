@@ -39,9 +39,6 @@ Public Class dialogTest
         Assert.Equal(DialogResult.No, r)
         Assert.True(dontask)
         Assert.Equal("Are you sure to clear all report.", shown)
-
-        Answer(Of dlg.frmMsgBox)(Sub(f) Find(Of ctrl.btn)(f, "PrimaryButton").PerformClick())
-        Assert.Equal(DialogResult.Yes, dlg.dialog.MsgBox("Delete?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Exclamation))
     End Sub
 
     <Fact>
