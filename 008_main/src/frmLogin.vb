@@ -28,7 +28,6 @@ Public Class frmLogin
         ElseIf Not NETWORKAVAIABLE Then
             noti.Show(ctrl.noti.ColorStyleType.Error, "Fail to connect server", "Please check your internet connection.", 5000, My.Resources.transmit_error, True)
         Else
-            noti.Hide()
             pnlEditor.Enabled = False
             btnLogin.Enabled = False
             btnLogin.Image = My.Resources.loading_small

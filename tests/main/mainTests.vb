@@ -32,7 +32,7 @@ Public Class mainTests
     ''' <summary>
     ''' Pumps the window messages until done holds, at most 30 seconds.
     ''' </summary>
-    Private Sub WaitFor(done As Func(Of Boolean))
+    Friend Shared Sub WaitFor(done As Func(Of Boolean))
         Dim deadline = Now.AddSeconds(30)
         While Not done() AndAlso Now < deadline
             Application.DoEvents()
@@ -74,7 +74,7 @@ Public Class mainTests
         Return msg
     End Function
 
-    Private Function OpenMain(email As String) As frmMain
+    Friend Shared Function OpenMain(email As String) As frmMain
         general.CURRENT_USER = New fb.login.loginFunc.user("1001", "Ann", email, Now.AddDays(30), Nothing, "secret")
         general.SaveUserInfo(general.CURRENT_USER)
         For Each d In {"report", "schedule", "posthistory"}
@@ -127,6 +127,49 @@ Public Class mainTests
             ' and Mono's layout throws at times on its own.
             Assert.Empty(errors.Where(Function(e) Not TypeOf e Is EntryPointNotFoundException AndAlso
                                           {"main.", "gen.", "db.", "ctrl.", "dlg.", "fb."}.Any(Function(n) e.StackTrace.Contains("at " & n))))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub LoginIsRefusedWithoutAnExpiryAhead()
+        ' An account the Facebook stand-in knows; the guest stand-in gives no account an expiry.
+        Dim fbdir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(fbdir)
+        Environment.SetEnvironmentVariable("FB_DATA", fbdir)
+        File.WriteAllText(Path.Combine(fbdir, "facebook.xml"), "<facebook><account email='bob@example.com' pass='pw' id='1002' name='Bob'/></facebook>")
+        general.CURRENT_USER = Nothing
+        Using f As New frmMain()
+            f.Show()
+            WaitFor(Function() f.frmLogin IsNot Nothing AndAlso f.frmLogin.Visible)
+            For Each attempt In {({"wrong", "Login fail"}), ({"pw", "Fail to get expired date"})}
+                f.frmLogin.cboEmail.Text = "bob@example.com"
+                f.frmLogin.txtPassword.Text = attempt(0)
+                f.frmLogin.btnLogin.PerformClick()
+                WaitFor(Function() f.frmLogin.btnLogin.Enabled AndAlso f.frmLogin.noti.Visible AndAlso f.frmLogin.noti.Title = attempt(1))
+            Next
+            Assert.True(f.frmLogin.Visible)
+            Assert.Null(general.CURRENT_USER)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub SimulationListsWhenPostsRun()
+        ' Two ads to one target ten minutes apart, run each hour from 8:00 until 9:30; a sleep from
+        ' 9:00 to 9:15 holds back the second run.
+        Dim start = Today.AddHours(8)
+        Using f = OpenMain("sim@example.com")
+            Call New db.db_schedule.collection("sim@example.com").SaveFile(New db.db_schedule.item With {
+                .name = "Morning", .active = True, .action = db.db_schedule.actiontype.post, .start = start, .expired = start.AddMinutes(90),
+                .ads = New List(Of String) From {"a1", "a2"}, .target = New List(Of String) From {"t1"}, .post_delay = 10,
+                .restart_every = 1, .restart_every_type = db.db_schedule.timetype.hours,
+                .sleep = New List(Of db.db_schedule.sleep) From {New db.db_schedule.sleep(60, 75)}})
+            f.btnSchedule.PerformClick()
+            WaitFor(Function() f.frmSchedule IsNot Nothing AndAlso f.frmSchedule.lv.Items.Count = 1)
+            f.frmSchedule.lv.Items(0).Selected = True
+            f.frmSchedule.btnSimulation.PerformClick()
+            WaitFor(Function() f.frmScheduleSimulation IsNot Nothing AndAlso f.frmScheduleSimulation.lv.Items.Count > 0)
+            Assert.Equal({0, 10, 75, 85}.Select(Function(m) gen.general.generalFunc.DateFormat(start.AddMinutes(m), gen.general.generalFunc.DateFormatType.DateTime, "")),
+                         f.frmScheduleSimulation.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
         End Using
     End Sub
 End Class
