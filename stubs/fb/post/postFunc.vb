@@ -35,7 +35,8 @@ Public Module postFunc
     End Function
 
     ''' <summary>
-    ''' Comments text on the post and leaves the comment's address in objectoutput.href.
+    ''' Comments text on the post and leaves the comment's address in objectoutput.href. Without the
+    ''' post it fails.
     ''' </summary>
     Public Function LikeComment(wb As WebBrowser, item As db.db_posthistory.item, user As user, text As Func(Of String)) As errorcode
         Dim result = errorcode.failtocommentandnoresult
@@ -49,6 +50,9 @@ Public Module postFunc
         Return result
     End Function
 
+    ''' <summary>
+    ''' Removes the post. Without the post it fails with the code callers take as already gone.
+    ''' </summary>
     Public Function DeletePost(wb As WebBrowser, item As db.db_posthistory.item, user As user) As errorcode
         Dim result = errorcode.failtodeleteandnohiddenpostexist
         store.storeFunc.Use(Function(doc)
