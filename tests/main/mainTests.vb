@@ -23,6 +23,8 @@ Public Class mainTests
         RemoveHandler Application.ThreadException, AddressOf OnError
         server.Stop()
         general.CURRENT_USER = Nothing
+        general.MAINFORM = Nothing
+        dlg.dialog.MAINFORM = Nothing
     End Sub
 
     Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
