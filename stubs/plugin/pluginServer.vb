@@ -1,8 +1,8 @@
 ' Stand-in for the plug-in web service (contract service_plugin.pluginSoap, http://tempuri.org/) that
 ' the plug-ins Manage Plugin and Database Manager call. GetListOfPlugin lists the plug-in files
 ' (*.dll) held in its data folder's plugin folder, a page of 20 at a time, narrowed by the search
-' text; IsAgent refuses every account. Start: pluginservice.exe [port] (port and data folder from its
-' .config).
+' text; IsAgent refuses every account. It also sends those files to Manage Plugin's download address
+' (downloadServer). Start: pluginservice.exe [port] (ports and data folder from its .config).
 Imports System.Configuration
 Imports System.IO
 Imports System.Xml.Linq
@@ -21,6 +21,9 @@ Public Class pluginServer
         Dim server As New pluginServer(port, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ConfigurationManager.AppSettings("data")))
         server.Start()
         Console.WriteLine("plug-in service stand-in on http://127.0.0.1:" & port & "/")
+        Dim downloadport As Integer = CInt(ConfigurationManager.AppSettings("downloadport"))
+        Call New downloadServer(downloadport, Path.Combine(server.datadir, "plugin")).Start()
+        Console.WriteLine("plug-in files on http://plugins.example:" & downloadport & "/main/plugin/download.ashx?f=<key>")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
