@@ -476,15 +476,21 @@ Public Module generalFunc
     End Sub
 
     ''' <summary>
-    ''' Adds a row made by createitem for each item (Nothing adds none), reporting the count done to
+    ''' Puts the row made by createitem for each item at its position, replacing the row there or
+    ''' adding one (Nothing adds none), reporting the count done to
     ''' progress, then calls complete.
     ''' </summary>
     Public Sub AddListViewItem(Of T)(lv As ListView, items As List(Of T), createitem As Func(Of ListView, T, ListViewItem), complete As Action, flag As Boolean, progress As Action(Of Integer))
         lv.BeginUpdate()
         If items IsNot Nothing AndAlso createitem IsNot Nothing Then
+            Dim row = 0
             For i = 0 To items.Count - 1
                 Dim li = createitem.Invoke(lv, items(i))
-                If li IsNot Nothing Then lv.Items.Add(li)
+                If li IsNot Nothing Then
+                    ' Rows are matched to items by position: a reload replaces the row, the caller trims the rest.
+                    If row < lv.Items.Count Then lv.Items(row) = li Else lv.Items.Add(li)
+                    row += 1
+                End If
                 If progress IsNot Nothing Then progress.Invoke(i + 1)
             Next
         End If
