@@ -62,8 +62,10 @@ Public Class frmHistoryControl
         If tabBump.TabPages.Count = 1 Then btnDeleteBump.Enabled = False
     End Sub
     Private Sub tabBump_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabBump.SelectedIndexChanged
-        txtBump.Text = CStr(tabBump.TabPages.Item(tabBump.SelectedIndex).Tag)
-        txtBump.Focus()
+        If tabBump.SelectedIndex > -1 Then
+            txtBump.Text = CStr(tabBump.TabPages.Item(tabBump.SelectedIndex).Tag)
+            txtBump.Focus()
+        End If
     End Sub
     Private Sub txtBump_TextChanged(sender As Object, e As EventArgs) Handles txtBump.TextChanged
         tabBump.TabPages.Item(tabBump.SelectedIndex).Tag = txtBump.Text
