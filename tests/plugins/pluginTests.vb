@@ -13,25 +13,23 @@ Public Class pluginTests
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "plugintest" & Guid.NewGuid.ToString("N"))
     Private ReadOnly oldconfig As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
 
-    ' The program's folder is the test host's here: the plug-ins the build put beside the tests go
-    ' into its plugin folder while a test runs.
+    ' The program's folder is the test host's here (Application.StartupPath): the plug-ins the build
+    ' put beside the tests go into its plugin folder, and stay there for the next run.
     Private Shared ReadOnly plugindir As String = gen.general.generalFunc.ApplicationDir() & "\plugin\"
-    Private ReadOnly plugins As String() = Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "plugin"), "*.dll")
 
+    Shared Sub New()
+        Directory.CreateDirectory(plugindir)
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "plugin"), "*.dll")
+            Dim target As String = plugindir & Path.GetFileName(f)
+            If Not File.Exists(target) OrElse Not File.ReadAllBytes(target).SequenceEqual(File.ReadAllBytes(f)) Then File.Copy(f, target, True)
+        Next
+    End Sub
     Public Sub New()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(dir, "config"))
-        Directory.CreateDirectory(plugindir)
-        For Each f In plugins
-            File.Copy(f, plugindir & Path.GetFileName(f), True)
-        Next
     End Sub
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldconfig)
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
-        For Each f In plugins
-            File.Delete(plugindir & Path.GetFileName(f))
-        Next
-        If Not Directory.EnumerateFileSystemEntries(plugindir).Any() Then Directory.Delete(plugindir)
     End Sub
 
     Private Shared ReadOnly loaded As New Lazy(Of Dictionary(Of String, plugin.IPlugin))(
@@ -55,6 +53,16 @@ Public Class pluginTests
     End Function
     Private Shared Function Member(o As Object, name As String) As Object
         Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ''' <summary>
+    ''' The plug-in service stand-in on the address main.exe.config gives, with its data here.
+    ''' </summary>
+    Private Function Service() As pluginservice.pluginServer
+        Dim endpoint = CType(Configuration.ConfigurationManager.GetSection("system.serviceModel/client"), ServiceModel.Configuration.ClientSection).
+                           Endpoints.Cast(Of ServiceModel.Configuration.ChannelEndpointElement).Single(Function(e) e.Name = "pluginSoap")
+        Service = New pluginservice.pluginServer(endpoint.Address.Port, Path.Combine(dir, "service"))
+        Service.Start()
     End Function
 
     <Fact>
@@ -101,18 +109,14 @@ Public Class pluginTests
 
     <Fact>
     Public Sub ManagePluginListsWhatTheServiceServes()
-        ' The stand-in serves the two plug-ins the program has and one it has not, on the address
-        ' main.exe.config gives.
+        ' The stand-in serves the two plug-ins the program has and one it has not.
         Dim served As String = Path.Combine(dir, "service", "plugin")
         Directory.CreateDirectory(served)
         For Each f In {"dbmanager", "pluginmanager"}
             File.Copy(plugindir & f & ".dll", Path.Combine(served, f & ".dll"))
         Next
         File.Copy(plugindir & "dbmanager.dll", Path.Combine(served, "extra.dll"))
-        Dim endpoint = CType(Configuration.ConfigurationManager.GetSection("system.serviceModel/client"), ServiceModel.Configuration.ClientSection).
-                           Endpoints.Cast(Of ServiceModel.Configuration.ChannelEndpointElement).Single(Function(e) e.Name = "pluginSoap")
-        Dim server As New pluginservice.pluginServer(endpoint.Address.Port, Path.Combine(dir, "service"))
-        server.Start()
+        Dim server = Service()
         Dim installed As String() = Nothing, online As String() = Nothing
         Dim deadline = Now.AddSeconds(20)
         Try
@@ -136,6 +140,36 @@ Public Class pluginTests
         End Try
         Assert.Equal({"dbmanager", "pluginmanager"}, installed.OrderBy(Function(k) k))
         Assert.Equal({"extra"}, online)
+    End Sub
+
+    <Fact>
+    Public Sub ClearAllLeavesTheDataOfAUserTheServiceDoesNotKnowAsAgent()
+        Dim data As String = gen.general.generalFunc.UserAppDataDir() & "\data\"
+        Directory.CreateDirectory(data)
+        Dim server = Service()
+        Dim message As String = Nothing
+        Dim deadline = Now.AddSeconds(20)
+        Try
+            [When](Function() Shown("dbmanager.frmMain") IsNot Nothing,
+                   Sub()
+                       Dim f = Shown("dbmanager.frmMain")
+                       Dim noti = CType(Member(f, "noti"), ctrl.noti)
+                       Dim designed As String = noti.Message
+                       [When](Function() Shown("dlg.frmMsgBox") IsNot Nothing, Sub() CType(Member(Shown("dlg.frmMsgBox"), "PrimaryButton"), ctrl.btn).PerformClick())
+                       CType(Member(f, "btnClearAll"), ctrl.btn).PerformClick()
+                       [When](Function() noti.Message <> designed OrElse Now > deadline,
+                              Sub()
+                                  message = noti.Message
+                                  CType(Member(f, "btnClose"), ctrl.btn).PerformClick()
+                              End Sub)
+                   End Sub)
+            loaded.Value("dbmanager").Invoke("agent@test", Nothing, Nothing, Sub()
+                                                                             End Sub)
+        Finally
+            server.Stop()
+        End Try
+        Assert.Equal("You must admin or agent to use this function.", message)
+        Assert.True(Directory.Exists(data))
     End Sub
 
 End Class
