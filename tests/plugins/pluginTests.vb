@@ -3,15 +3,17 @@ Imports System.Reflection
 Imports Xunit
 
 ''' <summary>
-''' The plug-ins as the Plugins screen joins them (frmPlugin.LoadDLL): each plugin\*.dll beside the
-''' program is read into memory, and the first type that implements plugin.IPlugin is created and
-''' invoked. A timer works the plug-in's dialog once it is on screen.
+''' The plug-ins as the program joins them: the Plugins page (frmPlugin) makes a button for each
+''' plugin\*.dll beside the program, and a click invokes the plug-in over the main window. A timer
+''' works the plug-in's dialog once it is on screen.
 ''' </summary>
 Public Class pluginTests
     Implements IDisposable
 
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "plugintest" & Guid.NewGuid.ToString("N"))
     Private ReadOnly oldconfig As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+    ' An error on the window thread is kept here, not shown in Mono's error dialog that waits for a click.
+    Private ReadOnly errors As New List(Of Exception)
 
     ' The program's folder is the test host's here (Application.StartupPath): the plug-ins the build
     ' put beside the tests go into its plugin folder, and stay there for the next run.
@@ -26,16 +28,17 @@ Public Class pluginTests
     End Sub
     Public Sub New()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(dir, "config"))
+        AddHandler Application.ThreadException, AddressOf OnError
     End Sub
     Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, AddressOf OnError
+        main.general.CURRENT_USER = Nothing
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldconfig)
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
     End Sub
-
-    Private Shared ReadOnly loaded As New Lazy(Of Dictionary(Of String, plugin.IPlugin))(
-        Function() Directory.GetFiles(plugindir, "*.dll").
-                       Select(Function(f) Assembly.Load(File.ReadAllBytes(f)).GetTypes().First(Function(t) GetType(plugin.IPlugin).IsAssignableFrom(t))).
-                       Select(Function(t) CType(Activator.CreateInstance(t), plugin.IPlugin)).ToDictionary(Function(p) p.Name))
+    Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        errors.Add(e.Exception)
+    End Sub
 
     Private Shared Sub [When](cond As Func(Of Boolean), act As Action)
         Dim t As New Timer With {.Interval = 50}
@@ -56,6 +59,25 @@ Public Class pluginTests
     End Function
 
     ''' <summary>
+    ''' The Plugins page, opened from the Setting page, once its plug-in buttons are there.
+    ''' </summary>
+    Private Shared Function PluginPage(f As main.frmMain) As main.frmPlugin
+        f.btnSetting.PerformClick()
+        mainTests.WaitFor(Function() f.frmSetting IsNot Nothing AndAlso f.frmSetting.Visible)
+        f.frmSetting.btnPlugin.PerformClick()
+        mainTests.WaitFor(Function() f.frmPlugin IsNot Nothing AndAlso f.frmPlugin.obj.Count = 2)
+        Return f.frmPlugin
+    End Function
+
+    ''' <summary>
+    ''' Clicks the plug-in's button; when its dialog closes, the program closes its pages.
+    ''' </summary>
+    Private Shared Sub Invoke(f As main.frmMain, name As String)
+        PluginPage(f).obj.Single(Function(b) b.Name = "btnPlugin_" & name).PerformClick()
+        mainTests.WaitFor(Function() f.frmPlugin Is Nothing)
+    End Sub
+
+    ''' <summary>
     ''' The plug-in service stand-in on the address main.exe.config gives, with its data here.
     ''' </summary>
     Private Function Service() As pluginservice.pluginServer
@@ -67,10 +89,12 @@ Public Class pluginTests
 
     <Fact>
     Public Sub BothPluginsAreFoundAndListed()
-        Assert.Equal({"dbmanager", "pluginmanager"}, loaded.Value.Keys.OrderBy(Function(k) k))
-        Assert.Equal("Database Manager", loaded.Value("dbmanager").Title)
-        Assert.Equal("Manage Plugin", loaded.Value("pluginmanager").Title)
-        Assert.All(loaded.Value.Values, Sub(p) Assert.NotNull(p.Icon))
+        Using f = mainTests.OpenMain("list@test")
+            Dim buttons = PluginPage(f).list.Controls.OfType(Of ctrl.btn).OrderBy(Function(b) b.Name).ToList()
+            Assert.Equal({"btnPlugin_dbmanager", "btnPlugin_pluginmanager"}, buttons.Select(Function(b) b.Name))
+            Assert.Equal({"Database Manager", "Manage Plugin"}, buttons.Select(Function(b) b.Text))
+            Assert.All(buttons, Sub(b) Assert.NotNull(b.Image))
+        End Using
     End Sub
 
     <Fact>
@@ -80,25 +104,26 @@ Public Class pluginTests
         gen.registry.registryFunc.Write(Of String)("account", "user", user)
         Dim data As String = gen.general.generalFunc.UserAppDataDir() & "\data\" & user & "\target\"
         Directory.CreateDirectory(data)
-        Directory.CreateDirectory(gen.general.generalFunc.UserAppDataDir() & "\data\schedule\")
         File.WriteAllText(data & "1.xml", "<item/>")
+        ' The schedule queue's folder, which export copies first; the program makes it on the first queued post.
+        Directory.CreateDirectory(gen.general.generalFunc.UserAppDataDir() & "\data\schedule\")
         Dim dest As String = Path.Combine(dir, "backup")
         Directory.CreateDirectory(dest)
         Dim copied = Function() Directory.GetFiles(dest, "1.xml", SearchOption.AllDirectories).Length > 0
         Dim deadline = Now.AddSeconds(20)
         Try
-            [When](Function() Shown("dbmanager.frmMain") IsNot Nothing,
-                   Sub()
-                       Dim f = Shown("dbmanager.frmMain")
-                       CType(Member(f, "fbd"), FolderBrowserDialog).SelectedPath = dest
-                       [When](Function() Application.OpenForms.Cast(Of Form).Any(Function(d) d.Visible AndAlso TypeOf d.AcceptButton Is Button),
-                              Sub() CType(Application.OpenForms.Cast(Of Form).First(Function(d) TypeOf d.AcceptButton Is Button).AcceptButton, Button).PerformClick())
-                       CType(Member(f, "btnExport"), ctrl.btn).PerformClick()
-                       [When](Function() copied() OrElse Now > deadline, Sub() CType(Member(f, "btnClose"), ctrl.btn).PerformClick())
-                   End Sub)
-            Dim closed As Boolean
-            loaded.Value("dbmanager").Invoke(user, Nothing, Nothing, Sub() closed = True)
-            Assert.True(closed)
+            Using main = mainTests.OpenMain(user)
+                [When](Function() Shown("dbmanager.frmMain") IsNot Nothing,
+                       Sub()
+                           Dim f = Shown("dbmanager.frmMain")
+                           CType(Member(f, "fbd"), FolderBrowserDialog).SelectedPath = dest
+                           [When](Function() Application.OpenForms.Cast(Of Form).Any(Function(d) d.Visible AndAlso TypeOf d.AcceptButton Is Button),
+                                  Sub() CType(Application.OpenForms.Cast(Of Form).First(Function(d) TypeOf d.AcceptButton Is Button).AcceptButton, Button).PerformClick())
+                           CType(Member(f, "btnExport"), ctrl.btn).PerformClick()
+                           [When](Function() copied() OrElse Now > deadline, Sub() CType(Member(f, "btnClose"), ctrl.btn).PerformClick())
+                       End Sub)
+                Invoke(main, "dbmanager")
+            End Using
         Finally
             gen.registry.registryFunc.Write(Of String)("account", "user", olduser)
         End Try
@@ -120,21 +145,22 @@ Public Class pluginTests
         Dim installed As String() = Nothing, online As String() = Nothing
         Dim deadline = Now.AddSeconds(20)
         Try
-            [When](Function() Shown("pluginmanager.frmMain") IsNot Nothing AndAlso (CType(Member(Shown("pluginmanager.frmMain"), "lvInstall"), ListView).Items.Count > 0 OrElse Now > deadline),
-                   Sub()
-                       Dim f = Shown("pluginmanager.frmMain")
-                       installed = CType(Member(f, "lvInstall"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
-                       Dim tab = CType(Member(f, "tab"), TabControl)
-                       tab.SelectedIndex = 1
-                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab, {EventArgs.Empty})
-                       [When](Function() CType(Member(f, "lvOnline"), ListView).Items.Count > 0 OrElse Now > deadline,
-                              Sub()
-                                  online = CType(Member(f, "lvOnline"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
-                                  CType(Member(f, "btnCancel"), ctrl.btn).PerformClick()
-                              End Sub)
-                   End Sub)
-            loaded.Value("pluginmanager").Invoke("me@test", Nothing, Nothing, Sub()
-                                                                              End Sub)
+            Using main = mainTests.OpenMain("manage@test")
+                [When](Function() Shown("pluginmanager.frmMain") IsNot Nothing AndAlso (CType(Member(Shown("pluginmanager.frmMain"), "lvInstall"), ListView).Items.Count > 0 OrElse Now > deadline),
+                       Sub()
+                           Dim f = Shown("pluginmanager.frmMain")
+                           installed = CType(Member(f, "lvInstall"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
+                           Dim tab = CType(Member(f, "tab"), TabControl)
+                           tab.SelectedIndex = 1
+                           GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab, {EventArgs.Empty})
+                           [When](Function() CType(Member(f, "lvOnline"), ListView).Items.Count > 0 OrElse Now > deadline,
+                                  Sub()
+                                      online = CType(Member(f, "lvOnline"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
+                                      CType(Member(f, "btnCancel"), ctrl.btn).PerformClick()
+                                  End Sub)
+                       End Sub)
+                Invoke(main, "pluginmanager")
+            End Using
         Finally
             server.Stop()
         End Try
@@ -145,31 +171,31 @@ Public Class pluginTests
     <Fact>
     Public Sub ClearAllLeavesTheDataOfAUserTheServiceDoesNotKnowAsAgent()
         Dim data As String = gen.general.generalFunc.UserAppDataDir() & "\data\"
-        Directory.CreateDirectory(data)
         Dim server = Service()
         Dim message As String = Nothing
         Dim deadline = Now.AddSeconds(20)
         Try
-            [When](Function() Shown("dbmanager.frmMain") IsNot Nothing,
-                   Sub()
-                       Dim f = Shown("dbmanager.frmMain")
-                       Dim noti = CType(Member(f, "noti"), ctrl.noti)
-                       Dim designed As String = noti.Message
-                       [When](Function() Shown("dlg.frmMsgBox") IsNot Nothing, Sub() CType(Member(Shown("dlg.frmMsgBox"), "PrimaryButton"), ctrl.btn).PerformClick())
-                       CType(Member(f, "btnClearAll"), ctrl.btn).PerformClick()
-                       [When](Function() noti.Message <> designed OrElse Now > deadline,
-                              Sub()
-                                  message = noti.Message
-                                  CType(Member(f, "btnClose"), ctrl.btn).PerformClick()
-                              End Sub)
-                   End Sub)
-            loaded.Value("dbmanager").Invoke("agent@test", Nothing, Nothing, Sub()
-                                                                             End Sub)
+            Using main = mainTests.OpenMain("agent@test")
+                [When](Function() Shown("dbmanager.frmMain") IsNot Nothing,
+                       Sub()
+                           Dim f = Shown("dbmanager.frmMain")
+                           Dim noti = CType(Member(f, "noti"), ctrl.noti)
+                           Dim designed As String = noti.Message
+                           [When](Function() Shown("dlg.frmMsgBox") IsNot Nothing, Sub() CType(Member(Shown("dlg.frmMsgBox"), "PrimaryButton"), ctrl.btn).PerformClick())
+                           CType(Member(f, "btnClearAll"), ctrl.btn).PerformClick()
+                           [When](Function() noti.Message <> designed OrElse Now > deadline,
+                                  Sub()
+                                      message = noti.Message
+                                      CType(Member(f, "btnClose"), ctrl.btn).PerformClick()
+                                  End Sub)
+                       End Sub)
+                Invoke(main, "dbmanager")
+            End Using
         Finally
             server.Stop()
         End Try
         Assert.Equal("You must admin or agent to use this function.", message)
-        Assert.True(Directory.Exists(data))
+        Assert.True(Directory.Exists(data & "agent@test"))
     End Sub
 
 End Class
