@@ -266,7 +266,7 @@ Public Class frmImport
             Case Else : Return -1
         End Select
     End Function
-    Private Function AdsTypeToString(ByVal type As db.db_ads.type) As String
+    Friend Shared Function AdsTypeToString(ByVal type As db.db_ads.type) As String
         Select Case type
             Case db.db_ads.type.text : Return "Text"
             Case db.db_ads.type.link : Return "Link"
@@ -287,7 +287,7 @@ Public Class frmImport
             Case Else : Return -1
         End Select
     End Function
-    Private Function TargetTypeToString(ByVal type As db.db_target.item_type) As String
+    Friend Shared Function TargetTypeToString(ByVal type As db.db_target.item_type) As String
         Select Case type
             Case db.db_target.item_type.me : Return "Own Wall"
             Case db.db_target.item_type.page : Return "Page"

@@ -753,4 +753,462 @@ Partial Public Class frmScheduleEditor
         AdjutEndDateMin()
     End Sub
 
+    'FORM
+    Private Sub me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+        Me.Width = MAINFORM.MDIClient.Width
+        Me.Height = MAINFORM.MDIClient.Height
+
+        ' lvAds_ColumnClick and lvTarget_ColumnClick hand clicks to SortColumn, which works
+        ' against these sorters.
+        Me.lvAds.ListViewItemSorter = New gen.ColumnSorter
+        Me.lvTarget.ListViewItemSorter = New gen.ColumnSorter
+    End Sub
+
+    ''' <summary>
+    ''' Clearing Tag replaces the designer's "0", which frmMain's loading overlay waits on. The
+    ''' load runs through FuncTimer, after the caller has set key and mysender.
+    ''' </summary>
+    Private Sub me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Me.Tag = Nothing
+
+        FuncTimer(Sub()
+                      'load data
+                      LoadSchedule()
+                  End Sub, 1)
+    End Sub
+
+    Private Sub me_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ListViewColumnSize(Me.lvAds, 1, 120)
+        ListViewColumnSize(Me.lvTarget, 1, 120)
+    End Sub
+
+    Private Sub lvAds_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvAds.ColumnClick, lvTarget.ColumnClick
+        SortColumn(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Resets every field to its default. A Nothing key leaves a new schedule; otherwise the stored
+    ''' schedule is read by key and the screen filled from it, the ads, targets and sleep rows
+    ''' through the Create_ helpers, which clear change once their lists are filled.
+    ''' </summary>
+    Friend Sub LoadSchedule()
+        'default disabled
+        notiinactive.Visible = False
+        btnSaveAs.Enabled = False
+        btnDelete.Enabled = False
+
+        'reset value
+        Me.lvAds.Items.Clear()
+        Me.lvTarget.Items.Clear()
+        Me.lvSleep.Items.Clear()
+        Me.lblAds.Text = "Ads"
+        Me.lblTarget.Text = "Target"
+        Me.lblSleep.Text = "Sleep"
+        Me.btnEditNote.Tag = Nothing
+        Me.btnManageGroup.Tag = Nothing
+        Me.btnSetActiveInactive.Text = "Set Inactive"
+        Me.btnSetActiveInactive.Image = My.Resources.check_16_deactive
+        Me.numPostDelay.Minimum = MinimumDelay
+        Me.numBumpDelay.Minimum = MinimumDelay
+        Me.lblPostDelayMin.Text = "(Min : " & MinimumDelay & " minutes)"
+        Me.lblBumpDelayMin.Text = "(Min : " & MinimumDelay & " minutes)"
+
+        If key Is Nothing Then
+            'new schedule
+            Me.txtTitle.Text = ""
+            Me.cboAction.SelectedIndex = 0
+            Me.cboBumpStyle.SelectedIndex = 0
+            Me.cboRestartEveryType.SelectedIndex = 2
+            Me.numRestartEvery.Value = 1
+            Me.cboRenewPostType.SelectedIndex = 2
+            Me.numRenewPost.Value = 1
+            Me.dtDateStart.Value = Now
+            Me.dtTimeStart.Value = Now
+            Me.dtDateEnd.Value = Now.AddMonths(1)
+            Me.dtTimeEnd.Value = Now
+            Me.sleepbase_start = Me.dtDateStart.Value
+            Me.sleepbase_end = Me.dtDateEnd.Value
+            Me.chkBaseOnStart.Checked = True
+            Me.chkSleep.Checked = False
+            Me.chkOneTimeOnly.Checked = False
+            chkOneTimeOnly_CheckedChanged(Me.chkOneTimeOnly, New EventArgs)
+
+            'remember change state
+            change = False
+            Me.pnlEditor.Visible = True
+        Else
+            'get schedule data
+            BGFunc(
+                Function()
+                    Dim cschedule As New db.db_schedule.collection(CURRENT_USER.email)
+                    Return cschedule.GetFile(key, False)
+                End Function,
+                Sub(resultA As db.db_schedule.item)
+                    If resultA IsNot Nothing Then
+                        With resultA
+                            Me.txtTitle.Text = .name
+                            Me.cboAction.SelectedIndex = .action
+                            Me.cboBumpStyle.SelectedIndex = .bumpstyle
+                            ' The unit goes first: it sets the range the number must fall in.
+                            Me.cboRestartEveryType.SelectedIndex = .restart_every_type
+                            If .restart_every > 0 Then Me.numRestartEvery.Value = .restart_every
+                            Me.cboRenewPostType.SelectedIndex = .renew_every_type
+                            If .renew_every > 0 Then Me.numRenewPost.Value = .renew_every
+                            Me.numPostDelay.Value = Math.Max(.post_delay, MinimumDelay)
+                            Me.numBumpDelay.Value = Math.Max(.bump_delay, MinimumDelay)
+                            Me.dtDateStart.Value = .start
+                            Me.dtTimeStart.Value = .start
+                            Me.dtDateEnd.Value = .expired
+                            Me.dtTimeEnd.Value = .expired
+                            Me.sleepbase_start = .basesleep_start
+                            Me.sleepbase_end = .basesleep_end
+                            Me.chkBaseOnStart.Checked = .basesleep_startdate
+                            Me.chkOneTimeOnly.Checked = Not .restart_every > 0
+                            chkOneTimeOnly_CheckedChanged(Me.chkOneTimeOnly, New EventArgs)
+
+                            'note
+                            Me.btnEditNote.Tag = .note
+
+                            'set group
+                            Me.btnManageGroup.Tag = .group
+
+                            'schedule active or not
+                            If .active Then
+                                notiinactive.Visible = False
+                                btnSetActiveInactive.Text = "Set Inactive"
+                                btnSetActiveInactive.Image = My.Resources.check_16_deactive
+                            Else
+                                notiinactive.Visible = True
+                                btnSetActiveInactive.Text = "Set Active"
+                                btnSetActiveInactive.Image = My.Resources.check_16
+                            End If
+
+                            'ads
+                            If .ads IsNot Nothing AndAlso .ads.Count > 0 Then lblAds.Image = My.Resources.loading_small
+                            BGFunc(
+                                Function()
+                                    Dim cads As New db.db_ads.collection(CURRENT_USER.email)
+                                    Return (From k As String In resultA.ads Let a = cads.GetFile(k, False) Where a IsNot Nothing _
+                                            Select New argdata(a.key, a.type, frmImport.AdsTypeToString(a.type), a.name, a.active)).ToList()
+                                End Function,
+                                Sub(resultB As List(Of argdata))
+                                    Create_LoadAds(resultB)
+                                End Sub, Nothing, Nothing)
+
+                            'target
+                            If .target IsNot Nothing AndAlso .target.Count > 0 Then lblTarget.Image = My.Resources.loading_small
+                            BGFunc(
+                                Function()
+                                    Dim ctarget As New db.db_target.collection(CURRENT_USER.email)
+                                    Return (From k As String In resultA.target Let t = ctarget.GetFile(k, False) Where t IsNot Nothing _
+                                            Select New argdata(t.key, t.type, frmImport.TargetTypeToString(t.type), t.name, t.active, t.problem())).ToList()
+                                End Function,
+                                Sub(resultC As List(Of argdata))
+                                    Create_LoadTarget(resultC)
+                                End Sub, Nothing, Nothing)
+
+                            'sleep
+                            If .sleep IsNot Nothing AndAlso .sleep.Count > 0 Then
+                                AddListViewItem(Of db.db_schedule.sleep)(lvSleep, .sleep,
+                                                AddressOf Create_CreateItemSleep,
+                                                AddressOf Create_NoMoreSleep,
+                                                False, AddressOf Create_UpdateItemSleep)
+                            Else
+                                Me.chkSleep.Checked = False
+                            End If
+
+                            'menu left
+                            btnSaveAs.Enabled = True
+                            btnDelete.Enabled = True
+
+                            'remember change state
+                            change = False
+                        End With
+
+                        Me.pnlEditor.Visible = True
+                        'scroll to top
+                        pnlBody.AutoScrollPosition = New Point(0, 0)
+                    Else
+                        WriteLog("frmScheduleEditor.LoadSchedule", "Schedule <u>" & key & "</u> not found.", EventLogEntryType.Error)
+                        dlg.dialog.MsgBox("Fail load schedule. Schedule not found.", MsgBoxStyle.Critical, Nothing, Nothing, False, Nothing, Nothing, Nothing, Nothing,
+                                          ctrl.btn.ButtonStyle.ActionPrimary, ctrl.btn.ButtonStyle.ActionDefault, ctrl.btn.ButtonStyle.ActionDefault, Nothing)
+                        btnCancel.PerformClick()
+                    End If
+                End Sub, Nothing, Nothing)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the screen into a schedule item. The list readers are passed in, so Save and Save As
+    ''' each read the rows through their own helpers. The sleep window is the start and end date
+    ''' when chkBaseOnStart is checked, otherwise the stored base.
+    ''' </summary>
+    Private Sub SetScheduleItem(ByVal dt As db.db_schedule.item, ByVal getkey_T As Func(Of ListViewItem, String), ByVal getkey_A As Func(Of ListViewItem, String), ByVal getsleep As Func(Of ListViewItem, db.db_schedule.sleep))
+        Dim start As New Date(dtDateStart.Value.Year, dtDateStart.Value.Month, dtDateStart.Value.Day, dtTimeStart.Value.Hour, dtTimeStart.Value.Minute, 0)
+        Dim [end] As New Date(dtDateEnd.Value.Year, dtDateEnd.Value.Month, dtDateEnd.Value.Day, dtTimeEnd.Value.Hour, dtTimeEnd.Value.Minute, 0)
+        With dt
+            ' A new schedule, or one whose start moved, runs next at its start.
+            If .key Is Nothing OrElse .start <> start Then .nexttrigger = start
+            .name = txtTitle.Text
+            .active = If(btnSetActiveInactive.Text = "Set Active", False, True)
+            .note = btnEditNote.Tag
+            .group = btnManageGroup.Tag
+            .ads = Me.lvAds.Items.Cast(Of ListViewItem)().Select(getkey_A).ToList()
+            .target = Me.lvTarget.Items.Cast(Of ListViewItem)().Select(getkey_T).ToList()
+            .action = Me.cboAction.SelectedIndex
+            .bumpstyle = Me.cboBumpStyle.SelectedIndex
+            ' One time only is stored as restart every 0, which is how the item reads it back.
+            .restart_every = If(Me.chkOneTimeOnly.Checked, 0, CInt(Me.numRestartEvery.Value))
+            .restart_every_type = Me.cboRestartEveryType.SelectedIndex
+            .renew_every = Me.numRenewPost.Value
+            .renew_every_type = Me.cboRenewPostType.SelectedIndex
+            .post_delay = Me.numPostDelay.Value
+            .post_delay_type = db.db_schedule.timetype.minutes
+            .bump_delay = Me.numBumpDelay.Value
+            .bump_delay_type = db.db_schedule.timetype.minutes
+            .start = start
+            .expired = If(Me.chkOneTimeOnly.Checked, start, [end])
+            .sleep = If(Me.chkSleep.Checked, Me.lvSleep.Items.Cast(Of ListViewItem)().Select(getsleep).ToList(), Nothing)
+            .basesleep_startdate = Me.chkBaseOnStart.Checked
+            .basesleep_start = If(Me.chkBaseOnStart.Checked, start, sleepbase_start)
+            .basesleep_end = If(Me.chkBaseOnStart.Checked, [end], sleepbase_end)
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Save and Save As need a title, at least one ad and at least one target; otherwise the
+    ''' notice at the top of the body says so.
+    ''' </summary>
+    Private Function IsScheduleReady() As Boolean
+        If Not txtTitle.Text = "" AndAlso Me.lvAds.Items.Count > 0 AndAlso Me.lvTarget.Items.Count > 0 Then Return True
+        pnlBody.AutoScrollPosition = New Point(0, 0)
+        noti.Show(ctrl.noti.ColorStyleType.ActionError, "Insufficient Information", "Please check the title, ads and target are provided", 5000, Nothing, True)
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Saves the schedule under its key (a new one gets its key from the store) and queues its next
+    ''' run with ScheduleManager, or removes the queue entry when it is inactive or has no next run.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If IsScheduleReady() Then
+            Dim cschedule As New db.db_schedule.collection(CURRENT_USER.email)
+            Dim dt As db.db_schedule.item = Nothing
+            If key IsNot Nothing Then dt = cschedule.GetFile(key, False)
+            If dt Is Nothing Then dt = New db.db_schedule.item With {.key = key, .index = cschedule.GetFileCount(Nothing)}
+            SetScheduleItem(dt, AddressOf Save_getkey_T, AddressOf Save_getkey_A, AddressOf Save_getsleep)
+
+            BGFunc(
+                Function()
+                    Dim file As db.db_schedule.item = cschedule.SaveFile(dt, False, False)
+                    If file IsNot Nothing Then
+                        If file.active AndAlso file.nexttrigger IsNot Nothing Then
+                            ScheduleManager.ScheduleManagerFunc.Create(file.nexttrigger.Value, CURRENT_USER.email, file.key, file.session)
+                        Else
+                            ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, file.key, Nothing)
+                        End If
+                    End If
+                    Return file
+                End Function,
+                Sub(result As db.db_schedule.item)
+                    If result IsNot Nothing Then
+                        Save_UpdateKey(result.key)
+                        btnDelete.Enabled = True
+                        btnSaveAs.Enabled = True
+                        change = False
+                        pnlBody.AutoScrollPosition = New Point(0, 0)
+                        noti.Show(ctrl.noti.ColorStyleType.ActionInformation, "Schedule Saved", result.name & " saved into database", 5000, My.Resources.disk32, True)
+
+                        'write log
+                        WriteLog("frmScheduleEditor.btnSave_Click", New WriteLogArg() {
+                                 New WriteLogArg("Action", "Save Schedule"),
+                                 New WriteLogArg("Key", result.key),
+                                 New WriteLogArg("Name", result.name),
+                                 New WriteLogArg("Schedule", result.ToString()),
+                                 New WriteLogArg("Active", If(result.active, "Active", "Inactive"))}, EventLogEntryType.SuccessAudit)
+                    Else
+                        WriteLog("frmScheduleEditor.btnSave_Click", New WriteLogArg() {
+                                 New WriteLogArg("Action", "Fail Save Schedule"),
+                                 New WriteLogArg("Key", dt.key),
+                                 New WriteLogArg("Name", dt.name)}, EventLogEntryType.Error)
+                    End If
+                End Sub, Nothing, Nothing)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Saves the screen as a new schedule under a name the user is asked for, then switches the
+    ''' editor to the copy.
+    ''' </summary>
+    Private Sub btnSaveAs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveAs.Click
+        If IsScheduleReady() Then
+            Dim title As String = dlg.dialog.InputBox(Of String)("Save " & thisScheduleTitle() & " as", "Copy of " & txtTitle.Text, Nothing, False, 1, Nothing, Nothing, Nothing, Nothing,
+                                                                 dlg.dialog.InputBoxType.Text, Nothing, Nothing, Windows.Forms.DialogResult.None, Nothing, Nothing,
+                                                                 ctrl.btn.ButtonStyle.ActionPrimary, ctrl.btn.ButtonStyle.ActionDefault)
+            If title IsNot Nothing Then
+                Dim cschedule As New db.db_schedule.collection(CURRENT_USER.email)
+                Dim dt As New db.db_schedule.item With {.key = Nothing, .index = cschedule.GetFileCount(Nothing)}
+                SetScheduleItem(dt, AddressOf SaveSetting_getkey_T, AddressOf SaveSetting_getkey_A, AddressOf SaveSetting_getsleep)
+                dt.name = title
+
+                BGFunc(
+                    Function()
+                        Dim file As db.db_schedule.item = cschedule.SaveFile(dt, False, False)
+                        If file IsNot Nothing AndAlso file.active AndAlso file.nexttrigger IsNot Nothing Then
+                            ScheduleManager.ScheduleManagerFunc.Create(file.nexttrigger.Value, CURRENT_USER.email, file.key, file.session)
+                        End If
+                        Return file
+                    End Function,
+                    Sub(result As db.db_schedule.item)
+                        If result IsNot Nothing Then
+                            ' From here the editor edits the copy.
+                            key = result.key
+                            txtTitle.Text = result.name
+                            change = False
+                            pnlBody.AutoScrollPosition = New Point(0, 0)
+                            noti.Show(ctrl.noti.ColorStyleType.ActionInformation, "Schedule Saved", result.name & " saved into database", 5000, My.Resources.disk32, True)
+
+                            'write log
+                            WriteLog("frmScheduleEditor.btnSaveAs_Click", New WriteLogArg() {
+                                     New WriteLogArg("Action", "Save Schedule As"),
+                                     New WriteLogArg("Key", result.key),
+                                     New WriteLogArg("Name", result.name),
+                                     New WriteLogArg("Schedule", result.ToString()),
+                                     New WriteLogArg("Active", If(result.active, "Active", "Inactive"))}, EventLogEntryType.SuccessAudit)
+                        Else
+                            WriteLog("frmScheduleEditor.btnSaveAs_Click", New WriteLogArg() {
+                                     New WriteLogArg("Action", "Fail Save Schedule As"),
+                                     New WriteLogArg("Name", dt.name)}, EventLogEntryType.Error)
+                        End If
+                    End Sub, Nothing, Nothing)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Asks for confirmation, then removes the queue entry and the stored schedule in the
+    ''' background (Delete_SaveFile); Delete_UpdateComplete logs and returns to the caller.
+    ''' </summary>
+    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        If dlg.dialog.MsgBox(String.Format("Are you sure to <b style='color:#a94442'>delete</b> " & thisScheduleTitle() & ".", 0),
+                             MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing, Nothing, False, Nothing, "Delete", Nothing, Nothing,
+                             ctrl.btn.ButtonStyle.ActionDanger, ctrl.btn.ButtonStyle.ActionDefault, ctrl.btn.ButtonStyle.ActionDefault,
+                             My.Resources.bin32) = Windows.Forms.DialogResult.Yes Then
+            BGFunc(Of Object, Boolean)(AddressOf Delete_SaveFile, AddressOf Delete_UpdateComplete, Nothing, False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Returns to the schedule list when the editor was opened from it, and to the report screen
+    ''' for any other caller.
+    ''' </summary>
+    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Select Case mysender.Name
+            Case "frmSchedule"
+                MAINFORM.Launch(Of frmSchedule)(MAINFORM.frmSchedule, Nothing, False, False)
+            Case Else
+                MAINFORM.Launch(Of frmReport)(MAINFORM.frmReport, Nothing, False, False)
+        End Select
+    End Sub
+
+    Private Sub btnEditNote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditNote.Click
+        Dim n As String = btnEditNote.Tag
+        Dim r As Windows.Forms.DialogResult
+        dlg.dialog.InputBox(Of String)(String.Format("Set <b>note</b> for " & thisScheduleTitle() & ".", 0), n, Nothing, False, 10, Nothing, Nothing, Nothing, Nothing,
+                                       dlg.dialog.InputBoxType.MultiLineText, Nothing, Nothing, r, Nothing, Nothing,
+                                       ctrl.btn.ButtonStyle.ActionPrimary, ctrl.btn.ButtonStyle.ActionDefault)
+        If r = Windows.Forms.DialogResult.OK Then
+            If Not n Is Nothing Then
+                If Not CStr(btnEditNote.Tag) = n Then change = True
+                btnEditNote.Tag = n
+            Else
+                btnEditNote.Tag = Nothing
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Picks the schedule's group from "Default" followed by the user's schedule groups in index
+    ''' order; the Delete_ group helpers read the store and the rows.
+    ''' </summary>
+    Private Sub btnManageGroup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnManageGroup.Click
+        Dim r As Windows.Forms.DialogResult
+        Dim i As Integer = 0
+
+        BGFunc(Of Object, List(Of db.db_groupschedule.item))(
+            AddressOf Delete_GroupCollection,
+            Sub(result As List(Of db.db_groupschedule.item))
+                Dim group As New List(Of String)
+                group.Add("Default")
+                If Not result Is Nothing AndAlso result.Count > 0 Then group.AddRange(result.OrderBy(Of Integer)(AddressOf Delete_order).Select(Of String)(AddressOf Delete_groupname))
+                dlg.dialog.InputBox(Of Int32)(String.Format("Set <b>group</b> for <b>{0}</b>.", thisScheduleTitle()), i, "Set Schedule Group", True, 1, 0, 0, group, Nothing,
+                                              dlg.dialog.InputBoxType.List, Nothing, Nothing, r, Nothing, Nothing,
+                                              ctrl.btn.ButtonStyle.ActionPrimary, ctrl.btn.ButtonStyle.ActionDefault)
+                If r = Windows.Forms.DialogResult.OK Then
+                    Dim groupkey As String = Nothing
+                    ' Position 0 is "Default", which is stored as a Nothing group key.
+                    If i > 0 Then groupkey = result.OrderBy(Of Integer)(AddressOf Delete_GroupIndex).Select(Of db.db_groupschedule.item)(AddressOf Delete_ChoiceGroup).ToList()(i - 1).key
+                    If Not CStr(btnManageGroup.Tag) = groupkey Then change = True
+                    btnManageGroup.Tag = groupkey
+                End If
+            End Sub, Nothing, Nothing)
+    End Sub
+
+    Private Sub btnSetActiveInactive_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetActiveInactive.Click
+        If btnSetActiveInactive.Text = "Set Active" Then
+            notiinactive.Hide()
+            btnSetActiveInactive.Image = My.Resources.check_16_deactive
+            btnSetActiveInactive.Text = "Set Inactive"
+        Else
+            notiinactive.Show()
+            btnSetActiveInactive.Image = My.Resources.check_16
+            btnSetActiveInactive.Text = "Set Active"
+        End If
+        change = True
+    End Sub
+
+    ''' <summary>
+    ''' Simulates the schedule as it stands on screen, saved or not.
+    ''' </summary>
+    Private Sub btnSimulation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSimulation.Click
+        Dim item As New db.db_schedule.item With {.key = key}
+        SetScheduleItem(item, AddressOf Save_getkey_T, AddressOf Save_getkey_A, AddressOf Save_getsleep)
+        MAINFORM.Launch(Of frmScheduleSimulation)(MAINFORM.frmScheduleSimulation, Nothing, False, False)
+        MAINFORM.frmScheduleSimulation.mysender = Me
+        MAINFORM.frmScheduleSimulation.schedule = item
+    End Sub
+
+    'SLEEP : add
+    Private Sub btnAddSleep_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddSleep.Click
+        ' Sleep rows hold minute offsets from the start of the same window UpdateSleepSchedule
+        ' checks them against.
+        Dim start, [end] As Date
+        If chkBaseOnStart.Checked = True Then
+            start = New Date(dtDateStart.Value.Year, dtDateStart.Value.Month, dtDateStart.Value.Day, dtTimeStart.Value.Hour, dtTimeStart.Value.Minute, 0)
+            [end] = New Date(dtDateEnd.Value.Year, dtDateEnd.Value.Month, dtDateEnd.Value.Day, dtTimeEnd.Value.Hour, dtTimeEnd.Value.Minute, 0)
+        Else
+            start = Me.sleepbase_start
+            [end] = Me.sleepbase_end
+        End If
+
+        Dim rtn As DialogResult
+        Dim frmo = OverlayForm(general.MAINFORM)
+        Dim f As New frmAddSleep()
+        f.mindate = start
+        f.maxdate = [end]
+        rtn = f.ShowDialog(Me)
+        frmo.Dispose()
+
+        If rtn = DialogResult.OK Then
+            Me.lvSleep.Items.Add(Create_CreateItemSleep(Me.lvSleep, New db.db_schedule.sleep(CInt((f.startdate - start).TotalMinutes), CInt((f.enddate - start).TotalMinutes))))
+            UpdateSleepSchedule()
+            Me.btnClearSleep.Enabled = True
+            lblSleep.Text = "Sleep [" & lvSleep.Items.Count & " Item]"
+
+            'set changed
+            change = True
+        End If
+    End Sub
+
 End Class
