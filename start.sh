@@ -3,6 +3,7 @@
 # services (stubs/guest, stubs/plugin); under Xvfb when there is no display. Builds first if needed.
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
+export MONO_MANAGED_WATCHER=1
 [ -f 008_main/src/bin/Debug/main.exe ] || dotnet build build.slnx -nologo -v q || exit 1
 mono stubs/guest/bin/Debug/guestservice.exe & guest=$!
 mono stubs/plugin/bin/Debug/pluginservice.exe & plugin=$!

@@ -136,9 +136,9 @@ Public Class frmInputBox
             Case dialog.InputBoxType.Calendar
                 dt.Visible = True
 
-                If min IsNot Nothing AndAlso IsDate(min) Then dt.MinDate = min Else dt.MinDate = DateTime.MinValue
+                If min IsNot Nothing AndAlso IsDate(min) Then dt.MinDate = min Else dt.MinDate = DateTimePicker.MinimumDateTime
 
-                If max IsNot Nothing AndAlso IsDate(max) Then dt.MaxDate = max Else dt.MaxDate = DateTime.MaxValue
+                If max IsNot Nothing AndAlso IsDate(max) Then dt.MaxDate = max Else dt.MaxDate = DateTimePicker.MaximumDateTime
 
                 If IsDate(value) Then
                     dt.Value = CType(value, DateTime)

@@ -1086,7 +1086,7 @@ Public Class frmSchedule
     ''' watcher off at once stops the other events from the same burst, and LoadSchedule runs after
     ''' a FuncTimer delay of 3000 and turns the watcher back on when it finishes.
     ''' </summary>
-    Private Sub wtch_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles wtch.Changed
+    Private Sub wtch_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles wtch.Changed, wtch.Created
         DisableWatch()
         generalFunc.FuncTimer(
             Sub()

@@ -342,16 +342,7 @@ Partial Public Class frmScheduleEditor
     Private Sub UpdateSleepSchedule()
         If Not Me.lvSleep.Items Is Nothing AndAlso Me.lvSleep.Items.Count > 0 Then
             Dim start, [end] As Date
-            ' With chkBaseOnStart checked, the base window takes the day from the date pickers and
-            ' the hour and minute from the time pickers, with seconds forced to 0. Otherwise the
-            ' sleepbase_start and sleepbase_end fields are used unchanged.
-            If chkBaseOnStart.Checked = True Then
-                start = New Date(dtDateStart.Value.Year, dtDateStart.Value.Month, dtDateStart.Value.Day, dtTimeStart.Value.Hour, dtTimeStart.Value.Minute, 0)
-                [end] = New Date(dtDateEnd.Value.Year, dtDateEnd.Value.Month, dtDateEnd.Value.Day, dtTimeEnd.Value.Hour, dtTimeEnd.Value.Minute, 0)
-            Else
-                start = Me.sleepbase_start
-                [end] = Me.sleepbase_end
-            End If
+            GetSleepBase(start, [end])
             For Each i As ListViewItem In Me.lvSleep.Items
                 Dim dts, dte As DateTime
                 dts = start.AddMinutes(i.Tag)
@@ -758,11 +749,6 @@ Partial Public Class frmScheduleEditor
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Me.Width = MAINFORM.MDIClient.Width
         Me.Height = MAINFORM.MDIClient.Height
-
-        ' lvAds_ColumnClick and lvTarget_ColumnClick hand clicks to SortColumn, which works
-        ' against these sorters.
-        Me.lvAds.ListViewItemSorter = New gen.ColumnSorter
-        Me.lvTarget.ListViewItemSorter = New gen.ColumnSorter
     End Sub
 
     ''' <summary>
@@ -783,6 +769,10 @@ Partial Public Class frmScheduleEditor
         ListViewColumnSize(Me.lvTarget, 1, 120)
     End Sub
 
+    ''' <summary>
+    ''' SortColumn puts a sorter on the list at the first click only, so the rows keep the order
+    ''' they are saved in until the user sorts them.
+    ''' </summary>
     Private Sub lvAds_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvAds.ColumnClick, lvTarget.ColumnClick
         SortColumn(sender, e)
     End Sub
@@ -941,12 +931,11 @@ Partial Public Class frmScheduleEditor
 
     ''' <summary>
     ''' Writes the screen into a schedule item. The list readers are passed in, so Save and Save As
-    ''' each read the rows through their own helpers. The sleep window is the start and end date
-    ''' when chkBaseOnStart is checked, otherwise the stored base.
+    ''' each read the rows through their own helpers.
     ''' </summary>
     Private Sub SetScheduleItem(ByVal dt As db.db_schedule.item, ByVal getkey_T As Func(Of ListViewItem, String), ByVal getkey_A As Func(Of ListViewItem, String), ByVal getsleep As Func(Of ListViewItem, db.db_schedule.sleep))
-        Dim start As New Date(dtDateStart.Value.Year, dtDateStart.Value.Month, dtDateStart.Value.Day, dtTimeStart.Value.Hour, dtTimeStart.Value.Minute, 0)
-        Dim [end] As New Date(dtDateEnd.Value.Year, dtDateEnd.Value.Month, dtDateEnd.Value.Day, dtTimeEnd.Value.Hour, dtTimeEnd.Value.Minute, 0)
+        Dim start As Date = PickerDate(dtDateStart, dtTimeStart)
+        Dim [end] As Date = PickerDate(dtDateEnd, dtTimeEnd)
         With dt
             ' A new schedule, or one whose start moved, runs next at its start.
             If .key Is Nothing OrElse .start <> start Then .nexttrigger = start
@@ -971,9 +960,30 @@ Partial Public Class frmScheduleEditor
             .expired = If(Me.chkOneTimeOnly.Checked, start, [end])
             .sleep = If(Me.chkSleep.Checked, Me.lvSleep.Items.Cast(Of ListViewItem)().Select(getsleep).ToList(), Nothing)
             .basesleep_startdate = Me.chkBaseOnStart.Checked
-            .basesleep_start = If(Me.chkBaseOnStart.Checked, start, sleepbase_start)
-            .basesleep_end = If(Me.chkBaseOnStart.Checked, [end], sleepbase_end)
+            GetSleepBase(.basesleep_start, .basesleep_end)
         End With
+    End Sub
+
+    ''' <summary>
+    ''' The day from the date picker and the hour and minute from the time picker, with seconds
+    ''' forced to 0.
+    ''' </summary>
+    Private Shared Function PickerDate(ByVal dtDate As DateTimePicker, ByVal dtTime As DateTimePicker) As Date
+        Return New Date(dtDate.Value.Year, dtDate.Value.Month, dtDate.Value.Day, dtTime.Value.Hour, dtTime.Value.Minute, 0)
+    End Function
+
+    ''' <summary>
+    ''' The window sleep offsets count from. With chkBaseOnStart checked it is the schedule's start
+    ''' and end date; otherwise the sleepbase_start and sleepbase_end fields are used unchanged.
+    ''' </summary>
+    Private Sub GetSleepBase(ByRef start As Date, ByRef [end] As Date)
+        If chkBaseOnStart.Checked = True Then
+            start = PickerDate(dtDateStart, dtTimeStart)
+            [end] = PickerDate(dtDateEnd, dtTimeEnd)
+        Else
+            start = Me.sleepbase_start
+            [end] = Me.sleepbase_end
+        End If
     End Sub
 
     ''' <summary>
@@ -988,8 +998,49 @@ Partial Public Class frmScheduleEditor
     End Function
 
     ''' <summary>
-    ''' Saves the schedule under its key (a new one gets its key from the store) and queues its next
-    ''' run with ScheduleManager, or removes the queue entry when it is inactive or has no next run.
+    ''' Saves the item in the background and queues its next run with ScheduleManager, or removes
+    ''' its queue entry when it is inactive or has no next run, as the schedule list does. On success
+    ''' saved takes the stored item, then the screen counts as unchanged.
+    ''' </summary>
+    Private Sub SaveSchedule(ByVal dt As db.db_schedule.item, ByVal source As String, ByVal action As String, ByVal saved As Action(Of db.db_schedule.item))
+        BGFunc(
+            Function()
+                Dim cschedule As New db.db_schedule.collection(CURRENT_USER.email)
+                Dim file As db.db_schedule.item = cschedule.SaveFile(dt, False, False)
+                If file IsNot Nothing Then
+                    If file.active AndAlso file.nexttrigger IsNot Nothing Then
+                        ScheduleManager.ScheduleManagerFunc.Create(file.nexttrigger.Value, CURRENT_USER.email, file.key, file.session)
+                    Else
+                        ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, file.key, Nothing)
+                    End If
+                End If
+                Return file
+            End Function,
+            Sub(result As db.db_schedule.item)
+                If result IsNot Nothing Then
+                    saved.Invoke(result)
+                    change = False
+                    pnlBody.AutoScrollPosition = New Point(0, 0)
+                    noti.Show(ctrl.noti.ColorStyleType.ActionInformation, "Schedule Saved", result.name & " saved into database", 5000, My.Resources.disk32, True)
+
+                    'write log
+                    WriteLog(source, New WriteLogArg() {
+                             New WriteLogArg("Action", action),
+                             New WriteLogArg("Key", result.key),
+                             New WriteLogArg("Name", result.name),
+                             New WriteLogArg("Schedule", result.ToString()),
+                             New WriteLogArg("Active", If(result.active, "Active", "Inactive"))}, EventLogEntryType.SuccessAudit)
+                Else
+                    WriteLog(source, New WriteLogArg() {
+                             New WriteLogArg("Action", "Fail " & action),
+                             New WriteLogArg("Key", dt.key),
+                             New WriteLogArg("Name", dt.name)}, EventLogEntryType.Error)
+                End If
+            End Sub, Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the schedule under its key; a new one gets its key from the store.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If IsScheduleReady() Then
@@ -999,41 +1050,12 @@ Partial Public Class frmScheduleEditor
             If dt Is Nothing Then dt = New db.db_schedule.item With {.key = key, .index = cschedule.GetFileCount(Nothing)}
             SetScheduleItem(dt, AddressOf Save_getkey_T, AddressOf Save_getkey_A, AddressOf Save_getsleep)
 
-            BGFunc(
-                Function()
-                    Dim file As db.db_schedule.item = cschedule.SaveFile(dt, False, False)
-                    If file IsNot Nothing Then
-                        If file.active AndAlso file.nexttrigger IsNot Nothing Then
-                            ScheduleManager.ScheduleManagerFunc.Create(file.nexttrigger.Value, CURRENT_USER.email, file.key, file.session)
-                        Else
-                            ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, file.key, Nothing)
-                        End If
-                    End If
-                    Return file
-                End Function,
-                Sub(result As db.db_schedule.item)
-                    If result IsNot Nothing Then
-                        Save_UpdateKey(result.key)
-                        btnDelete.Enabled = True
-                        btnSaveAs.Enabled = True
-                        change = False
-                        pnlBody.AutoScrollPosition = New Point(0, 0)
-                        noti.Show(ctrl.noti.ColorStyleType.ActionInformation, "Schedule Saved", result.name & " saved into database", 5000, My.Resources.disk32, True)
-
-                        'write log
-                        WriteLog("frmScheduleEditor.btnSave_Click", New WriteLogArg() {
-                                 New WriteLogArg("Action", "Save Schedule"),
-                                 New WriteLogArg("Key", result.key),
-                                 New WriteLogArg("Name", result.name),
-                                 New WriteLogArg("Schedule", result.ToString()),
-                                 New WriteLogArg("Active", If(result.active, "Active", "Inactive"))}, EventLogEntryType.SuccessAudit)
-                    Else
-                        WriteLog("frmScheduleEditor.btnSave_Click", New WriteLogArg() {
-                                 New WriteLogArg("Action", "Fail Save Schedule"),
-                                 New WriteLogArg("Key", dt.key),
-                                 New WriteLogArg("Name", dt.name)}, EventLogEntryType.Error)
-                    End If
-                End Sub, Nothing, Nothing)
+            SaveSchedule(dt, "frmScheduleEditor.btnSave_Click", "Save Schedule",
+                         Sub(result As db.db_schedule.item)
+                             Save_UpdateKey(result.key)
+                             btnDelete.Enabled = True
+                             btnSaveAs.Enabled = True
+                         End Sub)
         End If
     End Sub
 
@@ -1052,36 +1074,12 @@ Partial Public Class frmScheduleEditor
                 SetScheduleItem(dt, AddressOf SaveSetting_getkey_T, AddressOf SaveSetting_getkey_A, AddressOf SaveSetting_getsleep)
                 dt.name = title
 
-                BGFunc(
-                    Function()
-                        Dim file As db.db_schedule.item = cschedule.SaveFile(dt, False, False)
-                        If file IsNot Nothing AndAlso file.active AndAlso file.nexttrigger IsNot Nothing Then
-                            ScheduleManager.ScheduleManagerFunc.Create(file.nexttrigger.Value, CURRENT_USER.email, file.key, file.session)
-                        End If
-                        Return file
-                    End Function,
-                    Sub(result As db.db_schedule.item)
-                        If result IsNot Nothing Then
-                            ' From here the editor edits the copy.
-                            key = result.key
-                            txtTitle.Text = result.name
-                            change = False
-                            pnlBody.AutoScrollPosition = New Point(0, 0)
-                            noti.Show(ctrl.noti.ColorStyleType.ActionInformation, "Schedule Saved", result.name & " saved into database", 5000, My.Resources.disk32, True)
-
-                            'write log
-                            WriteLog("frmScheduleEditor.btnSaveAs_Click", New WriteLogArg() {
-                                     New WriteLogArg("Action", "Save Schedule As"),
-                                     New WriteLogArg("Key", result.key),
-                                     New WriteLogArg("Name", result.name),
-                                     New WriteLogArg("Schedule", result.ToString()),
-                                     New WriteLogArg("Active", If(result.active, "Active", "Inactive"))}, EventLogEntryType.SuccessAudit)
-                        Else
-                            WriteLog("frmScheduleEditor.btnSaveAs_Click", New WriteLogArg() {
-                                     New WriteLogArg("Action", "Fail Save Schedule As"),
-                                     New WriteLogArg("Name", dt.name)}, EventLogEntryType.Error)
-                        End If
-                    End Sub, Nothing, Nothing)
+                SaveSchedule(dt, "frmScheduleEditor.btnSaveAs_Click", "Save Schedule As",
+                             Sub(result As db.db_schedule.item)
+                                 ' From here the editor edits the copy.
+                                 key = result.key
+                                 txtTitle.Text = result.name
+                             End Sub)
             End If
         End If
     End Sub
@@ -1184,13 +1182,7 @@ Partial Public Class frmScheduleEditor
         ' Sleep rows hold minute offsets from the start of the same window UpdateSleepSchedule
         ' checks them against.
         Dim start, [end] As Date
-        If chkBaseOnStart.Checked = True Then
-            start = New Date(dtDateStart.Value.Year, dtDateStart.Value.Month, dtDateStart.Value.Day, dtTimeStart.Value.Hour, dtTimeStart.Value.Minute, 0)
-            [end] = New Date(dtDateEnd.Value.Year, dtDateEnd.Value.Month, dtDateEnd.Value.Day, dtTimeEnd.Value.Hour, dtTimeEnd.Value.Minute, 0)
-        Else
-            start = Me.sleepbase_start
-            [end] = Me.sleepbase_end
-        End If
+        GetSleepBase(start, [end])
 
         Dim rtn As DialogResult
         Dim frmo = OverlayForm(general.MAINFORM)
