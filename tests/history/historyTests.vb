@@ -8,28 +8,13 @@ Imports Xunit
 ''' the test stores and a Facebook stand-in store that holds them.
 ''' </summary>
 Public Class historyTests
-    Implements IDisposable
+    Inherits pageTests
 
     Private ReadOnly fbdir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        AddHandler Application.ThreadException, AddressOf OnError
         Directory.CreateDirectory(fbdir)
         Environment.SetEnvironmentVariable("FB_DATA", fbdir)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler Application.ThreadException, AddressOf OnError
-        general.CURRENT_USER = Nothing
-        general.MAINFORM = Nothing
-        dlg.dialog.MAINFORM = Nothing
-    End Sub
-
-    ''' <summary>
-    ''' Under Mono the user32 calls and the layout throw on the window thread at times (README); with
-    ''' a handler Mono goes on instead of showing its exception dialog. The results tell the rest.
-    ''' </summary>
-    Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
     End Sub
 
     ''' <summary>
@@ -95,7 +80,7 @@ Public Class historyTests
         Using f = OpenHistory("h5@example.com")
             For Each job In {New With {.post = made(0), .button = f.frmHistory.btnDelete}, New With {.post = made(1), .button = f.frmHistory.btnUnmonitor}}
                 f.frmHistory.lv.Items(job.post.key).Checked = True
-                dialogTest.Answer(Of dlg.frmMsgBox)(Sub(m) dialogTest.Find(Of ctrl.btn)(m, "PrimaryButton").PerformClick())
+                Answer(Of dlg.frmMsgBox)()
                 job.button.PerformClick()
                 mainTests.WaitFor(Function() Not f.frmHistory.pnlWork.Visible AndAlso f.frmHistory.lv.Items(job.post.key) Is Nothing)
                 Assert.False(New db_posthistory.collection("h5@example.com").IsExists(job.post.key))
