@@ -33,6 +33,8 @@ Public Class pluginTests
     Public Sub Dispose() Implements IDisposable.Dispose
         RemoveHandler Application.ThreadException, AddressOf OnError
         main.general.CURRENT_USER = Nothing
+        main.general.MAINFORM = Nothing
+        dlg.dialog.MAINFORM = Nothing
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldconfig)
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
     End Sub
