@@ -5,7 +5,7 @@ Imports Xunit
 ''' </summary>
 Public Class dialogTest
 
-    Private Shared Sub Answer(Of F As Form)(act As Action(Of F))
+    Friend Shared Sub Answer(Of F As Form)(act As Action(Of F))
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                Dim frm = Application.OpenForms.OfType(Of F)().FirstOrDefault()
@@ -21,7 +21,7 @@ Public Class dialogTest
     ''' <summary>
     ''' A control of the dialog by its designer name.
     ''' </summary>
-    Private Shared Function Find(Of C As Control)(f As Form, name As String) As C
+    Friend Shared Function Find(Of C As Control)(f As Form, name As String) As C
         Return CType(f.Controls.Find(name, True)(0), C)
     End Function
 
