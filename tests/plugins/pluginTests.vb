@@ -42,7 +42,7 @@ Public Class pluginTests
         errors.Add(e.Exception)
     End Sub
 
-    Private Shared Sub [When](cond As Func(Of Boolean), act As Action)
+    Friend Shared Sub [When](cond As Func(Of Boolean), act As Action)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                If cond() Then
