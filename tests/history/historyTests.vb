@@ -10,12 +10,7 @@ Imports Xunit
 Public Class historyTests
     Inherits pageTests
 
-    Private ReadOnly fbdir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        Directory.CreateDirectory(fbdir)
-        Environment.SetEnvironmentVariable("FB_DATA", fbdir)
-    End Sub
+    Private ReadOnly fbdir As String = Environment.GetEnvironmentVariable("FB_DATA")
 
     ''' <summary>
     ''' Ann's account on the stand-in with the posts 2001_1 and 2001_2 in the group 2001, and one
@@ -80,7 +75,7 @@ Public Class historyTests
         Using f = OpenHistory("h5@example.com")
             For Each job In {New With {.post = made(0), .button = f.frmHistory.btnDelete}, New With {.post = made(1), .button = f.frmHistory.btnUnmonitor}}
                 f.frmHistory.lv.Items(job.post.key).Checked = True
-                Answer(Of dlg.frmMsgBox)()
+                Reply(Of dlg.frmMsgBox)()
                 job.button.PerformClick()
                 mainTests.WaitFor(Function() Not f.frmHistory.pnlWork.Visible AndAlso f.frmHistory.lv.Items(job.post.key) Is Nothing)
                 Assert.False(New db_posthistory.collection("h5@example.com").IsExists(job.post.key))
