@@ -276,7 +276,7 @@ Public Class frmHistory
     ''' <summary>
     ''' Does nothing while offline except hide the preview panel and show an error. Online, it shows
     ''' the loading overlay, reads the record by key on a worker, and then runs AutoLogin in
-    ''' wbPreviewAUTH. The AutoLogin callback reveals wbPreview and restores the title.
+    ''' wbPreviewAUTH. The AutoLogin callback opens the post in wbPreview and restores the title.
     ''' </summary>
     Private Sub ShowPreview(ByVal key As String)
         If NETWORKAVAIABLE Then
@@ -319,6 +319,7 @@ Public Class frmHistory
                                                         Sub(result1 As fb.login.loginFunc.AutoLoginResult)
                                                             ' The view is restored whatever result1 holds; the
                                                             ' result is not inspected.
+                                                            wbPreview.Navigate(FBURL(FBurltype.Normal, True) & result.url)
                                                             pnlWBPreviewBack.BackColor = Color.FromKnownColor(KnownColor.ControlDark)
                                                             wbPreview.Visible = True
                                                             ploadingicon_preview.Visible = False
@@ -573,6 +574,7 @@ Public Class frmHistory
                                             tar_posthistory.lastbump = Now
                                             tar_posthistory.totalbump += 1
                                             tar_dbcol.SaveFile(tar_posthistory, False, True)
+                                            SetBumpCount(CURRENT_USER.email)
                                         End If
 
                                         ' This result falls back to a comment, using the randomly
@@ -604,6 +606,7 @@ Public Class frmHistory
                                                     tar_posthistory.lastbump = Now
                                                     tar_posthistory.totalbump += 1
                                                     tar_dbcol.SaveFile(tar_posthistory, False, True)
+                                                    SetBumpCount(CURRENT_USER.email)
 
                                                     ' Advancing moves prgAll to the next index. The next
                                                     ' RecurDoBump then starts either after a countdown
@@ -688,6 +691,7 @@ Public Class frmHistory
                                         tar_posthistory.lastbump = Now
                                         tar_posthistory.totalbump += 1
                                         tar_dbcol.SaveFile(tar_posthistory, False, True)
+                                        SetBumpCount(CURRENT_USER.email)
 
                                         If prgAll.Value + 1 < prgAll.Maximum Then
                                             prgAll.Value += 1 : lblAll.Text = prgAll.Value & "/" & prgAll.Maximum

@@ -98,8 +98,9 @@ Public Class frmLog
 
 
     ''' <summary>
-    ''' Rebuilds the browser page for the active view. In the event log view it also clears the list
-    ''' and starts the background read, which bw_ProgressChanged and bw_RunWorkerCompleted finish.
+    ''' Rebuilds the browser page for the active view. It also clears the list and starts the
+    ''' background read, which bw_ProgressChanged and bw_RunWorkerCompleted finish for the event log
+    ''' and ShowHTMLList for the HTML log.
     ''' </summary>
     Private Sub LoadLog()
         If HTMLReport Then
@@ -131,6 +132,9 @@ Public Class frmLog
                                                                       wb.Visible = True
                                                                       wb.Document.Write(doc)
                                                                   End Sub, 120000)
+            lv.Items.Clear()
+            lv.BeginUpdate()
+            generalFunc.BGFunc(Of Object, List(Of db.db_html.item))(AddressOf LoadHTMLList, AddressOf ShowHTMLList, Nothing, Nothing)
         Else
             lblFormTitle.Text = "Event Log"
             pnlFormTitle.Visible = False

@@ -59,7 +59,7 @@ Public Class frmManageGroup
     ''' <summary>
     ''' Passes a column header click on to the shared SortColumn helper.
     ''' </summary>
-    Private Sub lv_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lv_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lv.ColumnClick
         SortColumn(sender, e)
     End Sub
 

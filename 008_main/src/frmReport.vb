@@ -109,12 +109,17 @@ Public Class frmReport
                     Return Nothing
                 End Function,
                 Sub(items As List(Of db_report.item))
+                    ' Rows are matched to entries by position: a row already shown is replaced and
+                    ' the rest are added. No entries come back as Nothing, which counts as 0.
+                    Dim cnt As Integer = If(items Is Nothing, 0, items.Count)
+                    For i = 0 To cnt - 1
+                        If i < lv.Items.Count Then lv.Items(i) = CreateReportItem(items(i)) Else lv.Items.Add(CreateReportItem(items(i)))
+                    Next
                     ' Drops surplus rows from the end when fewer entries come back than rows are
                     ' shown. With 10 rows and 7 entries the loop removes indices 9, 8 and 7.
                     ' Counting down keeps the remaining indices valid while it removes.
-                    Dim cnt As Integer = items.Count
                     If cnt < lv.Items.Count Then
-                        For i = lv.Items.Count - 1 To items.Count Step -1
+                        For i = lv.Items.Count - 1 To cnt Step -1
                             lv.Items(i).Remove()
                         Next
                     End If
@@ -145,6 +150,27 @@ Public Class frmReport
                 Nothing, Nothing)
         End If
     End Sub
+    ''' <summary>
+    ''' Builds one row in the designer's column order: icon, date, +delay, activity, schedule,
+    ''' target, ads and description. The schedule, target and ads cells keep their record keys in
+    ''' Tag, where IsContain and GetKey look for them. Rows made on the same day share one group.
+    ''' </summary>
+    Private Function CreateReportItem(i As db_report.item) As ListViewItem
+        Dim item As New ListViewItem
+        item.Text = ""
+        item.ImageIndex = i.icon
+        item.SubItems.Add(generalFunc.DateFormat(i.date, generalFunc.DateFormatType.FullNotCurrentYear, "Never")).Tag = i.date
+        item.SubItems.Add(Format(i.delay, "#,##0"))
+        item.SubItems.Add(i.action.ToString)
+        item.SubItems.Add(i.schedule_name).Tag = i.schedule_key
+        item.SubItems.Add(i.target_name).Tag = i.target_key
+        item.SubItems.Add(i.ads_name).Tag = i.ads_key
+        item.SubItems.Add(TranslateDescription(i.description))
+        Dim grpkey As String = Format(i.date, "yyyyMMdd")
+        If lv.Groups(grpkey) Is Nothing Then lv.Groups.Add(grpkey, generalFunc.DateFormat(i.date, generalFunc.DateFormatType.Full, "Never")).Tag = generalFunc.DateFormat(i.date, generalFunc.DateFormatType.Full, "Never")
+        item.Group = lv.Groups(grpkey)
+        Return item
+    End Function
     ''' <summary>
     ''' Every selection change collapses the tools panel, so it only opens again through the Tools
     ''' button and then reflects the current selection.
@@ -227,10 +253,10 @@ Public Class frmReport
                             ' editor only when GetKey returns exactly one key. The target group
                             ' has no edit button.
                             If lv.SelectedItems.Count = 1 Then
-                                ' IsContain checks the Tag of subitem 3, 4 or 5 across the
+                                ' IsContain checks the Tag of subitem 4, 5 or 6 across the
                                 ' selection. Any one selected row with a key is enough to enable
                                 ' the whole group.
-                                If IsContain(3) Then
+                                If IsContain(4) Then
                                     lblSchedule.Enabled = True
                                     btn_schedule_deactive.Enabled = True
                                     btn_schedule_edit.Enabled = True
@@ -242,7 +268,7 @@ Public Class frmReport
                                     btn_schedule_delete.Enabled = False
                                 End If
 
-                                If IsContain(4) Then
+                                If IsContain(6) Then
                                     lblAds.Enabled = True
                                     btn_ads_deactive.Enabled = True
                                     btn_ads_edit.Enabled = True
@@ -264,7 +290,7 @@ Public Class frmReport
                                     btn_target_delete.Enabled = False
                                 End If
                             Else
-                                If IsContain(3) Then
+                                If IsContain(4) Then
                                     lblSchedule.Enabled = True
                                     btn_schedule_deactive.Enabled = True
                                     btn_schedule_edit.Enabled = False
@@ -276,7 +302,7 @@ Public Class frmReport
                                     btn_schedule_delete.Enabled = False
                                 End If
 
-                                If IsContain(4) Then
+                                If IsContain(6) Then
                                     lblAds.Enabled = True
                                     btn_ads_deactive.Enabled = True
                                     btn_ads_edit.Enabled = False
@@ -417,12 +443,12 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Schedule keys come from subitem 3 Tags. The dialog counts distinct keys, not rows, so three
+    ''' Schedule keys come from subitem 4 Tags. The dialog counts distinct keys, not rows, so three
     ''' rows sharing two schedules read "delete 2 selected schedule". The list of keys is passed as
     ''' the background argument.
     ''' </summary>
     Private Sub btn_schedule_delete_Click(sender As Object, e As EventArgs) Handles btn_schedule_delete.Click
-        Dim key As List(Of String) = GetKey(3)
+        Dim key As List(Of String) = GetKey(4)
         If key IsNot Nothing AndAlso key.Count > 0 Then
             Dim msg As String = String.Format("Are you sure to <b style='color:#a94442'>delete</b> {0} selected schedule.", key.Count)
             Dim DontAskAgain As Boolean = False
@@ -438,7 +464,11 @@ Public Class frmReport
                         Return True
                     End Function,
                     Sub(result As Boolean)
+                        ' The schedule module's queued runs go as well, as on the schedule list.
                         If result Then
+                            For Each k In key
+                                ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, k, Nothing)
+                            Next
                         End If
                     End Sub,
                     key, False)
@@ -446,12 +476,12 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Ads keys come from subitem 5 Tags. After deletion, the ads form reloads only if its default
+    ''' Ads keys come from subitem 6 Tags. After deletion, the ads form reloads only if its default
     ''' instance already exists. Checking My.Forms.m_frmAds avoids creating a new instance, which
     ''' reading frmAds would do.
     ''' </summary>
     Private Sub btn_ads_delete_Click(sender As Object, e As EventArgs) Handles btn_ads_delete.Click
-        Dim key As List(Of String) = GetKey(5)
+        Dim key As List(Of String) = GetKey(6)
         If key IsNot Nothing AndAlso key.Count > 0 Then
             Dim msg As String = String.Format("Are you sure to <b style='color:#a94442'>delete</b> {0} selected ads.", key.Count)
             Dim DontAskAgain As Boolean = False
@@ -476,11 +506,11 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Target keys come from subitem 4 Tags. The target form is refreshed only if its default
+    ''' Target keys come from subitem 5 Tags. The target form is refreshed only if its default
     ''' instance already exists.
     ''' </summary>
     Private Sub btn_target_delete_Click(sender As Object, e As EventArgs) Handles btn_target_delete.Click
-        Dim key As List(Of String) = GetKey(4)
+        Dim key As List(Of String) = GetKey(5)
         If key IsNot Nothing AndAlso key.Count > 0 Then
             Dim msg As String = String.Format("Are you sure to <b style='color:#a94442'>delete</b> {0} selected target.", key.Count)
             Dim DontAskAgain As Boolean = False
@@ -509,7 +539,7 @@ Public Class frmReport
     ''' is skipped, so the loop never fails on a missing file.
     ''' </summary>
     Private Sub btn_schedule_deactive_Click(sender As Object, e As EventArgs) Handles btn_schedule_deactive.Click
-        Dim key As List(Of String) = GetKey(3)
+        Dim key As List(Of String) = GetKey(4)
         If key IsNot Nothing AndAlso key.Count > 0 Then
             Dim msg As String = String.Format("Are you sure to <b>deactive</b> {0} selected schedule.", key.Count)
             Dim DontAskAgain As Boolean = False
@@ -529,7 +559,11 @@ Public Class frmReport
                         Return True
                     End Function,
                     Sub(result As Boolean)
+                        ' The schedule module's queued runs go as well, as on the schedule list.
                         If result Then
+                            For Each k In key
+                                ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, k, Nothing)
+                            Next
                         End If
                     End Sub,
                     key, False)
@@ -537,11 +571,11 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Ads keys come from subitem 5 Tags, as in the ads delete handler. An existing ads form is
+    ''' Ads keys come from subitem 6 Tags, as in the ads delete handler. An existing ads form is
     ''' reloaded afterwards.
     ''' </summary>
     Private Sub btn_ads_deactive_Click(sender As Object, e As EventArgs) Handles btn_ads_deactive.Click
-        Dim key As List(Of String) = GetKey(5)
+        Dim key As List(Of String) = GetKey(6)
         If key IsNot Nothing AndAlso key.Count > 0 Then
             Dim msg As String = String.Format("Are you sure to <b>deactive</b> {0} selected ads.", key.Count)
             Dim DontAskAgain As Boolean = False
@@ -570,11 +604,11 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Target keys come from subitem 4 Tags. Missing files are skipped, and an existing target form
+    ''' Target keys come from subitem 5 Tags. Missing files are skipped, and an existing target form
     ''' is reloaded afterwards.
     ''' </summary>
     Private Sub btn_target_deactive_Click(sender As Object, e As EventArgs) Handles btn_target_deactive.Click
-        Dim key As List(Of String) = GetKey(4)
+        Dim key As List(Of String) = GetKey(5)
         If key IsNot Nothing AndAlso key.Count > 0 Then
             Dim msg As String = String.Format("Are you sure to <b>deactive</b> {0} selected target.", key.Count)
             Dim DontAskAgain As Boolean = False
@@ -607,7 +641,7 @@ Public Class frmReport
     ''' Launch returns, on the instance that MAINFORM.frmAdsEditor refers to.
     ''' </summary>
     Private Sub btn_ads_edit_Click(sender As Object, e As EventArgs) Handles btn_ads_edit.Click
-        Dim key As List(Of String) = GetKey(5)
+        Dim key As List(Of String) = GetKey(6)
         If key IsNot Nothing AndAlso key.Count = 1 Then
             MAINFORM.Launch(Of frmAdsEditor)(MAINFORM.frmAdsEditor, Nothing, False, False)
             MAINFORM.frmAdsEditor.mysender = Me
@@ -619,7 +653,7 @@ Public Class frmReport
     ''' this form to the schedule editor that MAINFORM launched.
     ''' </summary>
     Private Sub btn_schedule_edit_Click(sender As Object, e As EventArgs) Handles btn_schedule_edit.Click
-        Dim key As List(Of String) = GetKey(3)
+        Dim key As List(Of String) = GetKey(4)
         If key IsNot Nothing AndAlso key.Count = 1 Then
             MAINFORM.Launch(Of frmScheduleEditor)(MAINFORM.frmScheduleEditor, Nothing, False, False)
             MAINFORM.frmScheduleEditor.mysender = Me
