@@ -62,6 +62,8 @@ Public Class frmHistoryControl
         If tabBump.TabPages.Count = 1 Then btnDeleteBump.Enabled = False
     End Sub
     Private Sub tabBump_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabBump.SelectedIndexChanged
+        ' Mono raises this with no tab selected while TabPages.Clear empties the control (README).
+        If tabBump.SelectedIndex < 0 Then Exit Sub
         txtBump.Text = CStr(tabBump.TabPages.Item(tabBump.SelectedIndex).Tag)
         txtBump.Focus()
     End Sub
