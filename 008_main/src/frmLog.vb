@@ -160,7 +160,7 @@ Public Class frmLog
                 doc += "</html>"
 
                 Call gen.html.htmlFunc.NavigateTo(wb, "about:blank", Sub()
-                                                                          wb.Document.Write(doc)
+                                                                          If wb.Document IsNot Nothing Then wb.Document.Write(doc)
 
                                                                           ' With more than 100 entries the title is hidden and
                                                                           ' a bar appears, its maximum set to the entry count;

@@ -210,9 +210,10 @@ Public Class frmRequestCode
 
                        ' Navigating to about:blank first gives the control a document that OpenNew
                        ' and Write can replace.
+                       ' There is no document under Mono (README): the terms are then not shown.
                        wb.Navigate("about:blank")
-                       wb.Document.OpenNew(False)
-                       wb.Document.Write(str)
+                       If wb.Document IsNot Nothing Then wb.Document.OpenNew(False)
+                       If wb.Document IsNot Nothing Then wb.Document.Write(str)
                        p2.BringToFront()
 
                        ' The previous type index is kept so that an account change leaves the same

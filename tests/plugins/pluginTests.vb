@@ -39,7 +39,7 @@ Public Class pluginTests
                        Select(Function(f) Assembly.Load(File.ReadAllBytes(f)).GetTypes().First(Function(t) GetType(plugin.IPlugin).IsAssignableFrom(t))).
                        Select(Function(t) CType(Activator.CreateInstance(t), plugin.IPlugin)).ToDictionary(Function(p) p.Name))
 
-    Private Shared Sub [When](cond As Func(Of Boolean), act As Action)
+    Friend Shared Sub [When](cond As Func(Of Boolean), act As Action)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                If cond() Then

@@ -314,8 +314,12 @@ Public Module generalFunc
         BGFunc(Function() IsWorkModuleRun(), callback)
     End Sub
 
+    ''' <summary>
+    ''' Starts path with args. The path takes this system's separator: Mono gives a started .exe the
+    ''' folder before the last "/" as its own, and loads its libraries from there.
+    ''' </summary>
     Public Sub ProcessStart(path As String, Optional args As String = Nothing)
-        Process.Start(path, args)
+        Process.Start(path.Replace("\"c, System.IO.Path.DirectorySeparatorChar), args)
     End Sub
 
     Public Function IsWinXP() As Boolean

@@ -460,7 +460,9 @@ Public Module htmlFunc
             wb.AllowNavigation = True
         End If
         FuncTimer(Sub()
-                      If wb.ReadyState = WebBrowserReadyState.Complete AndAlso Not wb.IsBusy Then
+                      ' Mono has no engine behind WebBrowser (README): no page ever loads, so the
+                      ' caller goes on at once.
+                      If (wb.ReadyState = WebBrowserReadyState.Complete AndAlso Not wb.IsBusy) OrElse Type.GetType("Mono.Runtime") IsNot Nothing Then
                           ClearMemory()
                           callback.Invoke(True)
                       Else
