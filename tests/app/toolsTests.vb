@@ -4,36 +4,12 @@ Imports main
 Imports gen.setting
 Imports Xunit
 Imports tests.mainTests
-Imports tests.pluginTests
 
 ''' <summary>
-''' The main window's own tools and the settings pages as a user reaches them from frmMain, with the
-''' guest service stand-in on the address main.exe.config gives.
+''' The main window's own tools and the settings pages, as a user reaches them from frmMain.
 ''' </summary>
 Public Class toolsTests
-    Implements IDisposable
-
-    Private ReadOnly datadir As String = Path.Combine(Path.GetTempPath(), "guest-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
-
-    ' As the program's own UnhandledException handler does, an error in a handler is let pass and
-    ' the program goes on (under Mono the user32 calls of LoadBaseUI fail, README).
-    Public Sub New()
-        server.Start()
-        AddHandler Application.ThreadException, AddressOf OnError
-    End Sub
-
-    Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler Application.ThreadException, AddressOf OnError
-        server.Stop()
-        Directory.Delete(datadir, True)
-        general.CURRENT_USER = Nothing
-        general.MAINFORM = Nothing
-        dlg.dialog.MAINFORM = Nothing
-    End Sub
+    Inherits pageTests
 
     ''' <summary>
     ''' A click on a control that has no PerformClick (panel, link label), as the mouse gives it.
@@ -46,8 +22,7 @@ Public Class toolsTests
     ''' Answers the next message box with its first button (Yes, OK or the caption given there).
     ''' </summary>
     Private Shared Sub Confirm()
-        Dim box As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Name = "frmMsgBox" AndAlso o.Visible)
-        [When](Function() box() IsNot Nothing, Sub() CType(box().Controls.Find("PrimaryButton", True)(0), ctrl.btn).PerformClick())
+        dialogTest.Answer(Of dlg.frmMsgBox)(Sub(b) dialogTest.Find(Of ctrl.btn)(b, "PrimaryButton").PerformClick())
     End Sub
 
     ''' <summary>
@@ -118,19 +93,19 @@ Public Class toolsTests
                 Dim key As String = Nothing, price As String = Nothing
                 Dim rc As Func(Of frmRequestCode) = Function() Application.OpenForms.OfType(Of frmRequestCode).FirstOrDefault()
                 ' Options (the longest period, MYR), then the terms, then the invoice; Pay Later closes it.
-                [When](Function() rc() IsNot Nothing AndAlso CDbl(rc().capPrice.Tag) > 0,
+                pluginTests.When(Function() rc() IsNot Nothing AndAlso CDbl(rc().capPrice.Tag) > 0,
                        Sub()
                            price = rc().capPrice.Text
                            rc().btn_next_2.PerformClick()
                            rc().btn_next_1.PerformClick()
-                           [When](Function() rc().p4.Parent.Controls.GetChildIndex(rc().p4) = 0,
+                           pluginTests.When(Function() rc().p4.Parent.Controls.GetChildIndex(rc().p4) = 0,
                                   Sub()
                                       key = rc().capPaymentID2.Text
                                       rc().btn_cancel_4.PerformClick()
                                   End Sub)
                        End Sub)
                 Dim deadline = Now.AddSeconds(30)
-                [When](Function() Now > deadline OrElse key IsNot Nothing, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).Reverse().ToList().ForEach(Sub(o) o.Close()))
+                pluginTests.When(Function() Now > deadline OrElse key IsNot Nothing, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).Reverse().ToList().ForEach(Sub(o) o.Close()))
                 Click(f.lblExpDate)
                 Assert.Equal("MYR 60.00", price)
                 Dim stored = XElement.Load(Path.Combine(datadir, "payment", key & ".xml"))

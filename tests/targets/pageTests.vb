@@ -11,7 +11,7 @@ Public MustInherit Class pageTests
     Implements IDisposable
 
     Protected ReadOnly datadir As String = Path.Combine(Path.GetTempPath(), "guest-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
+    Protected ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
 
     Public Sub New()
         server.Start()
@@ -25,6 +25,8 @@ Public MustInherit Class pageTests
         RemoveHandler Application.ThreadException, AddressOf OnError
         server.Stop()
         general.CURRENT_USER = Nothing
+        general.MAINFORM = Nothing
+        dlg.dialog.MAINFORM = Nothing
         gen.setting.settingFunc.ShowMemberCount = False
     End Sub
 
