@@ -130,7 +130,7 @@ Public Class frmLog
             wb.Navigate("about:blank")
             Call gen.html.htmlFunc.NavigateTo(wb, "about:blank", Sub()
                                                                       wb.Visible = True
-                                                                      wb.Document.Write(doc)
+                                                                      If wb.Document IsNot Nothing Then wb.Document.Write(doc)
                                                                   End Sub, 120000)
             lv.Items.Clear()
             lv.BeginUpdate()
