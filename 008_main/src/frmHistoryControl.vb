@@ -62,10 +62,10 @@ Public Class frmHistoryControl
         If tabBump.TabPages.Count = 1 Then btnDeleteBump.Enabled = False
     End Sub
     Private Sub tabBump_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabBump.SelectedIndexChanged
-        If tabBump.SelectedIndex > -1 Then
-            txtBump.Text = CStr(tabBump.TabPages.Item(tabBump.SelectedIndex).Tag)
-            txtBump.Focus()
-        End If
+        ' Mono raises this with no tab selected while TabPages.Clear empties the control (README).
+        If tabBump.SelectedIndex < 0 Then Exit Sub
+        txtBump.Text = CStr(tabBump.TabPages.Item(tabBump.SelectedIndex).Tag)
+        txtBump.Focus()
     End Sub
     Private Sub txtBump_TextChanged(sender As Object, e As EventArgs) Handles txtBump.TextChanged
         tabBump.TabPages.Item(tabBump.SelectedIndex).Tag = txtBump.Text

@@ -98,8 +98,9 @@ Public Class frmLog
 
 
     ''' <summary>
-    ''' Rebuilds the browser page for the active view. In the event log view it also clears the list
-    ''' and starts the background read, which bw_ProgressChanged and bw_RunWorkerCompleted finish.
+    ''' Rebuilds the browser page for the active view. It also clears the list and starts the
+    ''' background read, which bw_ProgressChanged and bw_RunWorkerCompleted finish for the event log
+    ''' and ShowHTMLList for the HTML log.
     ''' </summary>
     Private Sub LoadLog()
         If HTMLReport Then
@@ -129,8 +130,11 @@ Public Class frmLog
             wb.Navigate("about:blank")
             Call gen.html.htmlFunc.NavigateTo(wb, "about:blank", Sub()
                                                                       wb.Visible = True
-                                                                      wb.Document.Write(doc)
+                                                                      If wb.Document IsNot Nothing Then wb.Document.Write(doc)
                                                                   End Sub, 120000)
+            lv.Items.Clear()
+            lv.BeginUpdate()
+            generalFunc.BGFunc(Of Object, List(Of db.db_html.item))(AddressOf LoadHTMLList, AddressOf ShowHTMLList, Nothing, Nothing)
         Else
             lblFormTitle.Text = "Event Log"
             pnlFormTitle.Visible = False
@@ -160,7 +164,7 @@ Public Class frmLog
                 doc += "</html>"
 
                 Call gen.html.htmlFunc.NavigateTo(wb, "about:blank", Sub()
-                                                                          wb.Document.Write(doc)
+                                                                          If wb.Document IsNot Nothing Then wb.Document.Write(doc)
 
                                                                           ' With more than 100 entries the title is hidden and
                                                                           ' a bar appears, its maximum set to the entry count;

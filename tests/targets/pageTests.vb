@@ -12,7 +12,7 @@ Public MustInherit Class pageTests
     Implements IDisposable
 
     Protected ReadOnly datadir As String = Path.Combine(Path.GetTempPath(), "guest-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
+    Protected ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
 
     Public Sub New()
         server.Start()
