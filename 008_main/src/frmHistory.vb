@@ -1207,7 +1207,7 @@ Public Class frmHistory
     ''' and reloads after a 3000 delay through FuncTimer, so a burst of file writes leads to a
     ''' single reload, which then re-arms the watcher.
     ''' </summary>
-    Private Sub wtch_Changed(sender As Object, e As System.IO.FileSystemEventArgs) Handles wtch.Changed
+    Private Sub wtch_Changed(sender As Object, e As System.IO.FileSystemEventArgs) Handles wtch.Changed, wtch.Created
         DisableWatch()
 
         FuncTimer(Sub()

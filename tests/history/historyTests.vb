@@ -43,6 +43,10 @@ Public Class historyTests
             Assert.Equal({"Morning", "Morning"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text))
             Assert.Equal({Today, Today.AddDays(-1)}, lv.Items.Cast(Of ListViewItem).Select(Function(i) CDate(i.SubItems(1).Tag).Date))
             Assert.Equal(2, lv.Groups.Cast(Of ListViewGroup).Count(Function(g) g.Header.EndsWith(" (1 Items)")))
+            ' Two more posts stored meanwhile, as the schedule module does: the page follows its folder.
+            Posts("h3@example.com")
+            mainTests.WaitFor(Function() lv.Items.Count = 4)
+            Assert.Equal(2, lv.Groups.Cast(Of ListViewGroup).Count(Function(g) g.Header.EndsWith(" (2 Items)")))
         End Using
     End Sub
 
