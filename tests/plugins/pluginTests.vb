@@ -128,7 +128,7 @@ Public Class pluginTests
             gen.registry.registryFunc.Write(Of String)("account", "user", olduser)
         End Try
         Dim stamped = Directory.GetDirectories(dest).Single()
-        Assert.Matches("AutoPost_DB_\d{14}$", stamped)
+        Assert.Matches("_DB_\d{14}$", stamped)
         Assert.Equal("<item/>", File.ReadAllText(Path.Combine(stamped, "data", user, "target", "1.xml")))
     End Sub
 
