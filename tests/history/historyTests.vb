@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports db
 Imports main
 Imports Xunit
@@ -36,7 +37,7 @@ Public Class historyTests
     End Function
 
     <Fact>
-    Sub HistoryListsPostsNewestFirstByDay()
+    Sub HistoryListsPostsByDayAndPreviewsOne()
         Posts("h3@example.com")
         Using f = OpenHistory("h3@example.com")
             Dim lv = f.frmHistory.lv
@@ -47,6 +48,12 @@ Public Class historyTests
             Posts("h3@example.com")
             mainTests.WaitFor(Function() lv.Items.Count = 4)
             Assert.Equal(2, lv.Groups.Cast(Of ListViewGroup).Count(Function(g) g.Header.EndsWith(" (2 Items)")))
+            ' Preview of the row clicked logs the account in on Facebook and shows the post.
+            lv.Items(0).Selected = True
+            GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+            f.frmHistory.btnPreview.PerformClick()
+            mainTests.WaitFor(Function() f.frmHistory.wbPreview.Visible AndAlso Not f.frmHistory.ploading_preview.Visible)
+            Assert.Equal("h3@example.com", Store().Root.<session>.@email)
         End Using
     End Sub
 
