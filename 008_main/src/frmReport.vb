@@ -706,7 +706,7 @@ Public Class frmReport
     ''' leads to a single LoadReport call after the 3000 delay, which turns it back on when it
     ''' completes.
     ''' </summary>
-    Private Sub wtch_Changed(sender As Object, e As System.IO.FileSystemEventArgs) Handles wtch.Changed
+    Private Sub wtch_Changed(sender As Object, e As System.IO.FileSystemEventArgs) Handles wtch.Changed, wtch.Created
         DisableWatch()
         generalFunc.FuncTimer(Sub() LoadReport(), 3000)
     End Sub
