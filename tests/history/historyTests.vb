@@ -96,6 +96,22 @@ Public Class historyTests
     End Sub
 
     <Fact>
+    Sub DeleteDropsThePostFacebookNoLongerHas()
+        ' Facebook answers failtodeleteandnohiddenpostexist for a post already gone: the record goes all the same.
+        Dim made = Posts("h6@example.com")
+        Dim doc = Store()
+        doc...<post>.Remove()
+        doc.Save(Path.Combine(fbdir, "facebook.xml"))
+        Using f = OpenHistory("h6@example.com")
+            f.frmHistory.lv.Items(made(0).key).Checked = True
+            Reply(Of dlg.frmMsgBox)()
+            f.frmHistory.btnDelete.PerformClick()
+            mainTests.WaitFor(Function() Not f.frmHistory.pnlWork.Visible AndAlso f.frmHistory.lv.Items(made(0).key) Is Nothing)
+            Assert.False(New db_posthistory.collection("h6@example.com").IsExists(made(0).key))
+        End Using
+    End Sub
+
+    <Fact>
     Sub PostCountListsEachDayNewestFirst()
         Dim col As New db_postcount.collection("h24@example.com")
         col.SaveFile(New db_postcount.item With {.date = Today.AddDays(-1), .key = Format(Today.AddDays(-1), "yyyyMMdd"), .posttext_complete = 2, .postlink_complete = 1, .postpicture_fail = 1})
