@@ -8,28 +8,7 @@ Imports Xunit
 ''' on the address main.exe.config gives.
 ''' </summary>
 Public Class mainTests
-    Implements IDisposable
-
-    Private ReadOnly datadir As String = Path.Combine(Path.GetTempPath(), "guest-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly server As New guestservice.guestServer(New Uri(New service_guest.guestSoapClient().Endpoint.Address.ToString()).Port, datadir)
-    Private ReadOnly errors As New List(Of Exception)
-
-    Public Sub New()
-        server.Start()
-        AddHandler Application.ThreadException, AddressOf OnError
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler Application.ThreadException, AddressOf OnError
-        server.Stop()
-        general.CURRENT_USER = Nothing
-        general.MAINFORM = Nothing
-        dlg.dialog.MAINFORM = Nothing
-    End Sub
-
-    Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
-        errors.Add(e.Exception)
-    End Sub
+    Inherits pageTests
 
     ''' <summary>
     ''' Pumps the window messages until done holds, at most 30 seconds.
@@ -135,9 +114,7 @@ Public Class mainTests
     <Fact>
     Sub LoginIsRefusedWithoutAnExpiryAhead()
         ' An account the Facebook stand-in knows; the guest stand-in gives no account an expiry.
-        Dim fbdir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(fbdir)
-        Environment.SetEnvironmentVariable("FB_DATA", fbdir)
+        Dim fbdir = Environment.GetEnvironmentVariable("FB_DATA")
         File.WriteAllText(Path.Combine(fbdir, "facebook.xml"), "<facebook><account email='bob@example.com' pass='pw' id='1002' name='Bob'/></facebook>")
         general.CURRENT_USER = Nothing
         Using f As New frmMain()

@@ -43,6 +43,12 @@ Public MustInherit Class pageTests
                                    End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The errors passed over, for a test that checks which came from the program's own code.
+    ''' </summary>
+    Protected ReadOnly errors As New List(Of Exception)
+
     Private Sub OnError(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        errors.Add(e.Exception)
     End Sub
 End Class
