@@ -91,10 +91,8 @@ Public Class scheduleTests
     End Sub
 
     Private Shared Sub ImportAll(btn As ctrl.btn)
-        dialogTest.Answer(Of frmImport)(Sub(d)
-                                            mainTests.WaitFor(Function() d.btnImportAll.Enabled)
-                                            d.btnImportAll.PerformClick()
-                                        End Sub)
+        ' Waits by a timer of its own: a wait inside this tick would hold the import's load under it.
+        dialogTest.Answer(Of frmImport)(Sub(d) pluginTests.When(Function() d.btnImportAll.Enabled, Sub() d.btnImportAll.PerformClick()))
         btn.PerformClick()
     End Sub
 
