@@ -180,6 +180,13 @@ Public Class noti
         Hide()
     End Sub
 
+    ''' <summary>
+    ''' The panels and labels cover the control, so their clicks are passed on as the control's Click.
+    ''' </summary>
+    Private Sub pnl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnl_noti_border.Click, pnl_noti_body.Click, pnl_noti_title.Click, pnl_noti_message.Click, pnl_noti_icon.Click
+        OnClick(e)
+    End Sub
+
 #Region "Show Hide Function"
     Public Sub Show()
         If IsBusy() = False Then

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Orders ListView rows by one column: by the date kept in the cell's Tag when both cells hold one,
-''' else by number or date when both texts read as one, else by text. generalFunc.SortColumn sets
+''' Orders ListView rows by one column: by the date or number kept in the cell's Tag when both cells
+''' hold one, else by number or date when both texts read as one, else by text. generalFunc.SortColumn sets
 ''' the column and the order.
 ''' </summary>
 Public Class ColumnSorter
@@ -16,6 +16,8 @@ Public Class ColumnSorter
         Dim da, db As Date, na, nb As Double
         If a IsNot Nothing AndAlso b IsNot Nothing AndAlso TypeOf a.Tag Is Date AndAlso TypeOf b.Tag Is Date Then
             r = Date.Compare(a.Tag, b.Tag)
+        ElseIf a IsNot Nothing AndAlso b IsNot Nothing AndAlso IsNumber(a.Tag) AndAlso IsNumber(b.Tag) Then
+            r = CDbl(a.Tag).CompareTo(CDbl(b.Tag))
         Else
             Dim ta = If(a Is Nothing, "", a.Text), tb = If(b Is Nothing, "", b.Text)
             If Double.TryParse(ta, na) AndAlso Double.TryParse(tb, nb) Then
@@ -27,6 +29,10 @@ Public Class ColumnSorter
             End If
         End If
         Return If(Order = SortOrder.Descending, -r, r)
+    End Function
+
+    Private Function IsNumber(tag As Object) As Boolean
+        Return tag IsNot Nothing AndAlso Not TypeOf tag Is String AndAlso IsNumeric(tag)
     End Function
 
     Private Function Cell(row As Object) As ListViewItem.ListViewSubItem

@@ -163,6 +163,8 @@ Public Class frmMain
                                If DirectoryExists(ApplicationDir() & "\plugin\download\") Then
                                    For Each dll_str As String In GetDirectoryFileName(ApplicationDir() & "\plugin\download\", "dll", Nothing, System.IO.SearchOption.TopDirectoryOnly, False)
                                        Try
+                                           ' The installed file makes way for the newer one.
+                                           DeleteFile(ApplicationDir() & "\plugin\" & dll_str & ".dll")
                                            RenameFile(ApplicationDir() & "\plugin\download\" & dll_str & ".dll", _
                                                ApplicationDir() & "\plugin\" & dll_str & ".dll")
                                        Catch ex As Exception
@@ -170,6 +172,9 @@ Public Class frmMain
                                        End Try
                                    Next
                                    DeleteDirectory(ApplicationDir() & "\plugin\download\")
+                                   ' LoadData fills an empty list only: both are emptied for the new state.
+                                   lvInstall.Items.Clear()
+                                   lvOnline.Items.Clear()
                                    LoadData()
 
                                End If
@@ -241,6 +246,8 @@ Public Class frmMain
                 lvInstall.Enabled = True
                 btnUninstall.Enabled = True
                 btnDownload.Enabled = True
+                lvInstall.Items.Clear()
+                lvOnline.Items.Clear()
                 LoadData()
 
             End If

@@ -286,7 +286,7 @@ Public Class frmLog
                     doc += "</table>"
                 End If
                 ' Only the body is replaced, which keeps the styles LoadLog wrote into the head.
-                wb.Document.Body.InnerHtml = doc
+                If wb.Document IsNot Nothing Then wb.Document.Body.InnerHtml = doc
 
                 pnlDetails.Visible = True
             End If

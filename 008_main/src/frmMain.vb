@@ -261,6 +261,8 @@ Public Class frmMain
                 End If
                 Select Case frm.Name
                     Case "frmLoading", "frmReport", "frmHistory", "frmSchedule", "frmAds", "frmTarget", "frmSetting", "frmAbout", "frmFBSupportDashboard", "frmPostCount", "frmReportBug", "frmSuggestion", "frmLog", "frmUser", "frmPlugin"
+                        ' Mono raises Deactivate on the page left only when the page comes through Activate (README).
+                        If Type.GetType("Mono.Runtime") IsNot Nothing Then frm.Activate()
                         frm.BringToFront()
                         Select Case frm.Name
                             Case "frmSetting", "frmAbout", "frmFBSupportDashboard", "frmPostCount", "frmReportBug", "frmSuggestion", "frmLog", "frmUser", "frmPlugin"

@@ -23,6 +23,8 @@ Public Class frmReport
     ''' sized to its host rather than by the user.
     ''' </summary>
     Private Sub me_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Mono's layout of a scrolling form throws on its scroll bar and docks nothing (README).
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Me.AutoScroll = False
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Me.Width = MAINFORM.MDIClient.Width
         Me.Height = MAINFORM.MDIClient.Height
@@ -476,9 +478,8 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Ads keys come from subitem 6 Tags. After deletion, the ads form reloads only if its default
-    ''' instance already exists. Checking My.Forms.m_frmAds avoids creating a new instance, which
-    ''' reading frmAds would do.
+    ''' Ads keys come from subitem 6 Tags. After deletion, the ads page the main window holds reloads
+    ''' when it is open.
     ''' </summary>
     Private Sub btn_ads_delete_Click(sender As Object, e As EventArgs) Handles btn_ads_delete.Click
         Dim key As List(Of String) = GetKey(6)
@@ -498,7 +499,7 @@ Public Class frmReport
                     End Function,
                     Sub(result As Boolean)
                         If result Then
-                            If My.Forms.m_frmAds IsNot Nothing Then frmAds.LoadAds()
+                            If MAINFORM.frmAds IsNot Nothing Then MAINFORM.frmAds.LoadAds()
                         End If
                     End Sub,
                     key, False)
@@ -506,8 +507,8 @@ Public Class frmReport
         End If
     End Sub
     ''' <summary>
-    ''' Target keys come from subitem 5 Tags. The target form is refreshed only if its default
-    ''' instance already exists.
+    ''' Target keys come from subitem 5 Tags. The target page the main window holds is refreshed when
+    ''' it is open.
     ''' </summary>
     Private Sub btn_target_delete_Click(sender As Object, e As EventArgs) Handles btn_target_delete.Click
         Dim key As List(Of String) = GetKey(5)
@@ -527,7 +528,7 @@ Public Class frmReport
                     End Function,
                     Sub(result As Boolean)
                         If result Then
-                            If My.Forms.m_frmTarget IsNot Nothing Then frmTarget.LoadTarget()
+                            If MAINFORM.frmTarget IsNot Nothing Then MAINFORM.frmTarget.LoadTarget()
                         End If
                     End Sub,
                     key, False)
@@ -596,7 +597,7 @@ Public Class frmReport
                     End Function,
                     Sub(result As Boolean)
                         If result Then
-                            If My.Forms.m_frmAds IsNot Nothing Then frmAds.LoadAds()
+                            If MAINFORM.frmAds IsNot Nothing Then MAINFORM.frmAds.LoadAds()
                         End If
                     End Sub,
                     key, False)
@@ -629,7 +630,7 @@ Public Class frmReport
                     End Function,
                     Sub(result As Boolean)
                         If result Then
-                            If My.Forms.m_frmTarget IsNot Nothing Then frmTarget.LoadTarget()
+                            If MAINFORM.frmTarget IsNot Nothing Then MAINFORM.frmTarget.LoadTarget()
                         End If
                     End Sub,
                     key, False)

@@ -1089,7 +1089,7 @@ Partial Public Class frmScheduleEditor
     ''' background (Delete_SaveFile); Delete_UpdateComplete logs and returns to the caller.
     ''' </summary>
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        If dlg.dialog.MsgBox(String.Format("Are you sure to <b style='color:#a94442'>delete</b> " & thisScheduleTitle() & ".", 0),
+        If dlg.dialog.MsgBox(String.Format("Are you sure to <b style='color:#a94442'>delete</b> {0}.", thisScheduleTitle()),
                              MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing, Nothing, False, Nothing, "Delete", Nothing, Nothing,
                              ctrl.btn.ButtonStyle.ActionDanger, ctrl.btn.ButtonStyle.ActionDefault, ctrl.btn.ButtonStyle.ActionDefault,
                              My.Resources.bin32) = Windows.Forms.DialogResult.Yes Then
@@ -1113,7 +1113,7 @@ Partial Public Class frmScheduleEditor
     Private Sub btnEditNote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditNote.Click
         Dim n As String = btnEditNote.Tag
         Dim r As Windows.Forms.DialogResult
-        dlg.dialog.InputBox(Of String)(String.Format("Set <b>note</b> for " & thisScheduleTitle() & ".", 0), n, Nothing, False, 10, Nothing, Nothing, Nothing, Nothing,
+        dlg.dialog.InputBox(Of String)(String.Format("Set <b>note</b> for {0}.", thisScheduleTitle()), n, Nothing, False, 10, Nothing, Nothing, Nothing, Nothing,
                                        dlg.dialog.InputBoxType.MultiLineText, Nothing, Nothing, r, Nothing, Nothing,
                                        ctrl.btn.ButtonStyle.ActionPrimary, ctrl.btn.ButtonStyle.ActionDefault)
         If r = Windows.Forms.DialogResult.OK Then

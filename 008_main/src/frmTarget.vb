@@ -272,8 +272,10 @@ Partial Public Class frmTarget
                                    ' the end so the remaining indices stay valid during removal.
                                    ' For example, with 10 rows shown and 7 loaded, it removes rows
                                    ' 9, 8 and 7.
-                                   If resultB.Count < Me.lv.Items.Count Then
-                                       For itemindex As Integer = Me.lv.Items.Count - 1 To resultB.Count Step -1
+                                   ' No target at all comes as Nothing, which leaves no row.
+                                   Dim count As Integer = If(resultB IsNot Nothing, resultB.Count, 0)
+                                   If count < Me.lv.Items.Count Then
+                                       For itemindex As Integer = Me.lv.Items.Count - 1 To count Step -1
                                            Me.lv.Items(itemindex).Remove()
                                        Next
                                    End If

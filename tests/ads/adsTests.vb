@@ -39,8 +39,8 @@ Public Class adsTests
             Reply(Of dlg.frmInputBox)(choice:=1)
             f.frmAds.btnManageGroup.PerformClick()
             mainTests.WaitFor(Function() col.GetFile(bike, True).group = group.key)
-            ' The new order is saved when the page gives way to another.
-            f.btnHistory.PerformClick()
+            ' The new order is saved when the page gives way to another, one already open too.
+            f.btnReport.PerformClick()
             mainTests.WaitFor(Function() col.GetFile(bike, True).index = 0)
             Assert.Equal({"Bike", "Car"}, col.GetListOfData().OrderBy(Function(a) a.index).Select(Function(a) a.name))
         End Using
@@ -89,6 +89,12 @@ Public Class adsTests
             ed.btnSetActiveInactive.PerformClick()
             Reply(Of dlg.frmInputBox)("call Bob")
             ed.btnEditNote.PerformClick()
+            ' The picture as the first slot takes it once it is chosen.
+            Dim png = IO.Path.GetTempFileName()
+            Using b As New Bitmap(2, 3)
+                b.Save(png, Imaging.ImageFormat.Png)
+            End Using
+            ed.p1.Tag = gen.general.generalFunc.SavePictureToDB(png, "a12@example.com")
             ed.btnSave.PerformClick()
             mainTests.WaitFor(Function() ed.key IsNot Nothing AndAlso f.frmAds.lv.Items.Count = 1)
             Dim saved = col.GetFile(ed.key, True)
@@ -100,6 +106,7 @@ Public Class adsTests
             f.frmAds.btnEdit.PerformClick()
             mainTests.WaitFor(Function() f.frmAdsEditor IsNot ed AndAlso f.frmAdsEditor.btnDelete.Enabled)
             Assert.Equal({"Car", "Car for sale", "Set Active"}, {f.frmAdsEditor.txtTitle.Text, f.frmAdsEditor.txtAds.Text, f.frmAdsEditor.btnSetActiveInactive.Text})
+            Assert.Equal(New Size(2, 3), f.frmAdsEditor.p1.BackgroundImage.Size)
             Reply(Of dlg.frmMsgBox)()
             f.frmAdsEditor.btnDelete.PerformClick()
             mainTests.WaitFor(Function() f.frmAds.lv.Items.Count = 0 AndAlso f.ActiveMdiChild Is f.frmAds)

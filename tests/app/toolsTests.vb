@@ -80,34 +80,32 @@ Public Class toolsTests
 
     <Fact>
     Sub ExpiryLinkSendsAPaymentForAnInvoice()
-        File.WriteAllText(Path.Combine(datadir, "paymentmethod.xml"),
-            "<PaymentMethodItem xmlns='http://tempuri.org/'><isagent>false</isagent><name>Agent</name><term>Terms</term><currency>MYR</currency><paymenttype><PaymentMethodType>" &
-            "<name>PayPal</name><waiting>0</waiting><paypalemail>pay@example.com</paypalemail><paypalserver>production</paypalserver><unitprice>" &
-            String.Concat({30, 90, 180}.Select(Function(d) "<PaymentMethodPrice><days>" & d & "</days><price>" & d \ 3 & "</price><beforediscount>" & d \ 3 & "</beforediscount></PaymentMethodPrice>")) &
-            "</unitprice></PaymentMethodType></paymenttype></PaymentMethodItem>")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "paymentmethod.xml"), Path.Combine(datadir, "paymentmethod.xml"))
         ' The accounts the log-in form has kept.
         Dim users = gen.registry.registryFunc.Read(Of String)("account", "user", Nothing, True)
         gen.registry.registryFunc.Write(Of String)("account", "user", "pay@example.com")
         Try
             Using f = OpenMain("pay@example.com")
-                Dim key As String = Nothing, price As String = Nothing
+                Dim key As String = Nothing, price As String = Nothing, payto As String = Nothing
                 Dim rc As Func(Of frmRequestCode) = Function() Application.OpenForms.OfType(Of frmRequestCode).FirstOrDefault()
-                ' Options (the longest period, MYR), then the terms, then the invoice; Pay Later closes it.
+                ' Options (PayPal, the longest period, MYR), then the terms, then the invoice; Pay Later closes it.
                 pluginTests.When(Function() rc() IsNot Nothing AndAlso CDbl(rc().capPrice.Tag) > 0,
                        Sub()
+                           rc().cboPaymentType.SelectedIndex = 1
                            price = rc().capPrice.Text
                            rc().btn_next_2.PerformClick()
                            rc().btn_next_1.PerformClick()
                            pluginTests.When(Function() rc().p4.Parent.Controls.GetChildIndex(rc().p4) = 0,
                                   Sub()
                                       key = rc().capPaymentID2.Text
+                                      payto = rc().capAdminName2.Text
                                       rc().btn_cancel_4.PerformClick()
                                   End Sub)
                        End Sub)
                 Dim deadline = Now.AddSeconds(30)
                 pluginTests.When(Function() Now > deadline OrElse key IsNot Nothing, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).Reverse().ToList().ForEach(Sub(o) o.Close()))
                 Click(f.lblExpDate)
-                Assert.Equal("MYR 60.00", price)
+                Assert.Equal({"MYR 55.00", "Example Sdn Bhd"}, {price, payto})
                 Dim stored = XElement.Load(Path.Combine(datadir, "payment", key & ".xml"))
                 Assert.Equal({"pay@example.com", "2"}, {"email", "paymentunit"}.Select(Function(n) stored.Elements().Single(Function(e) e.Name.LocalName = n).Value))
             End Using
@@ -169,6 +167,8 @@ Public Class toolsTests
                 gen.general.generalFunc.WriteLog("toolsTests", "Written here", EventLogEntryType.Error)
                 Dim log = OpenSettingPage(f, Function(s) s.btnLog, Function() f.frmLog)
                 WaitFor(Function() log.btnClear.Enabled AndAlso log.lv.Items.Cast(Of ListViewItem).Any(Function(i) i.SubItems(2).Text = "toolsTests"))
+                log.lv.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = "toolsTests").Selected = True
+                Assert.True(log.pnlDetails.Visible)
                 Confirm()
                 log.btnClear.PerformClick()
                 WaitFor(Function() log.btnReload.Enabled AndAlso log.lv.Items.Count = 0)

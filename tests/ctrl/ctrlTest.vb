@@ -48,6 +48,12 @@ Public Class ctrlTest
             Assert.True(n.Height >= n.OpenHeight)
             Assert.Equal("Setting saved", n.Title)
             Assert.Equal("Your setting is saved", n.Message)
+            ' The message covers the control: a click on it is the control's.
+            Dim clicks = 0
+            AddHandler n.Click, Sub(s, e) clicks += 1
+            Dim message = n.Controls(0).Controls(0).Controls.OfType(Of Label).Single(Function(l) l.Text = n.Message)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(message, {EventArgs.Empty})
+            Assert.Equal(1, clicks)
 
             n.Hide()
             Pump(Function() Not n.IsBusy)

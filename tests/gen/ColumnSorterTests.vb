@@ -36,4 +36,31 @@ Public Class ColumnSorterTests
             Assert.Equal({"c", "a", "b"}, Rows(lv))
         End Using
     End Sub
+
+    <Fact>
+    Sub SortsByTheNumberInTheCellTag()
+        Using lv = NewList()
+            For Each r In {({"a", 12}), ({"b", 3}), ({"c", 9})}
+                lv.Items(CStr(r(0))).SubItems(1).Text = r(1) & " posts"
+                lv.Items(CStr(r(0))).SubItems(1).Tag = r(1)
+            Next
+            generalFunc.SortColumn(lv, New ColumnClickEventArgs(1))
+            Assert.Equal({"b", "c", "a"}, Rows(lv))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub AReloadLeavesTheRowsInSortOrderAndEachGroupItsOwn()
+        Using lv = NewList()
+            Dim weekend = lv.Groups.Add("w", "Weekend")
+            generalFunc.SortColumn(lv, New ColumnClickEventArgs(0))
+            generalFunc.SortColumn(lv, New ColumnClickEventArgs(0))
+            For reload = 1 To 2
+                generalFunc.AddListViewItem(lv, {({"a", "alpha"}), ({"b", "Beta"}), ({"c", "Gamma"})}.ToList,
+                                            Function(l, r) New ListViewItem(r(1), weekend) With {.Name = r(0)}, Nothing, False, Nothing)
+            Next
+            Assert.Equal({"c", "b", "a"}, Rows(lv))
+            Assert.Equal({"c", "b", "a"}, weekend.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).OrderByDescending(Function(n) n))
+        End Using
+    End Sub
 End Class

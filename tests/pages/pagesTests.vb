@@ -18,9 +18,11 @@ Public Class pagesTests
         Dim reports As New db.db_report.collection(email)
         reports.SaveFile(New db.db_report.item(db.db_report.icon.Critical, db.db_report.action.post, "Error Code : 2", Nothing, Nothing, "t1", "Cars", ad.key, ad.name))
         reports.SaveFile(New db.db_report.item(db.db_report.icon.Tick, db.db_report.action.info, "Schedule paused", schedule.key, schedule.name))
+        Call New db.db_target.collection(email).SaveFile(New db.db_target.item(db.db_target.item_type.group, "t1", "Cars", 0))
         Using f = OpenMain(email)
             Dim report = f.frmReport
             WaitFor(Function() report.lv.Items.Count = 2)
+            Assert.True(report.lv.Height > 0)
             Dim adrow = report.lv.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(6).Text = "Summer sale")
             Assert.Equal({"post", "", "Cars", "Summer sale", "Facebook interface updated"}, {3, 4, 5, 6, 7}.Select(Function(c) adrow.SubItems(c).Text))
 
@@ -47,6 +49,20 @@ Public Class pagesTests
             report.btn_ads_edit.PerformClick()
             WaitFor(Function() f.frmAdsEditor IsNot Nothing AndAlso f.frmAdsEditor.txtTitle.Text = "Summer sale")
             Assert.Same(f.frmAdsEditor, f.ActiveMdiChild)
+
+            ' Ads and target delete, on the same row: the open Ads and Target pages list them no more.
+            f.btnAds.PerformClick()
+            WaitFor(Function() f.frmAds IsNot Nothing AndAlso f.frmAds.lv.Items.Count = 1 AndAlso f.frmAds.btnRefresh.Enabled)
+            f.btnTarget.PerformClick()
+            WaitFor(Function() f.frmTarget IsNot Nothing AndAlso f.frmTarget.lv.Items.Count = 1 AndAlso f.frmTarget.btnRefresh.Enabled)
+            f.btnReport.PerformClick()
+            For Each action In {New With {.button = report.btn_ads_delete, .page = CType(f.frmAds.lv, ListView)},
+                                New With {.button = report.btn_target_delete, .page = CType(f.frmTarget.lv, ListView)}}
+                WaitFor(Function() action.button.Enabled)
+                Answer(Of dlg.frmMsgBox)(Sub(d) Find(Of ctrl.btn)(d, "PrimaryButton").PerformClick())
+                action.button.PerformClick()
+                WaitFor(Function() action.page.Items.Count = 0)
+            Next
         End Using
     End Sub
 
@@ -96,6 +112,12 @@ Public Class pagesTests
             Dim lv = f.frmManageGroup.lv
             WaitFor(Function() lv.Items.Count = 3)
             Assert.Equal({"Toys", "Cars", "Food"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            ' A moved group's place is stored when Back returns to the open Ads page.
+            lv.Items(2).Selected = True
+            f.frmManageGroup.btnMoveUp.PerformClick()
+            f.frmManageGroup.btnCancel.PerformClick()
+            WaitFor(Function() groups.GetListOfData().OrderBy(Function(g) g.index).Select(Function(g) g.name).SequenceEqual({"Toys", "Food", "Cars"}))
+            Assert.Same(f.frmAds, f.ActiveMdiChild)
             GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, {New ColumnClickEventArgs(0)})
             Assert.Equal({"Cars", "Food", "Toys"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         End Using

@@ -107,8 +107,9 @@ Public Class pluginTests
         Dim data As String = gen.general.generalFunc.UserAppDataDir() & "\data\" & user & "\target\"
         Directory.CreateDirectory(data)
         File.WriteAllText(data & "1.xml", "<item/>")
-        ' The schedule queue's folder, which export copies first; the program makes it on the first queued post.
-        Directory.CreateDirectory(gen.general.generalFunc.UserAppDataDir() & "\data\schedule\")
+        ' No schedule queue's folder yet: the program makes it on the first queued post.
+        Dim queue As String = gen.general.generalFunc.UserAppDataDir() & "\data\schedule\"
+        If Directory.Exists(queue) Then Directory.Delete(queue, True)
         Dim dest As String = Path.Combine(dir, "backup")
         Directory.CreateDirectory(dest)
         Dim copied = Function() Directory.GetFiles(dest, "1.xml", SearchOption.AllDirectories).Length > 0
@@ -135,7 +136,7 @@ Public Class pluginTests
     End Sub
 
     <Fact>
-    Public Sub ManagePluginListsWhatTheServiceServes()
+    Public Sub ManagePluginListsInstallsUpdatesAndUninstalls()
         ' The stand-in serves the two plug-ins the program has and one it has not.
         Dim served As String = Path.Combine(dir, "service", "plugin")
         Directory.CreateDirectory(served)
@@ -144,28 +145,69 @@ Public Class pluginTests
         Next
         File.Copy(plugindir & "dbmanager.dll", Path.Combine(served, "extra.dll"))
         Dim server = Service()
+        ' Its download server takes the address the plug-in names through a proxy here, in place of
+        ' the hosts entry of the README.
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Call New pluginservice.downloadServer(port, served).Start()
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & port & "/", True)
+        Dim extra As String = plugindir & "extra.dll"
+        Dim newer As Byte() = File.ReadAllBytes(plugindir & "pluginmanager.dll")
         Dim installed As String() = Nothing, online As String() = Nothing
-        Dim deadline = Now.AddSeconds(20)
+        Dim failure As Exception = Nothing
         Try
             Using main = mainTests.OpenMain("manage@test")
-                [When](Function() Shown("pluginmanager.frmMain") IsNot Nothing AndAlso (CType(Member(Shown("pluginmanager.frmMain"), "lvInstall"), ListView).Items.Count > 0 OrElse Now > deadline),
+                [When](Function() Shown("pluginmanager.frmMain") IsNot Nothing,
                        Sub()
                            Dim f = Shown("pluginmanager.frmMain")
-                           installed = CType(Member(f, "lvInstall"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
                            Dim tab = CType(Member(f, "tab"), TabControl)
-                           tab.SelectedIndex = 1
-                           GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab, {EventArgs.Empty})
-                           [When](Function() CType(Member(f, "lvOnline"), ListView).Items.Count > 0 OrElse Now > deadline,
-                                  Sub()
-                                      online = CType(Member(f, "lvOnline"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
-                                      CType(Member(f, "btnCancel"), ctrl.btn).PerformClick()
-                                  End Sub)
+                           Dim lvInstall = CType(Member(f, "lvInstall"), ListView), lvOnline = CType(Member(f, "lvOnline"), ListView)
+                           Dim show = Sub(index As Integer)
+                                          tab.SelectedIndex = index
+                                          GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab, {EventArgs.Empty})
+                                      End Sub
+                           Dim act = Sub(lv As ListView, button As String)
+                                         lv.Items("extra").Checked = True
+                                         CType(Member(f, button), ctrl.btn).PerformClick()
+                                     End Sub
+                           Try
+                               mainTests.WaitFor(Function() lvInstall.Items.Count = 2)
+                               installed = lvInstall.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
+                               show(1)
+                               mainTests.WaitFor(Function() lvOnline.Items.Count = 1)
+                               online = lvOnline.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray()
+                               ' Install: the plug-in leaves Online for Installed.
+                               act(lvOnline, "btnDownload")
+                               mainTests.WaitFor(Function() File.Exists(extra) AndAlso lvOnline.Items.Count = 0)
+                               show(0)
+                               mainTests.WaitFor(Function() lvInstall.Items.ContainsKey("extra"))
+                               ' Install on the Installed tab: a newer file takes the installed one's place.
+                               File.WriteAllBytes(Path.Combine(served, "extra.dll"), newer)
+                               act(lvInstall, "btnDownload")
+                               mainTests.WaitFor(Function() File.Exists(extra) AndAlso File.ReadAllBytes(extra).SequenceEqual(newer) AndAlso lvInstall.Items.ContainsKey("extra"))
+                               ' Uninstall: the plug-in leaves Installed for Online.
+                               [When](Function() Shown("dlg.frmMsgBox") IsNot Nothing, Sub() CType(Member(Shown("dlg.frmMsgBox"), "PrimaryButton"), ctrl.btn).PerformClick())
+                               act(lvInstall, "btnUninstall")
+                               mainTests.WaitFor(Function() Not File.Exists(extra) AndAlso lvInstall.Items.Count = 2 AndAlso Not lvInstall.Items.ContainsKey("extra"))
+                               show(1)
+                               mainTests.WaitFor(Function() lvOnline.Items.ContainsKey("extra"))
+                           Catch ex As Exception
+                               failure = ex
+                           Finally
+                               CType(Member(f, "btnCancel"), ctrl.btn).PerformClick()
+                           End Try
                        End Sub)
                 Invoke(main, "pluginmanager")
             End Using
         Finally
+            Net.WebRequest.DefaultWebProxy = proxy
             server.Stop()
+            If File.Exists(extra) Then File.Delete(extra)
         End Try
+        If failure IsNot Nothing Then Throw failure
         Assert.Equal({"dbmanager", "pluginmanager"}, installed.OrderBy(Function(k) k))
         Assert.Equal({"extra"}, online)
     End Sub

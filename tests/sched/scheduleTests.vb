@@ -152,7 +152,7 @@ Public Class scheduleTests
 
     <Fact>
     Sub DeleteRemovesTheScheduleAndItsQueueFile()
-        Dim ed = EditSeeded("Morning"), key = ed.key
+        Dim ed = EditSeeded("Sale {50%} today"), key = ed.key
         ed.btnSave.PerformClick()
         mainTests.WaitFor(Function() QueueFiles(key).Length = 1)
         AnswerYes()
@@ -174,6 +174,14 @@ Public Class scheduleTests
         Dim a = Seed("Morning"), b = Seed("Evening")
         OpenList()
         Assert.Equal({"Evening", "Morning"}, f.frmSchedule.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).OrderBy(Function(s) s))
+        ' A moved row's place is stored when the page gives way to another, one already open too.
+        f.frmSchedule.lv.Items(1).Selected = True
+        f.frmSchedule.btnMoveUp.PerformClick()
+        Dim order = f.frmSchedule.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToList()
+        f.btnReport.PerformClick()
+        mainTests.WaitFor(Function() order.Select(Function(k) schedules.GetFile(k, True).index).SequenceEqual({0, 1}))
+        f.btnSchedule.PerformClick()
+        f.frmSchedule.lv.SelectedItems.Clear()
         f.frmSchedule.lv.Items(b.key).Selected = True
         Dim day = Now.Date.AddDays(10)
         dialogTest.Answer(Of dlg.frmInputBox)(Sub(d)

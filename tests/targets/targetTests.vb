@@ -61,9 +61,9 @@ Public Class targetTests
                                        End Sub)
             page.btnManageGroup.PerformClick()
             WaitFor(Function() col.GetFile("3001", True).group = work.key)
-            ' The new order is stored when the page loses the focus to another.
+            ' The new order is stored when the page loses the focus to another, one already open too.
             page.btnMoveUp.PerformClick()
-            f.btnAds.PerformClick()
+            f.btnReport.PerformClick()
             WaitFor(Function() col.GetFile("3001", True).index = 0 AndAlso col.GetFile("2001", True).index = 1)
             f.btnTarget.PerformClick()
             page.lv.SelectedItems.Clear()
@@ -74,6 +74,9 @@ Public Class targetTests
             Yes()
             page.btnClearAll.PerformClick()
             WaitFor(Function() col.GetFileCount() = 0 AndAlso page.lv.Items.Count = 0)
+            ' With no target stored a load still ends.
+            page.btnRefresh.PerformClick()
+            WaitFor(Function() page.btnRefresh.Enabled AndAlso page.pnlFormTitle.Visible)
         End Using
     End Sub
 

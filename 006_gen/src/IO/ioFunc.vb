@@ -30,9 +30,10 @@ Public Module ioFunc
 
     ''' <summary>
     ''' Copies source with everything under it into dest. A file already in dest is replaced only
-    ''' with overwrite.
+    ''' with overwrite. A missing source copies nothing.
     ''' </summary>
     Public Sub CopyFolder(source As String, dest As String, overwrite As Boolean)
+        If Not Directory.Exists(source) Then Return
         Directory.CreateDirectory(dest)
         For Each f In Directory.GetFiles(source)
             Dim target = System.IO.Path.Combine(dest, System.IO.Path.GetFileName(f))

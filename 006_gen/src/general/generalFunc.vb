@@ -482,9 +482,12 @@ Public Module generalFunc
     ''' <summary>
     ''' Puts the row made by createitem for each item at its position, replacing the row there or
     ''' adding one (Nothing adds none), reporting the count done to
-    ''' progress, then calls complete.
+    ''' progress, then calls complete. The list's sorter is off while the rows are matched by position,
+    ''' and sorts them once complete has trimmed the rest.
     ''' </summary>
     Public Sub AddListViewItem(Of T)(lv As ListView, items As List(Of T), createitem As Func(Of ListView, T, ListViewItem), complete As Action, flag As Boolean, progress As Action(Of Integer))
+        Dim sorter = lv.ListViewItemSorter
+        lv.ListViewItemSorter = Nothing
         lv.BeginUpdate()
         If items IsNot Nothing AndAlso createitem IsNot Nothing Then
             Dim row = 0
@@ -492,7 +495,8 @@ Public Module generalFunc
                 Dim li = createitem.Invoke(lv, items(i))
                 If li IsNot Nothing Then
                     ' Rows are matched to items by position: a reload replaces the row, the caller trims the rest.
-                    If row < lv.Items.Count Then lv.Items(row) = li Else lv.Items.Add(li)
+                    ' The replaced row leaves its group, which would count it on.
+                    If row < lv.Items.Count Then lv.Items(row).Group = Nothing : lv.Items(row) = li Else lv.Items.Add(li)
                     row += 1
                 End If
                 If progress IsNot Nothing Then progress.Invoke(i + 1)
@@ -500,6 +504,7 @@ Public Module generalFunc
         End If
         lv.EndUpdate()
         If complete IsNot Nothing Then complete.Invoke()
+        lv.ListViewItemSorter = sorter
     End Sub
 
     Public Sub ListViewAddItems(Of T)(lv As ListView, items As List(Of T), createitem As Func(Of ListView, T, ListViewItem), progress As Action(Of Integer), complete As Action)
@@ -648,7 +653,8 @@ Public Module generalFunc
 
     ''' <summary>
     ''' Copies the picture into the account's picture folder and returns the copy's path, Nothing on
-    ''' failure.
+    ''' failure. The path takes this system's separator: Mono's GDI+ (New Bitmap, Image.FromFile) does
+    ''' not map "\".
     ''' </summary>
     Public Function SavePictureToDB(path As String, email As String) As String
         Try
@@ -656,7 +662,7 @@ Public Module generalFunc
             System.IO.Directory.CreateDirectory(dir)
             Dim newpath = dir & GenKeyDate("") & System.IO.Path.GetExtension(path)
             System.IO.File.Copy(path, newpath)
-            Return newpath
+            Return newpath.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
         Catch ex As Exception
             Return Nothing
         End Try
