@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Orders ListView rows by one column: by the date or number kept in the cell's Tag when both cells
-''' hold one, else by number or date when both texts read as one, else by text. generalFunc.SortColumn sets
-''' the column and the order.
+''' hold one, else by number or date when both texts read as one, else by text. generalFunc.SortColumn
+''' sets the column and the order.
 ''' </summary>
 Public Class ColumnSorter
     Implements IComparer
