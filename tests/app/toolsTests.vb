@@ -14,7 +14,7 @@ Public Class toolsTests
     ''' <summary>
     ''' A click on a control that has no PerformClick (panel, link label), as the mouse gives it.
     ''' </summary>
-    Private Shared Sub Click(c As Control)
+    Friend Shared Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 

@@ -52,7 +52,7 @@ Public Class ctrlTest
             Dim clicks = 0
             AddHandler n.Click, Sub(s, e) clicks += 1
             Dim message = n.Controls(0).Controls(0).Controls.OfType(Of Label).Single(Function(l) l.Text = n.Message)
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(message, {EventArgs.Empty})
+            toolsTests.Click(message)
             Assert.Equal(1, clicks)
 
             n.Hide()

@@ -167,7 +167,7 @@ Public Class pluginTests
                            Dim lvInstall = CType(Member(f, "lvInstall"), ListView), lvOnline = CType(Member(f, "lvOnline"), ListView)
                            Dim show = Sub(index As Integer)
                                           tab.SelectedIndex = index
-                                          GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab, {EventArgs.Empty})
+                                          toolsTests.Click(tab)
                                       End Sub
                            Dim act = Sub(lv As ListView, button As String)
                                          lv.Items("extra").Checked = True
