@@ -800,20 +800,21 @@ Public Class frmAds
     Private Sub btnMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveUp.Click
         ' Each selected row, in list order, is swapped upward one place as a clone. Example: the
         ' row at 3 has its clone inserted at 2, the original moves to 4 and is removed, and the
-        ' clone is selected. Only the list changes here; the new order is saved in me_Deactivate.
+        ' clone is selected. With a column sort on, the sort places the clone instead. Only the
+        ' list changes here; the new order is saved in me_Deactivate.
         lv.BeginUpdate()
 
         For Each item As ListViewItem In lv.SelectedItems
             Dim index As Integer = item.Index
             Dim name As String = item.Name
 
-            lv.Items.Insert(index - 1, CType(item.Clone, ListViewItem))
+            Dim clone As ListViewItem = lv.Items.Insert(index - 1, CType(item.Clone, ListViewItem))
             item.Remove()
 
             ' The key is written onto the clone explicitly so the rule that Name is the ad key
             ' still holds after the move.
-            lv.Items(index - 1).Name = name
-            lv.Items(index - 1).Selected = True
+            clone.Name = name
+            clone.Selected = True
         Next
 
         lv.EndUpdate()
@@ -827,18 +828,18 @@ Public Class frmAds
         ' Walks the selection from the bottom up, so the rows it has not reached yet, and their
         ' places in SelectedItems, are not shifted by earlier moves.
         For index As Integer = (lv.SelectedItems.Count - 1) To 0 Step -1
+            Dim item As ListViewItem = lv.SelectedItems(index)
             Dim i As Integer = lv.SelectedItems(index).Index
             Dim key = lv.SelectedItems(index).Name
 
             ' Inserting at i + 2 places the clone after the row below it, and removing the
             ' original at i then moves it to i + 1. Example: [A, B, C] moving B becomes [A, B, C,
             ' B'] and then [A, C, B'].
-            lv.Items.Insert(i + 2, CType(lv.SelectedItems(index).Clone, ListViewItem))
-            lv.Items(i + 2).Name = key
-            lv.Items(i + 2).Selected = True
-            ' Rows above this one in the selection are untouched, so SelectedItems(index) is still
-            ' the original at i rather than the new clone.
-            lv.SelectedItems(index).Remove()
+            Dim clone As ListViewItem = lv.Items.Insert(i + 2, CType(item.Clone, ListViewItem))
+            clone.Name = key
+            clone.Selected = True
+            ' The original is removed by reference, wherever a column sort has put the clone.
+            item.Remove()
         Next
 
         lv.EndUpdate()

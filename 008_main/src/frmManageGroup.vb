@@ -386,7 +386,7 @@ Public Class frmManageGroup
         ' The old name is captured before the prompt so both names can be logged after the save.
         Dim legacy_name As String = lv.SelectedItems(0).Text
 
-        Dim newName As String = dlg.dialog.InputBox(Of String)("Edit <b>name</b> for selected group.", lv.SelectedItems(0).Text)
+        Dim newName As String = dlg.dialog.InputBox(Of String)("Edit <b>name</b> for selected group.", legacy_name.ToString)
 
         key = lv.SelectedItems(0).Name
         ' An InputBox result that is Nothing or empty ends the edit with no change.
@@ -708,20 +708,21 @@ Public Class frmManageGroup
     ''' <summary>
     ''' Moves each selected row up one place by inserting a clone above it and removing the
     ''' original. A row at index 3 is cloned into index 2, which pushes the original to 4, and the
-    ''' original is then removed. The button is disabled when a selected row is already at index 0.
+    ''' original is then removed; with a column sort on, the sort places the clone. The button is
+    ''' disabled when a selected row is already at index 0.
     ''' </summary>
     Private Sub btnMoveUp_Click(sender As Object, e As System.EventArgs) Handles btnMoveUp.Click
         For Each item As ListViewItem In lv.SelectedItems
             Dim itemIndex As Integer = item.Index
             Dim itemKey As String = item.Name
 
-            lv.Items.Insert(itemIndex - 1, item.Clone())
+            Dim itemClone As ListViewItem = lv.Items.Insert(itemIndex - 1, item.Clone())
             item.Remove()
             ' The key is copied onto the clone after insertion, so the moved row still carries the
             ' group key used by delete, edit and the saved order.
-            lv.Items(itemIndex - 1).Name = itemKey
+            itemClone.Name = itemKey
             ' Selecting the clone keeps the moved row highlighted, ready for another move.
-            lv.Items(itemIndex - 1).Selected = True
+            itemClone.Selected = True
         Next
 
         ' Only the on-screen order changes here. The stored indexes are updated when the form is
@@ -735,15 +736,16 @@ Public Class frmManageGroup
     ''' </summary>
     Private Sub btnMoveDown_Click(sender As Object, e As System.EventArgs) Handles btnMoveDown.Click
         For i As Integer = lv.SelectedItems.Count - 1 To 0 Step -1
+            Dim item As ListViewItem = lv.SelectedItems(i)
             Dim itemIndex As Integer = lv.SelectedItems(i).Index
             Dim itemKey As String = lv.SelectedItems(i).Name
             ' The clone goes in two places down because the original still sits at itemIndex. Once
             ' the original is removed, the clone shifts up to itemIndex + 1. In a list of five
-            ' rows, a row at index 2 is cloned into 4 and ends at 3.
-            lv.Items.Insert(itemIndex + 2, lv.SelectedItems(i).Clone())
-            lv.Items(itemIndex + 2).Name = itemKey
-            lv.Items(itemIndex + 2).Selected = True
-            lv.SelectedItems(i).Remove()
+            ' rows, a row at index 2 is cloned into 4 and ends at 3, unless a column sort places it.
+            Dim itemClone As ListViewItem = lv.Items.Insert(itemIndex + 2, item.Clone())
+            itemClone.Name = itemKey
+            itemClone.Selected = True
+            item.Remove()
         Next
 
         Me.ItemPositionChanged = True

@@ -843,16 +843,16 @@ Public Class frmSchedule
 
     Private Sub btnMoveUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMoveUp.Click
         lv.BeginUpdate()
-        ' Each selected row, top first, is replaced by a copy inserted one place higher. The Name
-        ' key is written again on the copy, and the copy is selected again because removing the
-        ' original drops it from the selection.
+        ' Each selected row, top first, is replaced by a copy inserted one place higher, or where a
+        ' column sort puts it. The Name key is written again on the copy, and the copy is selected
+        ' again because removing the original drops it from the selection.
         For Each isel As ListViewItem In lv.SelectedItems
             Dim idx As Integer = isel.Index
             Dim n As String = isel.Name
-            lv.Items.Insert(idx - 1, CType(isel.Clone, ListViewItem))
+            Dim copy As ListViewItem = lv.Items.Insert(idx - 1, CType(isel.Clone, ListViewItem))
             isel.Remove()
-            lv.Items(idx - 1).Name = n
-            lv.Items(idx - 1).Selected = True
+            copy.Name = n
+            copy.Selected = True
         Next
         lv.EndUpdate()
         ' Only the screen order changes here; the new order is saved by me_Deactivate.
@@ -864,15 +864,16 @@ Public Class frmSchedule
         ' Runs bottom-up so a row moved down does not land on a selected row that has not been
         ' handled yet.
         For i As Integer = lv.SelectedItems.Count - 1 To 0 Step -1
+            Dim isel As ListViewItem = lv.SelectedItems(i)
             Dim idx As Integer = lv.SelectedItems(i).Index
             Dim n As String = lv.SelectedItems(i).Name
             ' The copy goes in at idx + 2 because the original still holds idx; removing the
             ' original afterwards leaves the copy at idx + 1. Example: A,B,C with A moved gives
-            ' A,B,A',C and then B,A',C.
-            lv.Items.Insert(idx + 2, CType(lv.SelectedItems(i).Clone, ListViewItem))
-            lv.Items(idx + 2).Name = n
-            lv.Items(idx + 2).Selected = True
-            lv.SelectedItems(i).Remove()
+            ' A,B,A',C and then B,A',C. With a column sort on, the sort places the copy instead.
+            Dim copy As ListViewItem = lv.Items.Insert(idx + 2, CType(isel.Clone, ListViewItem))
+            copy.Name = n
+            copy.Selected = True
+            isel.Remove()
         Next
         lv.EndUpdate()
         ItemPositionChanged = True

@@ -510,17 +510,18 @@ Partial Public Class frmScheduleEditor
     'ads move up
     Private Sub btnMoveUpAds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveUpAds.Click
         ' Each selected row moves one place up: a clone is inserted just above it and then the
-        ' original is removed. Rows are visited top to bottom. The Name key is saved first and set
+        ' original is removed; with a column sort on, the sort places the clone. Rows are visited
+        ' top to bottom. The Name key is saved first and set
         ' on the clone so the row keeps its key. The clone is selected so the selection follows
         ' the moved rows.
         Me.lvAds.BeginUpdate()
         For Each i As ListViewItem In Me.lvAds.SelectedItems
             Dim index As Integer = i.Index
             Dim key As String = i.Name
-            Me.lvAds.Items.Insert(index - 1, CType(i.Clone(), ListViewItem))
+            Dim clone As ListViewItem = Me.lvAds.Items.Insert(index - 1, CType(i.Clone(), ListViewItem))
             i.Remove()
-            Me.lvAds.Items(index - 1).Name = key
-            Me.lvAds.Items(index - 1).Selected = True 'set focus
+            clone.Name = key
+            clone.Selected = True 'set focus
         Next
         Me.lvAds.EndUpdate()
         'set changed
@@ -533,15 +534,16 @@ Partial Public Class frmScheduleEditor
         ' Rows are moved starting from the bottom selection. The clone goes in at index + 2, past
         ' the row below, because the original still occupies index; removing the original then
         ' leaves the clone at index + 1. For example, a row at 2 is cloned into 4 and ends at 3.
-        ' Each clone lies after its original, so SelectedItems(y) still refers to the original
-        ' when it is removed.
+        ' The original is kept in a variable and removed by reference, wherever a column sort has
+        ' put the clone.
         For y As Integer = (Me.lvAds.SelectedItems.Count - 1) To 0 Step -1
+            Dim i As ListViewItem = Me.lvAds.SelectedItems(y)
             Dim index As Integer = Me.lvAds.SelectedItems(y).Index
             Dim key As String = Me.lvAds.SelectedItems(y).Name
-            Me.lvAds.Items.Insert(index + 2, CType(Me.lvAds.SelectedItems(y).Clone(), ListViewItem))
-            Me.lvAds.Items(index + 2).Name = key
-            Me.lvAds.Items(index + 2).Selected = True 'set focus
-            Me.lvAds.SelectedItems(y).Remove()
+            Dim clone As ListViewItem = Me.lvAds.Items.Insert(index + 2, CType(i.Clone(), ListViewItem))
+            clone.Name = key
+            clone.Selected = True 'set focus
+            i.Remove()
         Next
         Me.lvAds.EndUpdate()
         'set changed
@@ -555,10 +557,10 @@ Partial Public Class frmScheduleEditor
         For Each i As ListViewItem In Me.lvTarget.SelectedItems
             Dim index As Integer = i.Index
             Dim key As String = i.Name
-            Me.lvTarget.Items.Insert(index - 1, CType(i.Clone(), ListViewItem))
+            Dim clone As ListViewItem = Me.lvTarget.Items.Insert(index - 1, CType(i.Clone(), ListViewItem))
             i.Remove()
-            Me.lvTarget.Items(index - 1).Name = key
-            Me.lvTarget.Items(index - 1).Selected = True 'set focus
+            clone.Name = key
+            clone.Selected = True 'set focus
         Next
         Me.lvTarget.EndUpdate()
         'set changed
@@ -568,15 +570,16 @@ Partial Public Class frmScheduleEditor
     'target move down
     Private Sub btnMoveDownTarget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveDownTarget.Click
         ' Same as the ads move-down: bottom selection first, clone at index + 2, then the original
-        ' is removed so the clone settles at index + 1.
+        ' is removed so the clone settles at index + 1, unless a column sort places it.
         Me.lvTarget.BeginUpdate()
         For y As Integer = (Me.lvTarget.SelectedItems.Count - 1) To 0 Step -1
+            Dim i As ListViewItem = Me.lvTarget.SelectedItems(y)
             Dim index As Integer = Me.lvTarget.SelectedItems(y).Index
             Dim key As String = Me.lvTarget.SelectedItems(y).Name
-            Me.lvTarget.Items.Insert(index + 2, CType(Me.lvTarget.SelectedItems(y).Clone(), ListViewItem))
-            Me.lvTarget.Items(index + 2).Name = key
-            Me.lvTarget.Items(index + 2).Selected = True 'set focus
-            Me.lvTarget.SelectedItems(y).Remove()
+            Dim clone As ListViewItem = Me.lvTarget.Items.Insert(index + 2, CType(i.Clone(), ListViewItem))
+            clone.Name = key
+            clone.Selected = True 'set focus
+            i.Remove()
         Next
         Me.lvTarget.EndUpdate()
         'set changed

@@ -938,7 +938,8 @@ Partial Public Class frmTarget
     ''' <summary>
     ''' Inserts a copy of each selected row one place higher and then removes the original, which
     ''' has shifted down by one. For example, with rows A,B,C and C selected, the copy gives
-    ''' A,C',B,C and the removal leaves A,C',B. The copy's Name is set again because every handler
+    ''' A,C',B,C and the removal leaves A,C',B; with a column sort on, the sort places the copy.
+    ''' The copy's Name is set again because every handler
     ''' finds the database record by Name. The button is enabled only when the first selected row is
     ''' not at index 0.
     ''' </summary>
@@ -948,11 +949,11 @@ Partial Public Class frmTarget
         For Each itm As ListViewItem In Me.lv.SelectedItems
             Dim _idx As Integer = itm.Index
             Dim _name As String = itm.Name
-            Me.lv.Items.Insert(_idx - 1, CType(itm.Clone, ListViewItem))
+            Dim _copy As ListViewItem = Me.lv.Items.Insert(_idx - 1, CType(itm.Clone, ListViewItem))
             itm.Remove()
 
-            Me.lv.Items(_idx - 1).Name = _name
-            Me.lv.Items(_idx - 1).Selected = True
+            _copy.Name = _name
+            _copy.Selected = True
         Next
         Me.lv.EndUpdate()
         Me.ItemPositionChanged = True
@@ -962,19 +963,20 @@ Partial Public Class frmTarget
     ''' Walks the selection from last to first so rows lower down move before the rows above them.
     ''' The copy goes to position _idx+2 because the original still occupies _idx, and removing the
     ''' original then leaves the copy at _idx+1. For example, with A,B,C and A selected, the copy
-    ''' gives B after A,B,A',C and the removal leaves B,A',C. SelectedItems(i) still points to the
-    ''' original after the copy is selected, because the copy sits at a higher index.
+    ''' gives B after A,B,A',C and the removal leaves B,A',C. The original is kept in a variable
+    ''' and removed by reference, wherever a column sort has put the copy.
     ''' </summary>
     Private Sub btnMoveDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveDown.Click
 
         Me.lv.BeginUpdate()
         For i As Integer = Me.lv.SelectedItems.Count - 1 To 0 Step -1
+            Dim _itm As ListViewItem = Me.lv.SelectedItems(i)
             Dim _idx As Integer = Me.lv.SelectedItems(i).Index
             Dim _name As String = Me.lv.SelectedItems(i).Name
-            Me.lv.Items.Insert(_idx + 2, CType(Me.lv.SelectedItems(i).Clone, ListViewItem))
-            Me.lv.Items(_idx + 2).Name = _name
-            Me.lv.Items(_idx + 2).Selected = True
-            Me.lv.SelectedItems(i).Remove()
+            Dim _copy As ListViewItem = Me.lv.Items.Insert(_idx + 2, CType(_itm.Clone, ListViewItem))
+            _copy.Name = _name
+            _copy.Selected = True
+            _itm.Remove()
         Next
         Me.lv.EndUpdate()
         Me.ItemPositionChanged = True

@@ -71,8 +71,12 @@ Public Class guestServer
                 Dim body = Read(Of SendPaymentRequestBody)(request)
                 Dim pm = ReadFile(Of PaymentMethodItem)("paymentmethod.xml")
                 Dim type = pm.paymenttype(body.paymentmethod)
+                ' The price in the request's currency, converted as CurrencyExchange does and written as the pay page writes it.
+                Dim currency As String = If(String.IsNullOrEmpty(body.currency), pm.currency, body.currency)
+                Dim price As Double = type.unitprice(body.paymentunit).price
+                If currency <> pm.currency Then price = price / Rate(pm.currency) * Rate(currency)
                 Dim invoice As New InvoiceInfo With {.key = Store("payment", request), .email = body.email, .contactemail = body.contactemail,
-                                                     .price = pm.currency & " " & type.unitprice(body.paymentunit).price.ToString("0.00"),
+                                                     .price = currency & " " & Format(price, "#,##0.00"),
                                                      .bank = type.bank, .accno = type.accno, .waiting = type.waiting,
                                                      .agentname = pm.name, .agentcontactno = pm.contactno, .agentemail = pm.contactemail, .agentfbid = pm.fbid}
                 Return Write("SendPaymentResponse", New SendPaymentResponseBody(invoice))

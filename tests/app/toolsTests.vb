@@ -80,32 +80,39 @@ Public Class toolsTests
 
     <Fact>
     Sub ExpiryLinkSendsAPaymentForAnInvoice()
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "paymentmethod.xml"), Path.Combine(datadir, "paymentmethod.xml"))
+        For Each name In {"paymentmethod.xml", "currency.txt"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name), Path.Combine(datadir, name))
+        Next
         ' The accounts the log-in form has kept.
         Dim users = gen.registry.registryFunc.Read(Of String)("account", "user", Nothing, True)
         gen.registry.registryFunc.Write(Of String)("account", "user", "pay@example.com")
         Try
             Using f = OpenMain("pay@example.com")
-                Dim key As String = Nothing, price As String = Nothing, payto As String = Nothing
+                Dim key As String = Nothing, price As String = Nothing, payto As String = Nothing, amount As String = Nothing
                 Dim rc As Func(Of frmRequestCode) = Function() Application.OpenForms.OfType(Of frmRequestCode).FirstOrDefault()
-                ' Options (PayPal, the longest period, MYR), then the terms, then the invoice; Pay Later closes it.
+                ' Options (PayPal, the longest period, USD), then the terms, then the invoice; Pay Later closes it.
                 pluginTests.When(Function() rc() IsNot Nothing AndAlso CDbl(rc().capPrice.Tag) > 0,
                        Sub()
                            rc().cboPaymentType.SelectedIndex = 1
-                           price = rc().capPrice.Text
-                           rc().btn_next_2.PerformClick()
-                           rc().btn_next_1.PerformClick()
-                           pluginTests.When(Function() rc().p4.Parent.Controls.GetChildIndex(rc().p4) = 0,
+                           rc().cboCurrency.Text = "USD - US Dollar"
+                           pluginTests.When(Function() rc().capPrice.Text.StartsWith("USD ") AndAlso CDbl(rc().capPrice.Tag) > 0,
                                   Sub()
-                                      key = rc().capPaymentID2.Text
-                                      payto = rc().capAdminName2.Text
-                                      rc().btn_cancel_4.PerformClick()
+                                      price = rc().capPrice.Text
+                                      rc().btn_next_2.PerformClick()
+                                      rc().btn_next_1.PerformClick()
+                                      pluginTests.When(Function() rc().p4.Parent.Controls.GetChildIndex(rc().p4) = 0,
+                                             Sub()
+                                                 key = rc().capPaymentID2.Text
+                                                 payto = rc().capAdminName2.Text
+                                                 amount = rc().capAmount2.Text
+                                                 rc().btn_cancel_4.PerformClick()
+                                             End Sub)
                                   End Sub)
                        End Sub)
                 Dim deadline = Now.AddSeconds(30)
                 pluginTests.When(Function() Now > deadline OrElse key IsNot Nothing, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).Reverse().ToList().ForEach(Sub(o) o.Close()))
                 Click(f.lblExpDate)
-                Assert.Equal({"MYR 55.00", "Example Sdn Bhd"}, {price, payto})
+                Assert.Equal({"USD 13.10", "USD 13.10", "Example Sdn Bhd"}, {price, amount, payto})
                 Dim stored = XElement.Load(Path.Combine(datadir, "payment", key & ".xml"))
                 Assert.Equal({"pay@example.com", "2"}, {"email", "paymentunit"}.Select(Function(n) stored.Elements().Single(Function(e) e.Name.LocalName = n).Value))
             End Using

@@ -131,6 +131,13 @@ Public Class scheduleTests
         Assert.Equal({"Cars for sale", "Ann's shop"}, ed.lvTarget.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
         Assert.Equal(1440, CInt(ed.lvSleep.Items(0).Tag))
         Assert.False(ed.change)
+
+        ' Sorted by Name, a row moved up stays where the sort puts it, and each row keeps its own ad.
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ed.lvAds, {New ColumnClickEventArgs(1)})
+        ed.lvAds.Items(1).Selected = True
+        ed.btnMoveUpAds.PerformClick()
+        ed.btnSave.PerformClick()
+        mainTests.WaitFor(Function() schedules.GetFile(key, True).ads.SequenceEqual({"a2", "a1"}))
     End Sub
 
     <Fact>

@@ -164,6 +164,19 @@ Public Class targetTests
             WaitFor(Function() page.lv.Items(1).Text = "Weekend")
             page.lv.Items(1).Selected = False
             page.lv.Items(0).Selected = True
+            ' A name already taken is refused, and a Cancel at the second prompt leaves the row as stored.
+            Dim cancelled = False
+            Enter("Weekend")
+            Answer(Of dlg.frmMsgBox)(Sub(d)
+                                         Answer(Of dlg.frmInputBox)(Sub(i)
+                                                                        cancelled = True
+                                                                        Find(Of ctrl.btn)(i, "CancelButton").PerformClick()
+                                                                    End Sub)
+                                         Find(Of ctrl.btn)(d, "PrimaryButton").PerformClick()
+                                     End Sub)
+            page.btnEdit.PerformClick()
+            WaitFor(Function() cancelled)
+            Assert.Equal("Work", page.lv.Items(0).Text)
             Yes()
             page.btnDelete.PerformClick()
             WaitFor(Function() page.lv.Items.Count = 1)
