@@ -22,6 +22,13 @@ Public Class mainTests
         Assert.True(done())
     End Sub
 
+    ''' <summary>
+    ''' A click on the list's column header, as the user makes it.
+    ''' </summary>
+    Friend Shared Sub ClickColumn(lv As ListView, column As Integer)
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, {New ColumnClickEventArgs(column)})
+    End Sub
+
     Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
     End Function

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports main
 Imports Xunit
 Imports tests.dialogTest
@@ -118,7 +117,7 @@ Public Class pagesTests
             f.frmManageGroup.btnCancel.PerformClick()
             WaitFor(Function() groups.GetListOfData().OrderBy(Function(g) g.index).Select(Function(g) g.name).SequenceEqual({"Toys", "Food", "Cars"}))
             Assert.Same(f.frmAds, f.ActiveMdiChild)
-            GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, {New ColumnClickEventArgs(0)})
+            ClickColumn(lv, 0)
             Assert.Equal({"Cars", "Food", "Toys"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         End Using
     End Sub

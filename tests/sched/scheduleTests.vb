@@ -133,7 +133,7 @@ Public Class scheduleTests
         Assert.False(ed.change)
 
         ' Sorted by Name, a row moved up stays where the sort puts it, and each row keeps its own ad.
-        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ed.lvAds, {New ColumnClickEventArgs(1)})
+        mainTests.ClickColumn(ed.lvAds, 1)
         ed.lvAds.Items(1).Selected = True
         ed.btnMoveUpAds.PerformClick()
         ed.btnSave.PerformClick()
