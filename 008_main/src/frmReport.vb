@@ -111,20 +111,21 @@ Public Class frmReport
                     Return Nothing
                 End Function,
                 Sub(items As List(Of db_report.item))
-                    ' Rows are matched to entries by position: a row already shown is replaced and
-                    ' the rest are added. No entries come back as Nothing, which counts as 0.
+                    ' Rows are matched to entries by position, as on the history page: a row already
+                    ' shown is replaced and the rest are added. No entries come back as Nothing,
+                    ' which counts as 0.
                     Dim cnt As Integer = If(items Is Nothing, 0, items.Count)
-                    For i = 0 To cnt - 1
-                        If i < lv.Items.Count Then lv.Items(i) = CreateReportItem(items(i)) Else lv.Items.Add(CreateReportItem(items(i)))
-                    Next
-                    ' Drops surplus rows from the end when fewer entries come back than rows are
-                    ' shown. With 10 rows and 7 entries the loop removes indices 9, 8 and 7.
-                    ' Counting down keeps the remaining indices valid while it removes.
-                    If cnt < lv.Items.Count Then
-                        For i = lv.Items.Count - 1 To cnt Step -1
-                            lv.Items(i).Remove()
-                        Next
-                    End If
+                    generalFunc.AddListViewItem(lv, items, Function(l, i) CreateReportItem(i),
+                        Sub()
+                            ' Drops surplus rows from the end when fewer entries come back than rows are
+                            ' shown. With 10 rows and 7 entries the loop removes indices 9, 8 and 7.
+                            ' Counting down keeps the remaining indices valid while it removes.
+                            If cnt < lv.Items.Count Then
+                                For i = lv.Items.Count - 1 To cnt Step -1
+                                    lv.Items(i).Remove()
+                                Next
+                            End If
+                        End Sub, False, Nothing)
                     ' Relabels each non-empty group from its Tag plus a count. A group tagged "X"
                     ' holding 3 rows becomes "X (3 Items)".
                     If lv.Groups IsNot Nothing AndAlso lv.Groups.Count > 0 Then

@@ -62,6 +62,12 @@ Public Class pagesTests
                 action.button.PerformClick()
                 WaitFor(Function() action.page.Items.Count = 0)
             Next
+
+            ' Sorted by description, a reload shows each entry once.
+            ClickColumn(report.lv, 7)
+            reports.SaveFile(New db.db_report.item(db.db_report.icon.Tick, db.db_report.action.info, "Waiting for network", Nothing, Nothing))
+            WaitFor(Function() report.lv.Items.Count = 3)
+            Assert.Equal({"Facebook interface updated", "Schedule paused", "Waiting for network"}, report.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(7).Text))
         End Using
     End Sub
 
