@@ -9,8 +9,8 @@ Public Class btn
     Dim _Text As String
     Dim _Image As Bitmap
     Dim _GrayscaleImage As Bitmap
-    Dim _TextPaddingH As String
-    Dim _TextPaddingV As String
+    Dim _TextPaddingH As String = ""
+    Dim _TextPaddingV As String = ""
     Dim _Padding As Padding
     Dim _AutoSize As Boolean
     Dim _IsHover As Boolean
@@ -176,6 +176,7 @@ Public Class btn
 
         'dispose the Graphics object
         g.Dispose()
+        attributes.Dispose()
         Return newBitmap
     End Function
 
@@ -246,6 +247,7 @@ Public Class btn
             _Image = value
             ' The cached grey copy belongs to the previous image, so it is cleared before it is
             ' rebuilt. If the image is Nothing, the grey copy stays Nothing.
+            If _GrayscaleImage IsNot Nothing Then _GrayscaleImage.Dispose()
             _GrayscaleImage = Nothing
             If _Enabled = True Then
                 Me.TextLabel.Image = _Image
