@@ -188,7 +188,15 @@ Public Class frmMain
     ''' </summary>
     Private Shared Function ClearAll(ByVal arg As String) As Integer
         Dim brg = New service_plugin.pluginSoapClient
-        If brg.IsAgent(arg) Then
+        Dim agent As Boolean
+        Try
+            agent = brg.IsAgent(arg)
+            brg.Close()
+        Catch
+            brg.Abort()
+            Throw
+        End Try
+        If agent Then
             ' This removes the whole app data root, including schedule and settings, not only the
             ' per-user folders.
             If gen.IO.ioFunc.DeleteDirectory(UserAppDataDir() & "\") Then
