@@ -48,7 +48,7 @@ Partial Public MustInherit Class basecollection(Of _type As baseitem)
         If _extention = "del" Then Throw New Exception("Invalid file extention.")
         extention = _extention
         If _classname Is Nothing Then
-            classname = GetType(Type).ToString
+            classname = GetType(_type).ToString
         Else
             classname = _classname
         End If
