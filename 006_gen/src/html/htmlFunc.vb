@@ -146,6 +146,8 @@ Public Module htmlFunc
                                             Return (From e In arg.obj Let attrValue = e.GetAttribute(arg.attrName) Where attrValue.Contains(arg.attrValueRegEx) Select e).ToList
                                         End If
                                     End Function, Sub(res As List(Of HtmlElement)) callback.Invoke(res), New getObjectListByAttrRegExArg(wb, tagName, attrName, attrValueRegEx, iscontain, result), Nothing)
+                            Else
+                                callback.Invoke(Nothing)
                             End If
                         End Sub)
     End Sub
