@@ -29,6 +29,7 @@ Public Class main
 
         Dim overlay As Windows.Forms.Form = generalFunc.OverlayForm(mainapps)
         form.ShowDialog()
+        form.Dispose()
         overlay.Dispose()
         onclose.Invoke()
     End Sub
