@@ -236,6 +236,7 @@ Namespace My
 
                                                    Dim guestWS As New main.service_guest.guestSoapClient
                                                    Dim ls = guestWS.GetProblemTarget
+                                                   guestWS.Close()
                                                    If ls IsNot Nothing AndAlso ls.Count > 0 Then
                                                        For Each item In ls
                                                            If prb.IsExists(item) = False Then
