@@ -590,6 +590,8 @@ Public Class frmAds
                         MAINFORM.frmSchedule.Close()
                         MAINFORM.frmSchedule.Dispose()
                         MAINFORM.frmSchedule = Nothing
+                    ElseIf MAINFORM.frmSchedule IsNot Nothing Then
+                        MAINFORM.frmSchedule.wtch.EnableRaisingEvents = True
                     End If
                 End Sub
 

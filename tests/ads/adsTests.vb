@@ -62,6 +62,14 @@ Public Class adsTests
             f.frmAds.btnDuplicate.PerformClick()
             mainTests.WaitFor(Function() f.frmAds.lv.Items.Count = 2 AndAlso f.frmAds.btnRefresh.Enabled)
             Assert.Equal("Copy of Car", f.frmAds.lv.Items(1).SubItems(1).Text)
+            ' Deleting an ad that no schedule holds leaves the open schedule page following its files.
+            f.frmAds.lv.SelectedItems.Clear()
+            f.frmAds.lv.Items(1).Selected = True
+            Reply(Of dlg.frmMsgBox)()
+            f.frmAds.btnDelete.PerformClick()
+            mainTests.WaitFor(Function() f.frmAds.lv.Items.Count = 1 AndAlso f.frmAds.btnRefresh.Enabled)
+            schedules.SaveFile(New db_schedule.item With {.name = "Evening", .target = New List(Of String) From {"t1"}})
+            mainTests.WaitFor(Function() f.frmSchedule.lv.Items.Count = 2)
             f.frmAds.lv.Items(0).Selected = True
             Reply(Of dlg.frmMsgBox)()
             f.frmAds.btnDelete.PerformClick()
