@@ -79,13 +79,13 @@ Public Class frmAdsEditor
         btnSetActiveInactive.Image = My.Resources.check_16_deactive
         btnManageGroup.Tag = Nothing
         p1.Tag = Nothing
-        p1.BackgroundImage = My.Resources.picture_add
+        SetSlotImage(p1, My.Resources.picture_add)
         p1.BackgroundImageLayout = ImageLayout.Center
         p2.Tag = Nothing
-        p2.BackgroundImage = My.Resources.picture_add
+        SetSlotImage(p2, My.Resources.picture_add)
         p2.BackgroundImageLayout = ImageLayout.Center
         p3.Tag = Nothing
-        p3.BackgroundImage = My.Resources.picture_add
+        SetSlotImage(p3, My.Resources.picture_add)
         p3.BackgroundImageLayout = ImageLayout.Center
 
         'reset ads and bump
@@ -211,15 +211,15 @@ Public Class frmAdsEditor
                                 ' through ImagePathCorrection, and the corrected path is what goes
                                 ' into Tag and is later saved.
                                 p1.Tag = ImagePathCorrection(.picture(0))
-                                p1.BackgroundImage = Image.FromFile(ImagePathCorrection(.picture(0)))
+                                SetSlotImage(p1, LoadPicture(ImagePathCorrection(.picture(0))))
                                 p1.BackgroundImageLayout = ImageLayout.Zoom
                                 If .picture.Count >= 2 Then
                                     p2.Tag = ImagePathCorrection(.picture(1))
-                                    p2.BackgroundImage = Image.FromFile(ImagePathCorrection(.picture(1)))
+                                    SetSlotImage(p2, LoadPicture(ImagePathCorrection(.picture(1))))
                                     p2.BackgroundImageLayout = ImageLayout.Zoom
                                     If .picture.Count >= 3 Then
                                         p3.Tag = ImagePathCorrection(.picture(2))
-                                        p3.BackgroundImage = Image.FromFile(ImagePathCorrection(.picture(2)))
+                                        SetSlotImage(p3, LoadPicture(ImagePathCorrection(.picture(2))))
                                         p3.BackgroundImageLayout = ImageLayout.Zoom
                                     End If
                                 End If
@@ -257,6 +257,24 @@ Public Class frmAdsEditor
         If imgPath.StartsWith(ApplicationDir() & "\data\picture") Then imgPath = imgPath.Replace(ApplicationDir() & "\data\picture", UserAppDataDir() & "\data\picture")
         Return imgPath
     End Function
+
+    ''' <summary>
+    ''' Reads a picture into an in-memory copy so the file is not held open.
+    ''' </summary>
+    Private Function LoadPicture(path As String) As Image
+        Using src As Image = Image.FromFile(path)
+            Return New Bitmap(src)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Shows an image in a picture slot and releases the image it replaces.
+    ''' </summary>
+    Private Sub SetSlotImage(pb As Panel, img As Image)
+        Dim old As Image = pb.BackgroundImage
+        pb.BackgroundImage = img
+        If old IsNot Nothing AndAlso old IsNot img Then old.Dispose()
+    End Sub
 
     ''' <summary>
     ''' Returns to the ad list when the editor was opened from frmAds, and to the report screen for
@@ -649,6 +667,7 @@ Public Class frmAdsEditor
             If Not d Is Nothing AndAlso d.Count > 0 Then
                 ' The schedule form's wtch stops raising events before the schedule files are
                 ' rewritten.
+                Dim wtchEnabled As Boolean = MAINFORM.frmSchedule.wtch.EnableRaisingEvents
                 MAINFORM.frmSchedule.wtch.EnableRaisingEvents = False
                 BGFunc(
                     Function()
@@ -679,6 +698,8 @@ Public Class frmAdsEditor
                             MAINFORM.frmSchedule.Close()
                             MAINFORM.frmSchedule.Dispose()
                             MAINFORM.frmSchedule = Nothing
+                        ElseIf Not MAINFORM.frmSchedule Is Nothing Then
+                            MAINFORM.frmSchedule.wtch.EnableRaisingEvents = wtchEnabled
                         End If
                     End Sub, Nothing, False)
             End If
@@ -829,7 +850,7 @@ Public Class frmAdsEditor
                         If CType(pb.Tag, String).StartsWith(UserAppDataDir() & "\data\" & CURRENT_USER.email & "\picture\") Then
                             Dim pfile As New IO.FileInfo(pb.Tag)
                             pb.Tag = Nothing
-                            pb.BackgroundImage = My.Resources.picture_add
+                            SetSlotImage(pb, My.Resources.picture_add)
                             pb.BackgroundImageLayout = ImageLayout.Center
                             Try
                                 If pfile.Exists Then pfile.Delete()
@@ -842,7 +863,7 @@ Public Class frmAdsEditor
                     'save to database
                     Dim dbfile As String = SavePictureToDB(filename, CURRENT_USER.email)
                     pb.Tag = dbfile
-                    pb.BackgroundImage = New Bitmap(dbfile)
+                    SetSlotImage(pb, LoadPicture(dbfile))
                     pb.BackgroundImageLayout = ImageLayout.Zoom
 
                     'set change
@@ -866,15 +887,15 @@ Public Class frmAdsEditor
         Select Case cbtn.Name
             Case "btn_del_p1"
                 p1.Tag = Nothing
-                p1.BackgroundImage = My.Resources.picture_add
+                SetSlotImage(p1, My.Resources.picture_add)
                 p1.BackgroundImageLayout = ImageLayout.Center
             Case "btn_del_p2"
                 p2.Tag = Nothing
-                p2.BackgroundImage = My.Resources.picture_add
+                SetSlotImage(p2, My.Resources.picture_add)
                 p2.BackgroundImageLayout = ImageLayout.Center
             Case "btn_del_p3"
                 p3.Tag = Nothing
-                p3.BackgroundImage = My.Resources.picture_add
+                SetSlotImage(p3, My.Resources.picture_add)
                 p3.BackgroundImageLayout = ImageLayout.Center
         End Select
 
