@@ -270,6 +270,8 @@ Public Class frmHistory
                        End If
                    End Sub, Nothing, Nothing)
 
+        Else
+            CurrentIsLoad = False
         End If
 
     End Sub
@@ -522,10 +524,10 @@ Public Class frmHistory
             noti.Show(ctrl.noti.ColorStyleType.Success, "Bump complete", "Complete bump " & prgAll.Maximum & " posts", 5000, Nothing, True)
             btnStop.PerformClick()
         Else
-            ' Compares today's stored count with settingFunc.BumpLimit. Because the test is <=, a
-            ' post is still processed when the count equals the limit: with a limit of 50 and a
-            ' count of 50, the chain continues.
-            If GetBumpCount(CURRENT_USER.email) <= settingFunc.BumpLimit Then
+            ' Compares today's stored count with settingFunc.BumpLimit. Because the test is <, a
+            ' post is processed only while the count is below the limit: with a limit of 50 and a
+            ' count of 50, the chain stops.
+            If GetBumpCount(CURRENT_USER.email) < settingFunc.BumpLimit Then
 
                 ' Random.Next excludes its upper bound, so any index from 0 to Count-1 can be
                 ' picked. The shared rnd field gives each post an independent pick.
@@ -750,7 +752,7 @@ Public Class frmHistory
 
                 End If
             Else
-                ' Once the daily limit is passed, the chain stops here and the remaining posts are
+                ' Once the daily limit is reached, the chain stops here and the remaining posts are
                 ' left unprocessed.
                 noti.Show(ctrl.noti.ColorStyleType.Danger, "Bump limit full", "Please wait until tomorrow or change bump limit in setting", 5000, Nothing, True)
                 btnStop.PerformClick()

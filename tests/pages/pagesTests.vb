@@ -82,6 +82,18 @@ Public Class pagesTests
             Answer(Of frmHistoryControl)(Sub(d) d.btnSave.PerformClick())
             f.frmHistory.btnBump.PerformClick()
             WaitFor(Function() If(New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True)?.bump, 0) = 1)
+            ' With the day's count at the limit, the next bump stops before the post.
+            gen.setting.settingFunc.BumpLimit = 1
+            Try
+                WaitFor(Function() Not f.frmHistory.pnlWork.Visible AndAlso f.frmHistory.btnRefresh.Enabled)
+                f.frmHistory.lv.Items(0).Checked = True
+                Answer(Of frmHistoryControl)(Sub(d) d.btnSave.PerformClick())
+                f.frmHistory.btnBump.PerformClick()
+                WaitFor(Function() f.frmHistory.noti.Title = "Bump limit full" OrElse New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True).bump > 1)
+                Assert.Equal(1, New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True).bump)
+            Finally
+                gen.setting.settingFunc.BumpLimit = 300
+            End Try
         End Using
     End Sub
 
