@@ -156,6 +156,11 @@ Public Class frmImport
                                              Select Case importfrom
                                                  Case importfromtype.ads
                                                      Dim obj As importadsresult = objResult
+                                                     If obj.group IsNot Nothing Then
+                                                         For Each g As db.db_groupads.item In obj.group
+                                                             lv.Groups.Add(g.key, g.name).Tag = g.name
+                                                         Next
+                                                     End If
                                                      If obj.item IsNot Nothing AndAlso obj.item.Count > 0 Then
                                                          Dim i As Integer
                                                          For i = 0 To obj.item.Count - 1
@@ -206,6 +211,11 @@ Public Class frmImport
                                                      pnlFormTitle.Visible = True
                                                  Case importfromtype.target
                                                      Dim obj As importtargetresult = objResult
+                                                     If obj.group IsNot Nothing Then
+                                                         For Each g As db.db_grouptarget.item In obj.group
+                                                             lv.Groups.Add(g.key, g.name).Tag = g.name
+                                                         Next
+                                                     End If
                                                      If obj.item IsNot Nothing AndAlso obj.item.Count > 0 Then
                                                          Dim i As Integer
                                                          For i = 0 To obj.item.Count - 1
