@@ -366,7 +366,14 @@ Public Class frmImportTarget
 
                                                                                                                          col.SaveFile(_member)
                                                                                                                          Dim service As New main.service_guest.guestSoapClient()
-                                                                                                                         Return service.SetMemberCount(id, membercount)
+                                                                                                                         Try
+                                                                                                                             Dim ok As Boolean = service.SetMemberCount(id, membercount)
+                                                                                                                             service.Close()
+                                                                                                                             Return ok
+                                                                                                                         Catch
+                                                                                                                             service.Abort()
+                                                                                                                             Throw
+                                                                                                                         End Try
                                                                                                                      End Function)
                                                        End If
 
@@ -426,6 +433,7 @@ Public Class frmImportTarget
                                                                                                                                                   ' proxy expects for a list of ids.
                                                                                                                                                   listofidarr.AddRange(arg)
                                                                                                                                                   listofserverdata = service.GetMemberCount(listofidarr)
+                                                                                                                                                  service.Close()
 
                                                                                                                                                   ' Saving each server count locally lets later
                                                                                                                                                   ' non-forced GetMember calls read it from the cache
@@ -441,6 +449,7 @@ Public Class frmImportTarget
 
                                                                                                                                                   Return listofserverdata
                                                                                                                                               Catch ex As Exception
+                                                                                                                                                  If service IsNot Nothing Then service.Abort()
                                                                                                                                                   Return Nothing
                                                                                                                                               End Try
                                                                                                                                           End Function, Sub(result As main.service_guest.TargetMemberCountData())
