@@ -726,6 +726,10 @@ Public Class frmMain
                                                                       AddHandler updateClient.DownloadProgressChanged, AddressOf DownloadProgressCallback
                                                                       lblBottomCheckUpdate.Text = "Downloading 0%"
                                                                       updateClient.DownloadFileAsync(New Uri(downloadUrl), downloadDir & "\" & LatestVersion & ".exe", downloadDir & "\" & LatestVersion & ".exe")
+                                                                  Else
+                                                                      lblBottomCheckUpdate.Tag = ""
+                                                                      lblBottomCheckUpdate.Image = My.Resources.check_16
+                                                                      lblBottomCheckUpdate.Text = "Auto update to " & LatestVersion & " next start"
                                                                   End If
                                                               Else
                                                                   lblBottomCheckUpdate.Text = "Version " & result & " available"
