@@ -296,8 +296,8 @@ Public Class frmManageGroup
 
                        ' Rows are removed by the key stored in their Name, the same key sent to
                        ' DeleteFile.
-                       For Each item As ListViewItem In lv.SelectedItems
-                           lv.Items.RemoveByKey(item.Name)
+                       For Each item As String In items
+                           lv.Items.RemoveByKey(item)
                        Next
 
                        ' Deleting leaves gaps in the stored indexes, so the flag makes
@@ -493,7 +493,7 @@ Public Class frmManageGroup
 
                                   ' The row's key stays as it was; only the displayed name
                                   ' changes.
-                                  lv.SelectedItems(0).Text = newName
+                                  lv.Items(key).Text = newName
                               Else
                                   WriteLog("frmManageGroup.btnEdit_Click", New WriteLogArg() {
                                               New WriteLogArg("Action", "Fail save edited group"),
