@@ -90,12 +90,13 @@ Partial Public Class frmPlugin
     End Sub
 
     Private Sub LoadDLL(ByVal path As String)
-        ' The file is read outside the Try, so an unreadable file throws out of LoadDLL and ends
-        ' LoadPrlugin's loop, while load and type errors below only skip that one file.
-        Dim bytes As Byte() = System.IO.File.ReadAllBytes(path)
+        ' The file is read inside the Try, so an unreadable file, like load and type errors
+        ' below, only skips that one file.
+        Dim bytes As Byte() = Nothing
         Dim assem As Assembly = Nothing
         Dim isAssemblyLoadedSuccess As Boolean = False
         Try
+            bytes = System.IO.File.ReadAllBytes(path)
             ' Loading from a byte array, rather than the path, keeps the dll file on disk from
             ' being locked while the program runs.
             assem = Assembly.Load(bytes)
@@ -112,9 +113,9 @@ Partial Public Class frmPlugin
             Try
                 Dim types As Type() = assem.GetTypes()
                 For Each type As Type In types
-                    ' Only the first type assignable to iplugin is used, so one dll yields at most
-                    ' one button.
-                    If GetType(plugin.iplugin).IsAssignableFrom(type) Then
+                    ' Only the first concrete class assignable to iplugin is used, so one dll yields
+                    ' at most one button.
+                    If GetType(plugin.iplugin).IsAssignableFrom(type) AndAlso type.IsClass AndAlso Not type.IsAbstract Then
                         'yes we have found a pluging
 
                         isPluginFound = True
