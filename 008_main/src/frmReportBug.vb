@@ -128,8 +128,9 @@ Public Class frmReportBug
                 ' change to the wording in LoadInfo would send False.
                 BGFunc(Function(arg As cr(Of String, String, String, Boolean, String, Date, String, String, Byte(), String, Boolean))
                            ' A new service client is created for every send.
-                           Dim sService As New service_guest.guestSoapClient
-                           Return sService.SendBug(arg.sender, arg.contactviaemail, arg.contact, arg.os, arg.ie, arg.uac, arg.appversion, arg.expdate, arg.title, arg.msg, arg.picture)
+                           Using sService As New service_guest.guestSoapClient
+                               Return sService.SendBug(arg.sender, arg.contactviaemail, arg.contact, arg.os, arg.ie, arg.uac, arg.appversion, arg.expdate, arg.title, arg.msg, arg.picture)
+                           End Using
                        End Function _
                        , Sub(result As String)
                              btnSend.Enabled = True
@@ -244,7 +245,9 @@ Public Class frmReportBug
                                    ' file the user picked, so the send and the delete after it use
                                    ' that stored copy.
                                    .Tag = newp
-                                   .BackgroundImage = New Drawing.Bitmap(newp)
+                                   Using tmp As New Drawing.Bitmap(newp)
+                                       .BackgroundImage = New Drawing.Bitmap(tmp)
+                                   End Using
                                    ' Zoom fits the picture inside the panel. The placeholder icon
                                    ' uses Center, and the remove handler restores Center.
                                    .BackgroundImageLayout = ImageLayout.Zoom
