@@ -322,7 +322,7 @@ Public Class frmRequestCode
 
         Next
         ' Reapplying the remembered index raises the period handler, which recalculates the price.
-        cboExtendDays.SelectedIndex = lastExtendDays
+        cboExtendDays.SelectedIndex = Math.Min(lastExtendDays, cboExtendDays.Items.Count - 1)
     End Sub
 
     ''' <summary>
@@ -373,8 +373,9 @@ Public Class frmRequestCode
                            Sub(resultB As Double)
                                ' This arrives after the outer callback has run and overwrites the
                                ' normal-price label with the converted amount. It shows the label
-                               ' whenever that amount is positive and hides it otherwise.
-                               If resultB > 0 Then
+                               ' when that amount is positive and the period has a discount, and
+                               ' hides it otherwise.
+                               If resultB > 0 AndAlso pm.paymenttype(cboPaymentType.SelectedIndex).unitprice(cboExtendDays.SelectedIndex).beforediscount > pm.paymenttype(cboPaymentType.SelectedIndex).unitprice(cboExtendDays.SelectedIndex).price Then
                                    lblNormalPrice.Visible = True
                                    lblNormalPrice.Location = New Point(capPrice.Location.X + capPrice.Width + 10, capPrice.Location.Y)
                                    lblNormalPrice.Text = "Normal Price " & UserCurrency & " " & Format(resultB, "#,##0.00")
@@ -553,7 +554,9 @@ Public Class frmRequestCode
 
                                                                                                               ' The bitmap is loaded from the saved copy, not from
                                                                                                               ' the file the user picked.
-                                                                                                              tmppic.BackgroundImage = New Bitmap(newpicture)
+                                                                                                              Using bmp As New Bitmap(newpicture)
+                                                                                                                  tmppic.BackgroundImage = New Bitmap(bmp)
+                                                                                                              End Using
                                                                                                               tmppic.BackgroundImageLayout = ImageLayout.Zoom
                                                                                                           Else
                                                                                                               tmppic.Tag = Nothing
