@@ -578,10 +578,9 @@ Public Class frmSchedule
                 Function(ByVal arg As Object) As Boolean
                     Dim maincollection As New db.db_schedule.collection(CURRENT_USER.email)
                     For Each a As String In resultA
-                        Dim file As db.db_schedule.item = maincollection.GetFile(a, False)
                         ' Each schedule's job is removed from ScheduleManager before its file is
                         ' deleted, so no trigger stays behind for a file that no longer exists.
-                        ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, file.key, Nothing)
+                        ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, a, Nothing)
                         maincollection.DeleteFile(a)
                     Next
                     Return True
@@ -643,8 +642,7 @@ Public Class frmSchedule
                 Function(ByVal arg As Object) As Boolean
                     Dim maincollection As New db.db_schedule.collection(CURRENT_USER.email)
                     For Each a As String In resultA
-                        Dim file As db.db_schedule.item = maincollection.GetFile(a, False)
-                        ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, file.key, Nothing)
+                        ScheduleManager.ScheduleManagerFunc.Delete(CURRENT_USER.email, a, Nothing)
                         maincollection.DeleteFile(a)
                     Next
                     Return True
@@ -675,6 +673,8 @@ Public Class frmSchedule
                         EnableWatch()
                         generalFunc.WriteLog("frmSchedule.btnClearAll_Click", "Fail delete all schedule", EventLogEntryType.Error)
                     End If
+                    prg.Hide()
+                    pnlFormTitle.Visible = True
                     FormTitleUpdate("Schedule", lv)
                 End Sub,
                 Nothing,
@@ -900,12 +900,13 @@ Public Class frmSchedule
             Dim resultA As List(Of String) =
                 lv.SelectedItems.Cast(Of ListViewItem) _
                     .Select(Function(i) i.Name).ToList
+            Dim startIdx As Integer = lv.Items.Count
 
             generalFunc.BGFunc(
             Function(ByVal arg As List(Of String)) As Boolean
                 ' Copies get indexes after the current last row, in selection order. Example: 8
                 ' rows and 2 duplicated give indexes 8 and 9.
-                Dim idx As Integer = lv.Items.Count
+                Dim idx As Integer = startIdx
                 Dim maincollection As New db.db_schedule.collection(CURRENT_USER.email)
                 For Each a As String In arg
                     Dim file As db.db_schedule.item = maincollection.GetFile(a, False)
