@@ -103,6 +103,10 @@ Public Class frmSuggestion
                 btnSend.Enabled = False
 
                 p = Nothing
+                ' The picture path is kept here, because Tag may have changed by the time the send
+                ' completes and btnDeletePicture.PerformClick there sets Tag to Nothing. Without this
+                ' copy the file could not be deleted afterwards.
+                Dim tmp As String = CStr(pnlPicture.Tag)
 
                 ' With no picture attached, Tag is Nothing, so p stays Nothing and the service
                 ' receives Nothing for the picture.
@@ -132,18 +136,15 @@ Public Class frmSuggestion
                                       New WriteLogArg("Title", TextBoxValue(txtTitle)),
                                       New WriteLogArg("Message", TextBoxValue(txtMessage).Replace(vbNewLine, "<br/>"))}, EventLogEntryType.SuccessAudit)
 
-                            ' The picture path is saved here because btnDeletePicture.PerformClick
-                            ' below sets Tag to Nothing. Without this copy the file could not be
-                            ' deleted afterwards.
-                            Dim tmp As String = CStr(pnlPicture.Tag)
-
                             UserContactEmail(CURRENT_USER.email) = TextBoxValue(txtContactEmail)
 
                             Me.txtMessage.Text = ""
                             Me.txtTitle.Text = ""
                             ' Reuses the remove-picture handler to clear Tag and restore the
                             ' placeholder image. That handler does not touch the file on disk.
-                            btnDeletePicture.PerformClick()
+                            If CStr(pnlPicture.Tag) = tmp Then
+                                btnDeletePicture.PerformClick()
+                            End If
                             ' Scrolls to the top so the notification, which is docked at the top
                             ' of pnlBody, can be seen.
                             Me.pnlBody.AutoScrollPosition = New System.Drawing.Point(0, 0)
@@ -213,7 +214,9 @@ Public Class frmSuggestion
                         Dim fn As String = SavePictureToDB(p, CURRENT_USER.email)
 
                         .Tag = fn
-                        .BackgroundImage = New Bitmap(fn)
+                        Using b As New Bitmap(fn)
+                            .BackgroundImage = New Bitmap(b)
+                        End Using
                         .BackgroundImageLayout = ImageLayout.Zoom
 
                     End With
