@@ -226,6 +226,10 @@ Public Class frmUser
                     MAINFORM.frmLogin = Nothing
                 End If
 
+                Dim removedItems = lv.SelectedItems.Cast(Of ListViewItem).ToList
+                Dim removedCount = lv.SelectedItems.Count
+                Dim removedNames = GetListViewItemName(lv, 1, GetListViewItemNameType.Selected)
+
                 '//Perform Delete Account Regist & Data Folder
                 BGFunc(Function(arg)
                            ' Works on the list of selected keys captured when BGFunc was called.
@@ -240,14 +244,14 @@ Public Class frmUser
                        End Function,
                        Sub(result)
                            ' This completion callback runs after the deletions. It logs the
-                           ' deletion, removes the selected rows and refreshes the title.
+                           ' deletion, removes the deleted rows and refreshes the title.
                            WriteLog("frmUser.btnRemoveUser_Click",
                                     {New WriteLogArg("Action", "Delete Selected User"),
-                                     New WriteLogArg("User Count", lv.SelectedItems.Count),
-                                     New WriteLogArg("User", GetListViewItemName(lv, 1, GetListViewItemNameType.Selected))},
+                                     New WriteLogArg("User Count", removedCount),
+                                     New WriteLogArg("User", removedNames)},
                                     EventLogEntryType.SuccessAudit)
 
-                           For Each i As ListViewItem In lv.SelectedItems
+                           For Each i As ListViewItem In removedItems
                                i.Remove()
                            Next
 
