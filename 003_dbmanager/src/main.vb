@@ -27,6 +27,7 @@ Public Class main
 
         Dim overlay As Windows.Forms.Form = generalFunc.OverlayForm(mainapps)
         Dim res As DialogResult = form.ShowDialog()
+        form.Dispose()
         overlay.Dispose()
         onclose.Invoke()
         If res = DialogResult.Yes Then Application.Restart()
