@@ -707,7 +707,7 @@ Partial Public Class frmTarget
     ''' Runs only while MAINFORM.frmSchedule exists. Each schedule whose target list holds a key
     ''' that no longer exists is saved with only the surviving keys. For example, targets {A,B,C}
     ''' with B deleted become {A,C}. EnableRaisingEvents on frmSchedule.wtch is switched off before
-    ''' the saves and is not switched back on here. If anything changed, the schedule form is
+    ''' the saves and back on when nothing changed. If anything changed, the schedule form is
     ''' closed, disposed and set to Nothing.
     ''' </summary>
     Private Sub CleanUpSchedule()
@@ -741,6 +741,8 @@ Partial Public Class frmTarget
                             MAINFORM.frmSchedule.Close()
                             MAINFORM.frmSchedule.Dispose()
                             MAINFORM.frmSchedule = Nothing
+                        ElseIf MAINFORM.frmSchedule IsNot Nothing Then
+                            MAINFORM.frmSchedule.wtch.EnableRaisingEvents = True
                         End If
                     End Sub, Nothing, False)
             End If
