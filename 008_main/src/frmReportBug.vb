@@ -121,6 +121,9 @@ Public Class frmReportBug
                 ' in the Tag the picture argument stays Nothing.
                 Dim _Picture() As Byte = Nothing
                 If pnlPicture.Tag IsNot Nothing Then _Picture = ConvertImageFiletoBytes(CStr(pnlPicture.Tag))
+                ' The path of the picture sent is kept for the completion, since another picture
+                ' may be attached while the send runs and btnDeletePicture clears the Tag.
+                Dim oldPicture As String = CStr(pnlPicture.Tag)
 
                 ' The first lambda builds the SOAP call only from arg, whose values are taken from
                 ' the controls when the cr is built below. The second lambda handles the returned
@@ -151,17 +154,15 @@ Public Class frmReportBug
                                           New WriteLogArg("Title", TextBoxValue(txtTitle)),
                                           New WriteLogArg("Message", TextBoxValue(txtMessage).Replace(vbNewLine, "<br/>"))
                                          }, Diagnostics.EventLogEntryType.SuccessAudit)
-                                 ' The picture path must be captured before btnDeletePicture
-                                 ' clears the Tag, or the file could not be deleted below.
-                                 Dim oldPicture As String = CStr(pnlPicture.Tag)
                                  ' Saves the email under the account's email so LoadInfo puts it
                                  ' back the next time the form is shown.
                                  UserContactEmail(CURRENT_USER.email) = TextBoxValue(txtContactEmail)
                                  txtMessage.Text = ""
                                  txtTitle.Text = ""
                                  ' Reuses the remove-picture handler to reset the picture panel;
-                                 ' that handler does not delete the file.
-                                 btnDeletePicture.PerformClick()
+                                 ' that handler does not delete the file. A picture attached
+                                 ' during the send stays.
+                                 If CStr(pnlPicture.Tag) = oldPicture Then btnDeletePicture.PerformClick()
 
                                  ' Scrolls pnlBody to the top because the noti banner is docked at
                                  ' the top of it and would otherwise be out of view.
