@@ -530,8 +530,8 @@ Public Class frmAds
                          }, EventLogEntryType.SuccessAudit)
 
                 lv.BeginUpdate()
-                For Each item As ListViewItem In lv.SelectedItems
-                    item.Remove()
+                For Each itemkey As String In itemkeys
+                    lv.Items.RemoveByKey(itemkey)
                 Next
                 lv.EndUpdate()
 
