@@ -689,8 +689,8 @@ Partial Public Class frmTarget
                                                                          New WriteLogArg("Target Count", Me.lv.SelectedItems.Count),
                                                                          New WriteLogArg("Target", GetListViewItemName(Me.lv, 1, GetListViewItemNameType.Selected))}, EventLogEntryType.SuccessAudit)
                 Me.lv.BeginUpdate()
-                For Each lvitem As ListViewItem In Me.lv.SelectedItems
-                    lvitem.Remove()
+                For Each key As String In listkey
+                    Me.lv.Items.RemoveByKey(key)
                 Next
                 Me.lv.EndUpdate()
                 ' Setting the flag makes me_Deactivate renumber the remaining targets from 0,
