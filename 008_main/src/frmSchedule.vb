@@ -596,8 +596,8 @@ Public Class frmSchedule
                     ' have gaps in their stored indexes, so ItemPositionChanged makes
                     ' me_Deactivate renumber them.
                     lv.BeginUpdate()
-                    For Each item As ListViewItem In lv.SelectedItems
-                        item.Remove()
+                    For Each a As String In resultA
+                        lv.Items.RemoveByKey(a)
                     Next
                     lv.EndUpdate()
                     ItemPositionChanged = True
