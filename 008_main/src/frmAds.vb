@@ -46,9 +46,9 @@ Public Class frmAds
     Private Sub me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Clears the "0" the designer put in Tag once the form is on screen.
         Tag = Nothing
-        ' Hands fm to FuncTimer with 1 instead of calling it here, so the first load is started
+        ' Hands FirstLoad to FuncTimer with 1 instead of calling it here, so the first load is started
         ' through the timer rather than inside the Shown handler.
-        gen.general.generalFunc.FuncTimer(AddressOf fm, 1)
+        gen.general.generalFunc.FuncTimer(AddressOf FirstLoad, 1)
     End Sub
 
     Private Sub me_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -955,7 +955,7 @@ Public Class frmAds
     ''' The first load after the form is shown, run via FuncTimer from me_Shown; it calls SetCtrlA
     ''' on lv and then loads the groups and ads.
     ''' </summary>
-    Private Sub fm()
+    Private Sub FirstLoad()
         SetCtrlA(lv)
 
         LoadAds()

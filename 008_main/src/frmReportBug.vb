@@ -126,10 +126,10 @@ Public Class frmReportBug
                 Dim oldPicture As String = CStr(pnlPicture.Tag)
 
                 ' The first lambda builds the SOAP call only from arg, whose values are taken from
-                ' the controls when the cr is built below. The second lambda handles the returned
-                ' string. The UAC flag is True only when the caption is exactly "Active", so a
-                ' change to the wording in LoadInfo would send False.
-                BGFunc(Function(arg As cr(Of String, String, String, Boolean, String, Date, String, String, Byte(), String, Boolean))
+                ' the controls when its BugReportArg is built below. The second lambda handles the
+                ' returned string. The UAC flag is True only when the caption is exactly "Active",
+                ' so a change to the wording in LoadInfo would send False.
+                BGFunc(Function(arg As BugReportArg(Of String, String, String, Boolean, String, Date, String, String, Byte(), String, Boolean))
                            ' A new service client is created for every send.
                            Using sService As New service_guest.guestSoapClient
                                Return sService.SendBug(arg.sender, arg.contactviaemail, arg.contact, arg.os, arg.ie, arg.uac, arg.appversion, arg.expdate, arg.title, arg.msg, arg.picture)
@@ -187,7 +187,7 @@ Public Class frmReportBug
                                          }, Diagnostics.EventLogEntryType.Error)
                              End If
                          End Sub _
-                       , New cr(Of String, String, String, Boolean, String, Date, String, String, Byte(), String, Boolean)(
+                       , New BugReportArg(Of String, String, String, Boolean, String, Date, String, String, Byte(), String, Boolean)(
                                                                              TextBoxValue(txtContactEmail),
                                                                              capOperatingSystem.Text,
                                                                              capInternetExplorer.Text,

@@ -114,11 +114,11 @@ Public Class frmSuggestion
                     p = ConvertImageFiletoBytes(CStr(pnlPicture.Tag))
                 End If
 
-                ' The dz argument is built on the UI thread when the button is clicked. The
+                ' The SuggestionArg is built on the UI thread when the button is clicked. The
                 ' background function therefore uses only these captured values and never reads
                 ' the controls.
-                BGFunc(Of dz(Of String, String, String, Byte(), String, String, Boolean), String)(
-                    Function(arg As dz(Of String, String, String, Byte(), String, String, Boolean)) As String
+                BGFunc(Of SuggestionArg(Of String, String, String, Byte(), String, String, Boolean), String)(
+                    Function(arg As SuggestionArg(Of String, String, String, Byte(), String, String, Boolean)) As String
                         ' A new SOAP client is created for every send.
                         Dim q As New service_guest.guestSoapClient
                         Return q.SendSuggest(arg.sender, arg.contactviaemail, arg.contact, arg.title, arg.msg, arg.picture, arg.appversion)
@@ -164,7 +164,7 @@ Public Class frmSuggestion
                                       New WriteLogArg("Title", TextBoxValue(txtTitle)),
                                       New WriteLogArg("Message", TextBoxValue(txtMessage).Replace(vbNewLine, "<br/>"))}, EventLogEntryType.Error)
                         End If
-                    End Sub, New dz(Of String, String, String, Byte(), String, String, Boolean)(TextBoxValue(Me.txtContactEmail), TextBoxValue(Me.txtTitle), TextBoxValue(Me.txtMessage), p, ApplicationVersion(), CURRENT_USER.email, chkSendEmail.Checked), Nothing)
+                    End Sub, New SuggestionArg(Of String, String, String, Byte(), String, String, Boolean)(TextBoxValue(Me.txtContactEmail), TextBoxValue(Me.txtTitle), TextBoxValue(Me.txtMessage), p, ApplicationVersion(), CURRENT_USER.email, chkSendEmail.Checked), Nothing)
 
             Else
                 Me.pnlBody.AutoScrollPosition = New System.Drawing.Point(0, 0)

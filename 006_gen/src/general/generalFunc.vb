@@ -677,7 +677,7 @@ Public Module generalFunc
     ''' <summary>
     ''' A suggestion handed to the worker that sends it.
     ''' </summary>
-    Public Class dz(Of T1, T2, T3, T4, T5, T6, T7)
+    Public Class SuggestionArg(Of T1, T2, T3, T4, T5, T6, T7)
         Public contact As T1
         Public title As T2
         Public msg As T3
@@ -695,7 +695,7 @@ Public Module generalFunc
     ''' <summary>
     ''' A bug report handed to the worker that sends it.
     ''' </summary>
-    Public Class cr(Of T1, T2, T3, T4, T5, T6, T7, T8, T9, T10, T11)
+    Public Class BugReportArg(Of T1, T2, T3, T4, T5, T6, T7, T8, T9, T10, T11)
         Public contact As T1
         Public os As T2
         Public ie As T3
