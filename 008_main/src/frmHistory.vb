@@ -563,7 +563,7 @@ Public Class frmHistory
                                         System.Threading.Thread.Sleep(1000)
                                         Dim isdeleted As Boolean = False
 
-                                        Dim errcodeB As fb.post.postFunc.errorcode = CType(result, fb.post.postFunc.errorcode)
+                                        Dim errcodeB As fb.post.postFunc.errorcode = result
 
                                         ' For the failtobumpbytextandnoresultonstyle result, the
                                         ' record is left untouched here, because the comment path

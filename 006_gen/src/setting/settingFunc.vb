@@ -123,7 +123,7 @@ Public Module settingFunc
 
     Public Property BumpText As String
         Get
-            Return CStr(RegistrySetting("bumptext", "up"))
+            Return RegistrySetting("bumptext", "up")
         End Get
         Set(value As String)
             RegistrySetting("bumptext") = value

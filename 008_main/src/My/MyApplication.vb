@@ -257,7 +257,7 @@ Namespace My
                 e.ExitApplication = False
                 If e.Exception Is Nothing = False Then
                     gen.general.generalFunc.WriteLog("autopost.UnhandledException",
-                                             New gen.general.generalFunc.WriteLogArg("Message", e.Exception.Message.ToString),
+                                             New gen.general.generalFunc.WriteLogArg("Message", e.Exception.Message),
                                              New gen.general.generalFunc.WriteLogArg("Details", e.Exception.ToString),
                                              EventLogEntryType.Error)
                 End If
