@@ -205,8 +205,7 @@ Partial Public MustInherit Class basecollection(Of _type As baseitem)
         If flist IsNot Nothing AndAlso flist.Count > 0 Then
             ' Each file is read through GetFile until the first match, so the cost grows with the
             ' file count.
-            Dim data = (From tmp In flist Let dt = GetFile(tmp, False) Where dt IsNot Nothing AndAlso dt.viewid = viewid Select dt).FirstOrDefault
-            Return data
+            Return (From tmp In flist Let dt = GetFile(tmp, False) Where dt IsNot Nothing AndAlso dt.viewid = viewid Select dt).FirstOrDefault
         End If
         Return Nothing
     End Function
@@ -258,8 +257,7 @@ Partial Public MustInherit Class basecollection(Of _type As baseitem)
         ' A serialize/deserialize round trip yields an independent copy holding only what the
         ' serializer writes.
         Dim serialized = ioFunc.Serialize(Of _type)(class1)
-        Dim copied = ioFunc.Deserialize(Of _type)(serialized)
-        Return copied
+        Return ioFunc.Deserialize(Of _type)(serialized)
     End Function
 
 End Class

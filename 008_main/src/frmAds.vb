@@ -403,8 +403,7 @@ Public Class frmAds
         Function(arg As Object)
             Dim c As New db.db_groupads.collection(CURRENT_USER.email)
 
-            Dim groups = c.GetListOfData(Nothing, -1)
-            Return groups
+            Return c.GetListOfData(Nothing, -1)
         End Function
         __renderItemFuncResult =
         Sub(result As List(Of db.db_groupads.item))

@@ -578,15 +578,12 @@ Public Class frmManageGroup
                                   Select Case arg
                                       Case "frmTarget"
                                           Dim gcollection As New db.db_grouptarget.collection(CURRENT_USER.email)
-                                          Dim item As New db.db_grouptarget.item(newName, gcollection.GetFileCount())
                                           Return gcollection.SaveFile(New db.db_grouptarget.item(newName, gcollection.GetFileCount()))
                                       Case "frmAds", "frmAdsEditor"
                                           Dim gcollection As New db.db_groupads.collection(CURRENT_USER.email)
-                                          Dim item As New db.db_groupads.item(newName, gcollection.GetFileCount())
                                           Return gcollection.SaveFile(New db.db_groupads.item(newName, gcollection.GetFileCount()))
                                       Case "frmSchedule", "frmScheduleEditor"
                                           Dim gcollection As New db.db_groupschedule.collection(CURRENT_USER.email)
-                                          Dim item As New db.db_groupschedule.item(newName, gcollection.GetFileCount())
                                           Return gcollection.SaveFile(New db.db_groupschedule.item(newName, gcollection.GetFileCount()))
                                   End Select
                                   Return Nothing

@@ -76,8 +76,6 @@ Partial Public Class frmPlugin
                 'get list of the dlls present in the plugins folder
                 Dim dlls = GetDirectoryFileName(workingdir, "dll", Nothing, SearchOption.TopDirectoryOnly, False)
 
-                'now for the interfaces namespace............
-                Dim intTyp As Type = GetType(plugin.iplugin)
                 For Each l In dlls
                     ' The names come back without their extension, so ".dll" is appended again to
                     ' build each path; buttons appear in the order the names are returned.

@@ -94,10 +94,8 @@ Public Class frmPostCount
                                                           If (rec IsNot Nothing AndAlso rec.Count > 0) Then
                                                               ' Puts the newest day first; records dated the 3rd,
                                                               ' 5th and 4th come out as 5th, 4th, 3rd.
-                                                              Dim newlist = (From i In rec Order By i.date Descending
-                                                                             Select i).ToList()
-
-                                                              Return newlist
+                                                              Return (From i In rec Order By i.date Descending
+                                                                      Select i).ToList()
                                                           End If
 
                                                           ' A null or empty result becomes Nothing, which the
@@ -157,10 +155,9 @@ Public Class frmPostCount
                                                                         ' the final count.
                                                                         Call FormTitleUpdate("Post Count", Me.lv)
 
-                                                                        Dim source As String = "frmPostCount.LoadPostCount"
                                                                         ' Logs the number of rows actually shown, which is 0
                                                                         ' when nothing was returned.
-                                                                        Call WriteLog(source, New WriteLogArg() {New WriteLogArg("Action", "Load post count from database"), New WriteLogArg("Item Count", Me.lv.Items.Count)}, EventLogEntryType.Information)
+                                                                        Call WriteLog("frmPostCount.LoadPostCount", New WriteLogArg() {New WriteLogArg("Action", "Load post count from database"), New WriteLogArg("Item Count", Me.lv.Items.Count)}, EventLogEntryType.Information)
                                                                     End Sub, Nothing, Nothing)
     End Sub
 

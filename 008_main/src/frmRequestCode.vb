@@ -503,9 +503,8 @@ Public Class frmRequestCode
     End Sub
 
     Private Sub cboCurrency_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboCurrency.SelectedIndexChanged
-        Dim cUsr As String = cboCurrency.Text
         ' Takes the first three characters of the entry as the currency code before repricing.
-        UserCurrency = Mid(cUsr, 1, 3)
+        UserCurrency = Mid(cboCurrency.Text, 1, 3)
 
         UpdatePaymentInfo()
 

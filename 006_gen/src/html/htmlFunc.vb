@@ -140,8 +140,7 @@ Public Module htmlFunc
                                             ' Match succeeds on a hit anywhere in the value.
                                             ' Anchor the pattern, as in "^item$", to require the
                                             ' whole value.
-                                            Dim t = (From e In arg.obj Let m = objRegex.Match(e.GetAttribute(arg.attrName)) Where m.Success Select e).ToList
-                                            Return t
+                                            Return (From e In arg.obj Let m = objRegex.Match(e.GetAttribute(arg.attrName)) Where m.Success Select e).ToList
                                         Else
                                             Return (From e In arg.obj Let attrValue = e.GetAttribute(arg.attrName) Where attrValue.Contains(arg.attrValueRegEx) Select e).ToList
                                         End If
@@ -216,8 +215,7 @@ Public Module htmlFunc
             ' class attribute.
             If attrName = "class" Then attrName = "className"
             If Not iscontain Then
-                Dim res = (From e In l Let m = objRegex.Match(e.GetAttribute(attrName)) Where m.Success Select e).ToList
-                Return res
+                Return (From e In l Let m = objRegex.Match(e.GetAttribute(attrName)) Where m.Success Select e).ToList
             Else
                 Return (From e In l Let attrValue = e.GetAttribute(attrName) Where attrValue.Contains(attrValueRegEx) Select e).ToList
             End If

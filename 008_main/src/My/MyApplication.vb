@@ -41,7 +41,6 @@ Namespace My
                         Dim s_update_apps As String = gen.IO.ioFunc.GetDirectoryFileName(d_update_dir, "exe").FirstOrDefault
                         If s_update_apps Is Nothing = False Then
                             Try
-                                Dim fi = New IO.FileInfo(s_update_apps)
                                 Dim fv = FileVersionInfo.GetVersionInfo(s_update_apps)
                                 If gen.general.generalFunc.VersionToNumber(fv.ProductVersion) > gen.general.generalFunc.VersionToNumber(gen.general.generalFunc.ApplicationVersion()) Then
                                     'shutdown work module
