@@ -53,11 +53,11 @@ Public Class frmAddTarget
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
                 Else
-                    noti.Show(2, "Target already exist", "Please provide new target id", 0, Nothing, True)
+                    noti.Show(ctrl.noti.ColorStyleType.Fail, "Target already exist", "Please provide new target id", 0, Nothing, True)
                 End If
             End Sub, txtID.Text, False)
         Else
-            noti.Show(2, "Incomplete new target information", "Please provide new target id and name", 0, Nothing, True)
+            noti.Show(ctrl.noti.ColorStyleType.Fail, "Incomplete new target information", "Please provide new target id and name", 0, Nothing, True)
             Return
         End If
     End Sub

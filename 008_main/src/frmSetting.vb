@@ -345,7 +345,7 @@ Public Class frmSetting
                        Dim OldAutoSleep As Integer = settingFunc.AutoSleep
 
                        ' Language 0 is the first combo item, English.
-                       settingFunc.Language = CType(0, settingFunc.languagetype)
+                       settingFunc.Language = settingFunc.languagetype.English
                        settingFunc.ShowMemberCount = False
                        settingFunc.ShowNotes = False
                        settingFunc.UseAltFBServer = False
