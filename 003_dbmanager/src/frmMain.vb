@@ -170,7 +170,7 @@ Public Class frmMain
         Return Nothing
     End Function
 
-    Private Sub Btn1_Click(sender As Object, e As EventArgs) Handles btnClearAll.Click
+    Private Sub btnClearAll_Click(sender As Object, e As EventArgs) Handles btnClearAll.Click
         Dim msg As String = "Are you sure to clear all your AutoPost data?"
         Dim stl = MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question
         Dim isDont = False

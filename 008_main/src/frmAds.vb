@@ -333,7 +333,7 @@ Public Class frmAds
         If currentnote Is Nothing Then currentnote = ""
 
 
-        Dim niu As String = InputBox(Of String)(If(lv.SelectedItems.Count = 1,
+        Dim newnote As String = InputBox(Of String)(If(lv.SelectedItems.Count = 1,
         String.Format("Set <b>note</b> for <b>{0}</b>.", lv.SelectedItems(0).SubItems(1).Text),
         String.Format("Set <b>note</b> for <b>{0} selected ads</b>.", lv.SelectedItems.Count)),
                                         currentnote.ToString, Nothing, False, 10, Nothing, Nothing, Nothing, Nothing,
@@ -342,8 +342,8 @@ Public Class frmAds
 
         ' Nothing means the dialog was dismissed, and unchanged text means there is nothing to
         ' save, so both stop before any write.
-        If niu Is Nothing Then Return
-        If niu = currentnote Then Return
+        If newnote Is Nothing Then Return
+        If newnote = currentnote Then Return
 
         If lv.SelectedItems.Count > 100 Then
             pnlFormTitle.Visible = False
@@ -363,7 +363,7 @@ Public Class frmAds
                 ' Keys whose record no longer exists are skipped silently.
                 If item Is Nothing Then Continue For
 
-                item.note = niu
+                item.note = newnote
                 c.SaveFile(item, False, False)
             Next
 
@@ -374,13 +374,13 @@ Public Class frmAds
             ' The rows updated here are whatever is selected when the worker finishes, and their
             ' display again depends on ShowNotes.
             For Each item As ListViewItem In lv.SelectedItems
-                item.SubItems(2).Text = If(settingFunc.ShowNotes, niu, "[view note]")
-                item.SubItems(2).Tag = niu
+                item.SubItems(2).Text = If(settingFunc.ShowNotes, newnote, "[view note]")
+                item.SubItems(2).Tag = newnote
             Next
 
             WriteLog("frmAds.btnEditNote_Click", New WriteLogArg() {
                                      New WriteLogArg("Action", "Change note"),
-                                     New WriteLogArg("Note", Replace(niu, vbCrLf, "<br/>")),
+                                     New WriteLogArg("Note", Replace(newnote, vbCrLf, "<br/>")),
                                      New WriteLogArg("Ads Count", lv.SelectedItems.Count),
                                      New WriteLogArg("Ads", GetListViewItemName(lv, 1, GetListViewItemNameType.Tag))
                                  }, EventLogEntryType.SuccessAudit)

@@ -17,7 +17,7 @@ Public Class frmHistoryControl
         Delete = 1
     End Enum
 
-    Private Sub b1_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If action = actiontype.Bump Then
             ' Start is accepted only if some tab has a non-empty Tag. The designer's first tab
             ' starts with no Tag, so an untouched form fails here and shows the red notice.
@@ -32,7 +32,7 @@ Public Class frmHistoryControl
             Me.Close()
         End If
     End Sub
-    Private Sub b2_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

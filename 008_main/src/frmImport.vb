@@ -431,7 +431,7 @@ Public Class frmImport
     ''' Yes, as opposed to OK, tells the caller to import every listed row whether or not it is
     ''' checked.
     ''' </summary>
-    Private Sub Btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportAll.Click
+    Private Sub btnImportAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportAll.Click
         Me.DialogResult = Windows.Forms.DialogResult.Yes
         Me.Close()
     End Sub

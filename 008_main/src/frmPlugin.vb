@@ -133,21 +133,21 @@ Partial Public Class frmPlugin
 
         If isPluginFound = True Then
             'load plugin interface only if plugin exists
-            Dim II As plugin.iplugin = Activator.CreateInstance(intfaceTyp)
-            Console.WriteLine(II.Name)
+            Dim pluginInstance As plugin.iplugin = Activator.CreateInstance(intfaceTyp)
+            Console.WriteLine(pluginInstance.Name)
 
             'by this the most important part is creating the button
             Dim btn As New ctrl.btn
 
             With btn
-                .Name = "btnPlugin_" & II.Name
+                .Name = "btnPlugin_" & pluginInstance.Name
                 .BackColor = Color.FromArgb(222, 222, 222)
                 .ButtonPadding = New Padding(0, 0, 0, 10)
                 .ColorStyle = ctrl.btn.ButtonStyle.Dark
                 .Cursor = Cursors.Hand
                 .Dock = DockStyle.Top
                 .ForeColor = Color.Black
-                .Image = II.Icon
+                .Image = pluginInstance.Icon
                 .ImageAlign = ContentAlignment.MiddleCenter
                 .ShowBottomBorder = False
                 .ShowTopBorder = False
@@ -155,12 +155,12 @@ Partial Public Class frmPlugin
                 ' a new row when a row is full.
                 .Size = New Size(105, 82)
                 .TabIndex = 14
-                .Text = II.Title
+                .Text = pluginInstance.Title
                 .TextAlign = ContentAlignment.MiddleCenter
                 .TextPadding = 4
                 ' The plugin instance stored in Tag is what the click and hover handlers read
                 ' back.
-                .Tag = II
+                .Tag = pluginInstance
             End With
 
 
@@ -190,14 +190,14 @@ Partial Public Class frmPlugin
     End Sub
 
     Private Sub btnPlugin_MouseHover(sender As Object, e As EventArgs)
-        Dim objx As ctrl.btn = CType(sender, ctrl.btn)
-        Dim obji As plugin.iplugin = CType(objx.Tag, plugin.iplugin)
+        Dim pluginButton As ctrl.btn = CType(sender, ctrl.btn)
+        Dim pluginInstance As plugin.iplugin = CType(pluginButton.Tag, plugin.iplugin)
 
         ' Replaces the tips text with this plugin's icon, title and description, which stay shown
         ' until another plugin button is hovered.
-        noti.Icon = obji.Icon
-        noti.Title = obji.Title
-        noti.Message = obji.Description
+        noti.Icon = pluginInstance.Icon
+        noti.Title = pluginInstance.Title
+        noti.Message = pluginInstance.Description
     End Sub
 
 #End Region
