@@ -59,7 +59,7 @@ Public Class frmReport
 
 #Region "# Report"
     ''' <summary>
-    ''' pnlFormTitle.Visible doubles as a busy flag. It is hidden at 667 and shown again only in the
+    ''' pnlFormTitle.Visible doubles as a busy flag. It is hidden below and shown again only in the
     ''' completion delegate, so a call made while a load is running (from Refresh, Clear All or the
     ''' watcher) does nothing.
     ''' </summary>
@@ -81,7 +81,7 @@ Public Class frmReport
             prg.Show(My.Resources.inbox_download)
 
             ' BeginUpdate is called only when the list starts empty, and chk_insert records that
-            ' so the EndUpdate at 702 is paired with it and never called on its own.
+            ' so the EndUpdate in the completion is paired with it and never called on its own.
             Dim chk_insert As Boolean = False
             If lv.Items.Count = 0 Then
                 lv.BeginUpdate()
@@ -136,7 +136,7 @@ Public Class frmReport
 
                     If chk_insert Then lv.EndUpdate()
 
-                    ' Undoes the swap made at 667 and thereby clears the busy flag that blocks the
+                    ' Undoes the swap made at the start, clearing the busy flag that blocks the
                     ' next LoadReport.
                     If Not pnlFormTitle.Visible Then
                         prg.Hide()
@@ -218,7 +218,7 @@ Public Class frmReport
                 ' close branch, which does nothing while the panel is hidden.
                 If lv.SelectedItems IsNot Nothing AndAlso lv.SelectedItems.Count > 0 Then
                     If pnlTools.Height > 0 AndAlso pnlTools.Height < 400 Then Exit Sub
-                    ' Starting at 1 gives the ticks 1, 51, … 351, 401, so the stop test at 769
+                    ' Starting at 1 gives the ticks 1, 51, … 351, 401, so the stop test below
                     ' ends the slide after eight steps.
                     pnlTools.Height = 1
                     pnlTools.Visible = True
@@ -336,7 +336,7 @@ Public Class frmReport
             If pnlTools.Visible Then
                 If pnlTools.Height > 0 AndAlso pnlTools.Height < 400 Then Exit Sub
                 ' Starting at 399, eight steps of 50 take the height to 0 or below, where the stop
-                ' test at 859 ends the slide.
+                ' test below ends the slide.
                 pnlTools.Height = 399
                 pnlTools.Visible = True
 
