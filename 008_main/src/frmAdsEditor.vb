@@ -259,15 +259,6 @@ Public Class frmAdsEditor
     End Function
 
     ''' <summary>
-    ''' Reads a picture into an in-memory copy so the file is not held open.
-    ''' </summary>
-    Private Function LoadPicture(path As String) As Image
-        Using src As Image = Image.FromFile(path)
-            Return New Bitmap(src)
-        End Using
-    End Function
-
-    ''' <summary>
     ''' Shows an image in a picture slot and releases the image it replaces.
     ''' </summary>
     Private Sub SetSlotImage(pb As Panel, img As Image)

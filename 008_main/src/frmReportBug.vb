@@ -246,9 +246,7 @@ Public Class frmReportBug
                                    ' file the user picked, so the send and the delete after it use
                                    ' that stored copy.
                                    .Tag = newp
-                                   Using tmp As New Drawing.Bitmap(newp)
-                                       .BackgroundImage = New Drawing.Bitmap(tmp)
-                                   End Using
+                                   .BackgroundImage = LoadPicture(newp)
                                    ' Zoom fits the picture inside the panel. The placeholder icon
                                    ' uses Center, and the remove handler restores Center.
                                    .BackgroundImageLayout = ImageLayout.Zoom

@@ -553,9 +553,7 @@ Public Class frmRequestCode
 
                                                                                                               ' The bitmap is loaded from the saved copy, not from
                                                                                                               ' the file the user picked.
-                                                                                                              Using bmp As New Bitmap(newpicture)
-                                                                                                                  tmppic.BackgroundImage = New Bitmap(bmp)
-                                                                                                              End Using
+                                                                                                              tmppic.BackgroundImage = LoadPicture(newpicture)
                                                                                                               tmppic.BackgroundImageLayout = ImageLayout.Zoom
                                                                                                           Else
                                                                                                               tmppic.Tag = Nothing

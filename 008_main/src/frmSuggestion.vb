@@ -214,9 +214,7 @@ Public Class frmSuggestion
                         Dim fn As String = SavePictureToDB(p, CURRENT_USER.email)
 
                         .Tag = fn
-                        Using b As New Bitmap(fn)
-                            .BackgroundImage = New Bitmap(b)
-                        End Using
+                        .BackgroundImage = LoadPicture(fn)
                         .BackgroundImageLayout = ImageLayout.Zoom
 
                     End With

@@ -671,6 +671,15 @@ Public Module generalFunc
     Public Function ConvertImageFiletoBytes(path As String) As Byte()
         Return System.IO.File.ReadAllBytes(path)
     End Function
+
+    ''' <summary>
+    ''' Reads a picture into an in-memory copy so the file is not held open.
+    ''' </summary>
+    Public Function LoadPicture(path As String) As Image
+        Using src As Image = Image.FromFile(path)
+            Return New Bitmap(src)
+        End Using
+    End Function
 #End Region
 
 #Region "Message data"
