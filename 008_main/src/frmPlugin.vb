@@ -88,13 +88,12 @@ Partial Public Class frmPlugin
     End Sub
 
     Private Sub LoadDLL(ByVal path As String)
-        ' The file is read inside the Try, so an unreadable file, like load and type errors
-        ' below, only skips that one file.
-        Dim bytes As Byte() = Nothing
         Dim assem As Assembly = Nothing
         Dim isAssemblyLoadedSuccess As Boolean = False
         Try
-            bytes = System.IO.File.ReadAllBytes(path)
+            ' The file is read inside the Try, so an unreadable file, like load and type errors
+            ' below, only skips that one file.
+            Dim bytes As Byte() = System.IO.File.ReadAllBytes(path)
             ' Loading from a byte array, rather than the path, keeps the dll file on disk from
             ' being locked while the program runs.
             assem = Assembly.Load(bytes)

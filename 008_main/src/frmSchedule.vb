@@ -900,13 +900,12 @@ Public Class frmSchedule
             Dim resultA As List(Of String) =
                 lv.SelectedItems.Cast(Of ListViewItem) _
                     .Select(Function(i) i.Name).ToList
-            Dim startIdx As Integer = lv.Items.Count
+            ' Copies get indexes after the current last row, in selection order. Example: 8 rows
+            ' and 2 duplicated give indexes 8 and 9. The count is read here, on the UI thread.
+            Dim idx As Integer = lv.Items.Count
 
             generalFunc.BGFunc(
             Function(ByVal arg As List(Of String)) As Boolean
-                ' Copies get indexes after the current last row, in selection order. Example: 8
-                ' rows and 2 duplicated give indexes 8 and 9.
-                Dim idx As Integer = startIdx
                 Dim maincollection As New db.db_schedule.collection(CURRENT_USER.email)
                 For Each a As String In arg
                     Dim file As db.db_schedule.item = maincollection.GetFile(a, False)

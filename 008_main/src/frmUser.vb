@@ -227,7 +227,6 @@ Public Class frmUser
                 End If
 
                 Dim removedItems = lv.SelectedItems.Cast(Of ListViewItem).ToList
-                Dim removedCount = lv.SelectedItems.Count
                 Dim removedNames = GetListViewItemName(lv, 1, GetListViewItemNameType.Selected)
 
                 '//Perform Delete Account Regist & Data Folder
@@ -247,7 +246,7 @@ Public Class frmUser
                            ' deletion, removes the deleted rows and refreshes the title.
                            WriteLog("frmUser.btnRemoveUser_Click",
                                     {New WriteLogArg("Action", "Delete Selected User"),
-                                     New WriteLogArg("User Count", removedCount),
+                                     New WriteLogArg("User Count", removedItems.Count),
                                      New WriteLogArg("User", removedNames)},
                                     EventLogEntryType.SuccessAudit)
 
