@@ -74,6 +74,7 @@ Public Class pagesTests
     <Fact>
     Sub BumpRaisesTheDayBumpCount()
         Dim email = "bump@example.com"
+        Dim dayBumps = Function() If(New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True)?.bump, 0)
         Call New db.db_posthistory.collection(email).SaveFile(New db.db_posthistory.item(db.db_posthistory.target_type.group, db.db_posthistory.ads_type.text, "2001_1", "2001_1", "2001", "Cars", "a1", "Summer sale", "s1", "Morning"))
         Using f = OpenMain(email)
             f.btnHistory.PerformClick()
@@ -81,7 +82,7 @@ Public Class pagesTests
             f.frmHistory.lv.Items(0).Checked = True
             Answer(Of frmHistoryControl)(Sub(d) d.btnSave.PerformClick())
             f.frmHistory.btnBump.PerformClick()
-            WaitFor(Function() If(New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True)?.bump, 0) = 1)
+            WaitFor(Function() dayBumps() = 1)
             ' With the day's count at the limit, the next bump stops before the post.
             gen.setting.settingFunc.BumpLimit = 1
             Try
@@ -89,8 +90,8 @@ Public Class pagesTests
                 f.frmHistory.lv.Items(0).Checked = True
                 Answer(Of frmHistoryControl)(Sub(d) d.btnSave.PerformClick())
                 f.frmHistory.btnBump.PerformClick()
-                WaitFor(Function() f.frmHistory.noti.Title = "Bump limit full" OrElse New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True).bump > 1)
-                Assert.Equal(1, New db.db_postcount.collection(email).GetFile(Format(Now, "yyyyMMdd"), True).bump)
+                WaitFor(Function() f.frmHistory.noti.Title = "Bump limit full" OrElse dayBumps() > 1)
+                Assert.Equal(1, dayBumps())
             Finally
                 gen.setting.settingFunc.BumpLimit = 300
             End Try
