@@ -177,6 +177,8 @@ Public Class noti
 #End Region
 
     Private Sub pnl_noti_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnl_noti_close.Click
+        ' Once the control is fully open, the flag only waits for the auto-close timer.
+        If Me.Height >= _OpenHeight Then pnl_noti_border.Tag = Nothing
         Hide()
     End Sub
 
@@ -215,18 +217,21 @@ Public Class noti
                                                                    ' A value of 0 or less means the control stays open
                                                                    ' until Hide is called.
                                                                    If _AutoClose > 0 Then
+                                                                       Dim shown = pnl_noti_border.Tag
                                                                        generalFunc.FuncTimer(Sub()
                                                                                                  ' The flag must be cleared before Hide is called,
                                                                                                  ' because Hide does nothing while the control is
-                                                                                                 ' busy.
+                                                                                                 ' busy. A close or Show since then has set a flag
+                                                                                                 ' of its own, which the timer leaves alone.
+                                                                                                 If pnl_noti_border.Tag IsNot shown Then Return
                                                                                                  pnl_noti_border.Tag = Nothing
                                                                                                  Hide()
                                                                                              End Sub, _AutoClose)
                                                                    Else
                                                                        ' With no auto-close the flag is cleared as soon as
                                                                        ' the control is fully open. When AutoClose is above
-                                                                       ' 0 it stays set until the timer fires, so Hide and
-                                                                       ' the close button do nothing until then.
+                                                                       ' 0 it stays set until the timer fires, so Hide does
+                                                                       ' nothing until then; the close button clears it.
                                                                        pnl_noti_border.Tag = Nothing
                                                                    End If
 
@@ -235,7 +240,9 @@ Public Class noti
                 Me.Height = _OpenHeight
                 Me.Visible = True
                 If _AutoClose > 0 Then
+                    Dim shown = pnl_noti_border.Tag
                     generalFunc.FuncTimer(Sub()
+                                              If pnl_noti_border.Tag IsNot shown Then Return
                                               pnl_noti_border.Tag = Nothing
                                               Hide()
                                           End Sub, _AutoClose)

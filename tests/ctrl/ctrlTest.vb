@@ -58,6 +58,13 @@ Public Class ctrlTest
             n.Hide()
             Pump(Function() Not n.IsBusy)
             Assert.False(n.Visible)
+
+            ' Before an auto-close comes, the close button closes it.
+            n.Show(Global.ctrl.noti.ColorStyleType.Success, "Setting saved", "Your setting is saved", 60000, Nothing, True)
+            Pump(Function() n.Height >= n.OpenHeight)
+            CType(n.Controls.Find("pnl_noti_close", True)(0), Button).PerformClick()
+            Pump(Function() Not n.Visible)
+            Assert.False(n.Visible)
         End Using
     End Sub
 
