@@ -203,23 +203,22 @@ Partial Public Class frmScheduleEditor
                     ' (1–36) set in cboRestartEveryType_SelectedIndexChanged, since 36 × 60 =
                     ' 2160.
                     Case 181 To 2160 '3,1 per hour
-                        ' Hours are CInt of minutes/60, plus one when a remainder exists, so 200
-                        ' minutes gives 3 + 1 = 4 hours. Near the top of the band, 2159 minutes
-                        ' gives 36 + 1 = 37, which passes the 36-hour limit, so the label switches
-                        ' to 2 days.
-                        If CInt(minRestartEvery / 60) + If(minRestartEvery Mod 60 > 0, 1, 0) > 36 Then 'max
+                        ' Hours are the whole hours in the minutes, plus one when a remainder
+                        ' exists, so 200 minutes gives 3 + 1 = 4 hours and 230 minutes gives 3 + 1
+                        ' = 4 hours. The top of the band, 2160 minutes, gives 36 hours.
+                        If (minRestartEvery \ 60) + If(minRestartEvery Mod 60 > 0, 1, 0) > 36 Then 'max
                             lblMinRestartEvery.Text = "(Min : 2 days)" : lblMinRestartEvery.Tag = minRestartEvery
                         Else
-                            lblMinRestartEvery.Text = "(Min : " & (CInt(minRestartEvery / 60) + If((minRestartEvery Mod 60) > 0, 1, 0)) & " hours)" : lblMinRestartEvery.Tag = minRestartEvery
+                            lblMinRestartEvery.Text = "(Min : " & ((minRestartEvery \ 60) + If((minRestartEvery Mod 60) > 0, 1, 0)) & " hours)" : lblMinRestartEvery.Tag = minRestartEvery
                         End If
                     ' Days are computed the same way with 1440 minutes per day, so 3000 minutes
                     ' gives 2 + 1 = 3 days. A rounded count above 365, and any value above 525600
                     ' (365 × 1440) in Case Else, is capped at 365 days with Tag 525600.
                     Case 2161 To 525600 '365,1 per days
-                        If CInt(minRestartEvery / 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0) > 365 Then 'max
+                        If (minRestartEvery \ 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0) > 365 Then 'max
                             lblMinRestartEvery.Text = "(Min : 365 days)" : lblMinRestartEvery.Tag = 525600
                         Else
-                            lblMinRestartEvery.Text = "(Min : " & (CInt(minRestartEvery / 1440) + If((minRestartEvery Mod 1440) > 0, 1, 0)) & " days)" : lblMinRestartEvery.Tag = minRestartEvery
+                            lblMinRestartEvery.Text = "(Min : " & ((minRestartEvery \ 1440) + If((minRestartEvery Mod 1440) > 0, 1, 0)) & " days)" : lblMinRestartEvery.Tag = minRestartEvery
                         End If
                     Case Else
                         lblMinRestartEvery.Text = "(Min : 365 days)" : lblMinRestartEvery.Tag = 525600
@@ -251,20 +250,20 @@ Partial Public Class frmScheduleEditor
                                 ' Uses the same hour rounding as the label: 200 minutes is written
                                 ' as 4 hours, and a count above 36 is written as 2 days, matching
                                 ' the "(Min : 2 days)" text.
-                                If CInt(minRestartEvery / 60) + If(minRestartEvery Mod 60 > 0, 1, 0) > 36 Then
+                                If (minRestartEvery \ 60) + If(minRestartEvery Mod 60 > 0, 1, 0) > 36 Then
                                     Me.cboRestartEveryType.SelectedIndex = 2
                                     Me.numRestartEvery.Value = 2 '2d
                                 Else
                                     Me.cboRestartEveryType.SelectedIndex = 1
-                                    Me.numRestartEvery.Value = CInt(minRestartEvery / 60) + If(minRestartEvery Mod 60 > 0, 1, 0)
+                                    Me.numRestartEvery.Value = (minRestartEvery \ 60) + If(minRestartEvery Mod 60 > 0, 1, 0)
                                 End If
                             ' Day counts below 365 are written as computed, so 3000 minutes
                             ' becomes 3 days. A count of 365 or more is written as the 365-day
                             ' maximum.
                             Case 2161 To 525600 '365.1/d
                                 Me.cboRestartEveryType.SelectedIndex = 2
-                                If (CInt(minRestartEvery / 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0) < 365) Then
-                                    Me.numRestartEvery.Value = CInt(minRestartEvery / 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0)
+                                If ((minRestartEvery \ 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0) < 365) Then
+                                    Me.numRestartEvery.Value = (minRestartEvery \ 1440) + If(minRestartEvery Mod 1440 > 0, 1, 0)
                                 Else
                                     Me.numRestartEvery.Value = 365
                                 End If

@@ -144,6 +144,10 @@ Public Class scheduleTests
     Sub SaveAsMakesASecondSchedule()
         Dim ed = EditSeeded("Morning")
         Dim first = schedules.GetFile(ed.key, True)
+        ' 4 pairs at 57 minutes need 228 minutes, 3.8 hours: a restart every hour is raised to 4 hours.
+        ed.numPostDelay.Value = 57
+        ed.cboRestartEveryType.SelectedIndex = 1
+        Assert.Equal("(Min : 4 hours)", ed.lblMinRestartEvery.Text)
         dialogTest.Answer(Of dlg.frmInputBox)(Sub(d)
                                                   dialogTest.Find(Of TextBox)(d, "txt").Text = "Evening"
                                                   dialogTest.Find(Of ctrl.btn)(d, "SaveButton").PerformClick()
@@ -154,6 +158,7 @@ Public Class scheduleTests
         Dim copy = schedules.GetFile(ed.key, True)
         Assert.Equal("Evening", copy.name)
         Assert.Equal(first.ads, copy.ads)
+        Assert.Equal(4, copy.restart_every)
         Assert.Equal("Morning", schedules.GetFile(first.key, True).name)
     End Sub
 
